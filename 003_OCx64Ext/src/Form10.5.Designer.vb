@@ -1,0 +1,4 @@
+Partial Class Form10
+    Inherits System.Windows.Forms.Form
+
+End Class

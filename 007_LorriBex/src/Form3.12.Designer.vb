@@ -1,0 +1,55 @@
+Partial Class Form3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents P195 As System.Windows.Forms.PictureBox
+    Friend WithEvents P196 As System.Windows.Forms.PictureBox
+    Friend WithEvents P197 As System.Windows.Forms.PictureBox
+    Friend WithEvents P198 As System.Windows.Forms.PictureBox
+    Friend WithEvents P199 As System.Windows.Forms.PictureBox
+    Friend WithEvents P127 As System.Windows.Forms.PictureBox
+    Friend WithEvents VScrollBar1 As System.Windows.Forms.VScrollBar
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Line2 As System.Windows.Forms.Panel
+    Friend WithEvents lastClickedStatus As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Timer10 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripButton19 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LayoutMenu As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip5 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton34 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton32 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton36 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton17 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NavToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton18 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents getKeys As System.Windows.Forms.TextBox
+    Friend WithEvents Timer11 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PfadAusZwischenablageeinfügenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Line3container As System.Windows.Forms.Panel
+    Friend WithEvents Line4container As System.Windows.Forms.Panel
+    Friend WithEvents hline31 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline30 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline29 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline28 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline27 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline26 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline25 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline24 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline23 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline22 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline21 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline20 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline19 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline18 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline17 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline16 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline15 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline14 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline13 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline12 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline11 As System.Windows.Forms.PictureBox
+    Friend WithEvents hline10 As System.Windows.Forms.PictureBox
+End Class

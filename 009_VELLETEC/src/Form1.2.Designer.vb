@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Timer11 As Timer
+    Friend WithEvents Timer12 As Timer
+    Friend WithEvents mirror3 As Label
+    Friend WithEvents mirror4 As Label
+    Friend WithEvents mirror5 As Label
+    Friend WithEvents maintenancePanel As Panel
+    Friend WithEvents Label8 As Label
+    Friend WithEvents LinkLabel23 As LinkLabel
+    Friend WithEvents LinkLabel22 As LinkLabel
+    Friend WithEvents LinkLabel21 As LinkLabel
+    Friend WithEvents LinkLabel20 As LinkLabel
+    Friend WithEvents LinkLabel19 As LinkLabel
+    Friend WithEvents LinkLabel18 As LinkLabel
+    Friend WithEvents LinkLabel17 As LinkLabel
+    Friend WithEvents LinkLabel16 As LinkLabel
+    Friend WithEvents Timer13 As Timer
+    Friend WithEvents LinkLabel9 As LinkLabel
+    Friend WithEvents troubleshootPanel As Panel
+    Friend WithEvents LinkLabel24 As LinkLabel
+    Friend WithEvents maintenanceCenterPanel As Panel
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Timer14 As Timer
+    Friend WithEvents Timer15 As Timer
+    Friend WithEvents heightMeasure As Panel
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents lang As Label
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents furtherPanel As Panel
+    Friend WithEvents LinkLabel30 As LinkLabel
+    Friend WithEvents LinkLabel28 As LinkLabel
+    Friend WithEvents LinkLabel31 As LinkLabel
+    Friend WithEvents hintPanel As Panel
+    Friend WithEvents Label11 As Label
+    Friend WithEvents fullMoon As PictureBox
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Mover_B As Panel
+    Friend WithEvents Mover_T As Panel
+    Friend WithEvents Mover_L As Panel
+    Friend WithEvents Mover_R As Panel
+    Friend WithEvents Header As Panel
+    Friend WithEvents PictureBox10 As PictureBox
+    Friend WithEvents windowPanel0 As Panel
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents ThreeD6 As PictureBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Sym3 As PictureBox
+End Class
