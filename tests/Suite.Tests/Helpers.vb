@@ -1,0 +1,82 @@
+Imports System.IO
+Imports System.Xml.Linq
+
+' Shared test helpers: the Mono registry of a test's own HOME, starting a suite exe from bin/,
+' and answering a MsgBox that the code under test shows.
+Public Module Helpers
+    Public ReadOnly BinDir As String = Path.GetDirectoryName(GetType(Helpers).Assembly.Location)
+
+    ' A new empty folder to serve as HOME (registry, MyDocuments) of a started program.
+    Public Function NewHome() As String
+        Dim h = Path.Combine(Path.GetTempPath(), "suite-home-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(h)
+        Return h
+    End Function
+
+    Private Function RegFile(home As String, section As String) As String
+        Return Path.Combine(home, ".mono", "registry", "CurrentUser", "software", "vb and vba program settings", "operation center x64 platform", section.ToLowerInvariant(), "values.xml")
+    End Function
+
+    ' Writes Section\Key = value into the registry files of the given HOME, before a program starts there.
+    Public Sub SeedReg(home As String, section As String, key As String, value As String)
+        Dim f = RegFile(home, section)
+        Directory.CreateDirectory(Path.GetDirectoryName(f))
+        Dim doc = If(File.Exists(f), XDocument.Load(f), New XDocument(New XElement("values")))
+        doc.Root.Elements("value").Where(Function(x) CStr(x.Attribute("name")) = key).Remove()
+        doc.Root.Add(New XElement("value", New XAttribute("name", key), New XAttribute("type", "string"), value))
+        doc.Save(f)
+    End Sub
+
+    ' Reads Section\Key from the registry files of the given HOME, as the started program left them; Nothing when absent.
+    Public Function ReadReg(home As String, section As String, key As String) As String
+        Dim f = RegFile(home, section)
+        If Not File.Exists(f) Then Return Nothing
+        Dim v = XDocument.Load(f).Root.Elements("value").FirstOrDefault(Function(x) CStr(x.Attribute("name")) = key)
+        Return If(v Is Nothing, Nothing, v.Value)
+    End Function
+
+    ' The User folder of a HOME (MyDocuments is HOME under Mono).
+    Public Function UserDir(home As String) As String
+        Dim d = Path.Combine(home, "Operation Center x64 Platform", "User")
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ' Starts bin/<exe> under Mono with its own HOME; waits until it exits or until done() holds, then ends it.
+    ' Returns True when it exited by itself or done() held within the time.
+    Public Function RunExe(home As String, exe As String, args As String, Optional seconds As Integer = 60, Optional done As Func(Of Boolean) = Nothing) As Boolean
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(BinDir, exe) & """ " & args)
+        psi.UseShellExecute = False
+        psi.WorkingDirectory = BinDir
+        psi.EnvironmentVariables("HOME") = home
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p = Process.Start(psi)
+            Dim until = DateTime.Now.AddSeconds(seconds)
+            While DateTime.Now < until
+                If p.WaitForExit(250) Then Return True
+                If done IsNot Nothing AndAlso done() Then
+                    Threading.Thread.Sleep(500)
+                    If Not p.HasExited Then p.Kill()
+                    Return True
+                End If
+            End While
+            If Not p.HasExited Then p.Kill()
+            Return False
+        End Using
+    End Function
+
+    ' Answers every MsgBox shown on this thread from now on with the given result, until the returned timer is disposed.
+    Public Function AnswerMsgBoxes(answer As DialogResult, Optional seen As List(Of String) = Nothing) As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       If seen IsNot Nothing Then seen.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & f.Text)
+                                       f.DialogResult = answer
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+End Module
