@@ -83,9 +83,9 @@ Public Class Form1
             Form3.Button1.Text = "Cancel"
         End If
 
-        ' A source that does not end in ".zip" still runs the test, but behind a fully transparent
+        ' An archive that does not end in ".zip" still runs the test, but behind a fully transparent
         ' dialog.
-        If (LCase(Strings.Right(GetSetting("Operation Center x64 Platform", "Temporary", "ZIP_Source", ""), 4)) = ".zip") Then
+        If (LCase(Strings.Right(GetSetting("Operation Center x64 Platform", "Settings", "ZIP_Pfad", ""), 4)) = ".zip") Then
 
         Else
             Form3.Opacity = 0

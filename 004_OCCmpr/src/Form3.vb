@@ -109,6 +109,7 @@ Public Class Form3
 
         If LCase(Strings.Right(arc_pfad, 4)) = ".zip" Then
             Me.Opacity = 1
+            Err.Clear()
             Using zipArchive = ZipFile.OpenRead(arc_pfad)
                 For Each entry In zipArchive.Entries
                     If IO.File.Exists(e_dir & "_zip_test") Then IO.File.SetAttributes(e_dir & "_zip_test", vbNormal) : IO.File.Delete(e_dir & "_zip_test")
@@ -119,6 +120,7 @@ Public Class Form3
                     If abbruch = 1 Then Exit For
                 Next
             End Using
+            If Err.Number > 0 Then arc_err = 1
 30:
         End If
 

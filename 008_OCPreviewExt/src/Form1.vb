@@ -45,6 +45,7 @@ Public Class Form1
         ' Only "/xmldoc_preview" continues to the conversion.
         If LCase(Command()) = "/prepare" Then
             Application.Exit()
+            Exit Sub
         ElseIf LCase(Command()) = "/xmldoc_preview" Then
         Else
             Application.Exit()
@@ -349,10 +350,12 @@ Public Class Form1
                     ' The family value starts 17 characters after the match and is read for up to
                     ' 84 characters, until the closing quote. Single quotes around names with
                     ' spaces are stripped below.
-                    For odtSt2 = odtFontColorRC + 17 To odtFontColorRC + 100
-                        If Strings.Right(Strings.Left(odtStAlignA, odtSt2), 1) = """" Then Exit For
-                        odtStFontName(odtSt3) = odtStFontName(odtSt3) & Strings.Right(Strings.Left(odtStAlignA, odtSt2), 1)
-                    Next
+                    If odtFontColorRC > 0 Then
+                        For odtSt2 = odtFontColorRC + 17 To odtFontColorRC + 100
+                            If Strings.Right(Strings.Left(odtStAlignA, odtSt2), 1) = """" Then Exit For
+                            odtStFontName(odtSt3) = odtStFontName(odtSt3) & Strings.Right(Strings.Left(odtStAlignA, odtSt2), 1)
+                        Next
+                    End If
                     odtStFontName(odtSt3) = odtStFontName(odtSt3).Replace("'", "")
                     odtStFontSize(odtSt3) = ""
                     odtFontColorRC = 0
@@ -381,9 +384,9 @@ Public Class Form1
                 If InStr(1, "  " & odtStInstr(odtSt4), "I") > 0 Then tstr = tstr & "###???I???°°°"
                 If InStr(1, "  " & odtStInstr(odtSt4), "U") > 0 Then tstr = tstr & "###???U???°°°"
                 If InStr(1, "  " & odtStInstr(odtSt4), "S") > 0 Then tstr = tstr & "###???S???°°°"
-                If Len(odtStFontColor(odtSt4)) > 0 Then tstr = tstr & "###???C???°°°" & odtStFontColor(odtSt4)
-                If Len(odtStFontBgColor(odtSt4)) > 0 Then tstr = tstr & "###???A???°°°" & odtStFontBgColor(odtSt4)
                 If Len(odtStFontName(odtSt4)) > 0 Then tstr = tstr & "###???F???°°°" & odtStFontName(odtSt4) & """/>"
+                If Len(odtStFontColor(odtSt4)) > 0 Then tstr = tstr & "###???C???°°°" & odtStFontColor(odtSt4)
+                If Len(odtStFontBgColor(odtSt4)) > 0 Then tstr = tstr & "###???A???°°°" & odtStFontBgColor(odtSt4) & """/>"
                 If Len(odtStFontSize(odtSt4)) > 0 Then tstr = tstr & "###???X" & Chr(40 + CInt(odtStFontSize(odtSt4))) & "??°°°"
                 ' Replacing the style attribute with ">" + markers + "<" closes the tag early and
                 ' reopens it. The markers then sit between tags and are collected as text. The

@@ -42,15 +42,26 @@ Public Module Helpers
         Return d
     End Function
 
+    ' What the last RunExe printed, live while it runs: Mono traces each MsgBox call there as a line with
+    ' "Interaction:MsgBox" and its text, so done() can wait for a MsgBox and a test can read what it said.
+    Public RunOutput As New Text.StringBuilder
+
     ' Starts bin/<exe> under Mono with its own HOME; waits until it exits or until done() holds, then ends it.
     ' Returns True when it exited by itself or done() held within the time.
     Public Function RunExe(home As String, exe As String, args As String, Optional seconds As Integer = 60, Optional done As Func(Of Boolean) = Nothing) As Boolean
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(BinDir, exe) & """ " & args)
+        Dim psi As New ProcessStartInfo("mono", "--trace=M:Microsoft.VisualBasic.Interaction:MsgBox """ & Path.Combine(BinDir, exe) & """ " & args)
         psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        RunOutput = New Text.StringBuilder
         psi.WorkingDirectory = BinDir
         psi.EnvironmentVariables("HOME") = home
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         Using p = Process.Start(psi)
+            Dim out = RunOutput
+            AddHandler p.OutputDataReceived, Sub(o, e)
+                                                 If e.Data IsNot Nothing Then SyncLock out : out.AppendLine(e.Data) : End SyncLock
+                                             End Sub
+            p.BeginOutputReadLine()
             Dim until = DateTime.Now.AddSeconds(seconds)
             While DateTime.Now < until
                 If p.WaitForExit(250) Then Return True
@@ -66,6 +77,13 @@ Public Module Helpers
     End Function
 
     ' Answers every MsgBox shown on this thread from now on with the given result, until the returned timer is disposed.
+    ' True once the running (or last) RunExe has shown a MsgBox whose text contains the given words.
+    Public Function MsgBoxShown(Optional text As String = "") As Boolean
+        SyncLock RunOutput
+            Return RunOutput.ToString().Split(ControlChars.Lf).Any(Function(l) l.Contains("Interaction:MsgBox") AndAlso l.Contains(text))
+        End SyncLock
+    End Function
+
     Public Function AnswerMsgBoxes(answer As DialogResult, Optional seen As List(Of String) = Nothing) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
