@@ -47,9 +47,11 @@ Public Module Helpers
     Public RunOutput As New Text.StringBuilder
 
     ' Starts bin/<exe> under Mono with its own HOME; waits until it exits or until done() holds, then ends it.
-    ' Returns True when it exited by itself or done() held within the time.
+    ' Returns True when it exited by itself or done() held within the time. An exe given as "\<name>" is started
+    ' as the suite's programs start each other, by DirectoryPath & "\<name>".
     Public Function RunExe(home As String, exe As String, args As String, Optional seconds As Integer = 60, Optional done As Func(Of Boolean) = Nothing) As Boolean
-        Dim psi As New ProcessStartInfo("mono", "--trace=M:Microsoft.VisualBasic.Interaction:MsgBox """ & Path.Combine(BinDir, exe) & """ " & args)
+        Dim exePath = If(exe.StartsWith("\", StringComparison.Ordinal), BinDir & exe, Path.Combine(BinDir, exe))
+        Dim psi As New ProcessStartInfo("mono", "--trace=M:Microsoft.VisualBasic.Interaction:MsgBox """ & exePath & """ " & args)
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         RunOutput = New Text.StringBuilder

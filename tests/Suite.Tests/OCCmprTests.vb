@@ -36,6 +36,7 @@ Public Class OCCmprTests
         Assert.Empty(Directory.GetFileSystemEntries(zipDir))
     End Sub
 
+    ' Started as OCx64 and JALMETEC start it: DirectoryPath & "\OCCmpr.exe /unzip".
     <Fact>
     Public Sub Unzip_extracts_a_zip_and_a_gz_into_the_destination()
         Dim home = NewHome(), dir = NewDir()
@@ -43,7 +44,7 @@ Public Class OCCmprTests
         Directory.CreateDirectory(dest)
         SeedReg(home, "Temporary", "ZIP_Source", MakeZip(dir))
         SeedReg(home, "Temporary", "ZIP_Destination", dest)
-        Assert.True(RunExe(home, "OCCmpr.exe", "/unzip", 60))
+        Assert.True(RunExe(home, "\OCCmpr.exe", "/unzip", 60))
         Assert.Equal("alpha", File.ReadAllText(Path.Combine(dest, "a.txt")))
         Assert.Equal(5000, File.ReadAllText(Path.Combine(dest, "sub", "b.txt")).Length)
 
