@@ -480,7 +480,7 @@ Partial Public Class Form2
 
     End Sub
 
-    Private Sub l(sender As Object, e As EventArgs) Handles AusschneidenToolStripMenuItem1.Click
+    Private Sub AusschneidenToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AusschneidenToolStripMenuItem1.Click
 
         On Error Resume Next
         checkHideMenu()

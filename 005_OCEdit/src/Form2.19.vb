@@ -191,7 +191,7 @@ exitnow:
         g.DrawLine(New Pen(ToolStrip1.BackColor, 30), r.Width \ 2, 0, r.Width \ 2, r.Bottom)
         ' sepIntense is the alpha value and must be 0 to 255. Example: dpiMeasure.Width 192 gives
         ' Fix(1.92) = 1 px, drawn from 12% to 76% of r.Bottom.
-        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form3.lineCol.BackColor), Fix(Form3.dpiMeasure.Width * 0.01)), r.Width \ 2, r.Bottom * 0.12, r.Width \ 2, r.Bottom * 0.76)
+        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form3.lineCol.BackColor), Fix(Form3.dpiMeasure.Width * 0.01)), CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
     End Sub
 
     Private Sub ToolStripSeparator1_Paint(sender As Object, e As PaintEventArgs) Handles ToolStripSeparator1.Paint
@@ -199,7 +199,7 @@ exitnow:
         Dim g As Graphics = e.Graphics
         Dim r As Rectangle = CType(sender, ToolStripSeparator).Bounds
         g.DrawLine(New Pen(ToolStrip1.BackColor, 30), r.Width \ 2, 0, r.Width \ 2, r.Bottom)
-        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form3.lineCol.BackColor), Fix(Form3.dpiMeasure.Width * 0.01)), r.Width \ 2, r.Bottom * 0.12, r.Width \ 2, r.Bottom * 0.76)
+        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form3.lineCol.BackColor), Fix(Form3.dpiMeasure.Width * 0.01)), CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
     End Sub
 
     Private Sub DieseKlammernToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DieseKlammernToolStripMenuItem.Click

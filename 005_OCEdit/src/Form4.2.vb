@@ -786,6 +786,8 @@ Partial Public Class Form4
         dictionary2(370) = "transcribe"
         dictionary(371) = "transscribed"
         dictionary2(371) = "transcribed"
+        ' Suchen_DE runs the same passes over the German table.
+        If germanTable = 1 Then fillGermanTable(dictionary, dictionary2)
 
         ' lang.Text = "1" selects the English texts; any other value gives the German ones. The
         ' same test is repeated for every message below.
@@ -800,6 +802,8 @@ Partial Public Class Form4
         ' First pass. w walks the table in index order, which is also the order in which hits are
         ' offered.
         For w = 1 To 371
+            ' The German table is shorter; its first empty entry ends the first pass.
+            If dictionary(w) = "" Then Exit For
             ' This Do body runs exactly once, since Loop While 0 = 1 is never true. It exists so
             ' GoTo 12 can jump to the end of the body and continue with the next w.
             Do

@@ -51,4 +51,37 @@ Partial Class Form1
     Friend WithEvents ThreeD6 As PictureBox
     Friend WithEvents Label13 As Label
     Friend WithEvents Sym3 As PictureBox
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents mirror2 As Label
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Friend WithEvents LinkLabel7 As LinkLabel
+    Friend WithEvents LinkLabel11 As LinkLabel
+    Friend WithEvents LinkLabel15 As LinkLabel
+    Friend WithEvents mirror As LinkLabel
+    Friend WithEvents tabBegin As LinkLabel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Size_Measure As PictureBox
+    Friend WithEvents Uhr As PictureBox
+    Friend WithEvents Verlauf As PictureBox
+    Friend WithEvents Timer4 As Timer
+    Friend WithEvents Timer5 As Timer
+    Friend WithEvents Timer7 As Timer
+    Friend WithEvents Timer8 As Timer
+    Friend WithEvents Timer9 As Timer
+    Friend WithEvents WeltzeitANC As Label
+    Friend WithEvents WeltzeitKAP As Label
+    Friend WithEvents WeltzeitLAN As Label
+    Friend WithEvents WeltzeitLND As Label
+    Friend WithEvents WeltzeitMOS As Label
+    Friend WithEvents WeltzeitNYC As Label
+    Friend WithEvents WeltzeitPEK As Label
+    Friend WithEvents WeltzeitRIO As Label
+    Friend WithEvents WeltzeitSYD As Label
 End Class

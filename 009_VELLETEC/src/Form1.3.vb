@@ -31,7 +31,7 @@ Partial Public Class Form1
 
 #End Region ' Quick Access
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Errors do not stop Load. A failed file read, for example, carries on to the PA_OK check
         ' instead of throwing.
         On Error Resume Next

@@ -211,9 +211,9 @@ Partial Public Class Form1
             ' Last_Use holds DateString, so Day goes up at most once per calendar day.
             If GetSetting("Operation Center x64 Platform", "Settings", "Last_Use", "") = DateString() Then
             Else
-                ' Setting names are not case-sensitive in the registry, so "day" reads the same
-                ' value as "Day". A missing value gives "0", and "0" + 1 stores 1.
-                Dim thisdi As String = GetSetting("Operation Center x64 Platform", "Settings", "day", 0)
+                ' Written as "Day": Mono's registry, unlike Windows, tells "day" from "Day". A missing
+                ' value gives "0", and "0" + 1 stores 1.
+                Dim thisdi As String = GetSetting("Operation Center x64 Platform", "Settings", "Day", 0)
                 SaveSetting("Operation Center x64 Platform", "Settings", "Day", thisdi + 1)
                 SaveSetting("Operation Center x64 Platform", "Settings", "Last_Use", DateString())
                 ' lwprf is set once the count passes 21 with $$$ still at its default.

@@ -114,7 +114,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub Form1_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
         On Error Resume Next
         If WindowState = FormWindowState.Minimized Then
         Else

@@ -9,15 +9,15 @@ Partial Public Class Form1
             ' Day values up to 4 and the even values 6 to 20 suppress the reminder. 5, the odd
             ' values up to 19, 21 and anything above go on. The default is 22, so a missing value
             ' goes on.
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) <= 4 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 6 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 8 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 10 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 12 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 14 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 16 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 18 Then Return
-            If GetSetting("Operation Center x64 Platform", "Settings", "day", 22) = 20 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) <= 4 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 6 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 8 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 10 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 12 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 14 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 16 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 18 Then Return
+            If GetSetting("Operation Center x64 Platform", "Settings", "Day", 22) = 20 Then Return
             If GetSetting("Operation Center x64 Platform", "Temporary", "Order_Msg", "") = DateString Then Return
 
             ' The date is saved before the form is shown. DoEvents in the fade loop can run

@@ -15,6 +15,10 @@ Partial Public Class Form1
     Dim t11cnt
     Dim windowFocused
     Dim oldX, oldY, oldX2, oldY2, oldX3, oldY3
+    Dim gcR, gcG, gcB, gcR2, gcG2, gcB2 As Integer
+    Dim copyUhrPos, copyFreePos, originalF1h, originalP5h, originalHeight As Integer
+    Dim onStartup As Integer = 1
+    Dim FontArt, firstOpened, updateMoon, DrawMaxClockOnce, cleanRepeats, scrollSoundUpDone, DarkDesign, makeTransp As Integer
 
 
     ''' <summary>
@@ -494,7 +498,7 @@ Partial Public Class Form1
     ''' Every move restarts Timer11 and clears t11cnt, so continuous dragging keeps delaying its
     ''' count.
     ''' </summary>
-    Private Sub Form1_LocationChanged(sender As Object, e As EventArgs)
+    Private Sub Form1_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged
         On Error Resume Next
         Timer11.Enabled = False
         t11cnt = 0
@@ -506,7 +510,7 @@ Partial Public Class Form1
     ''' The title text is dimmed while keeping its shade: light text becomes 192 grey and dark text
     ''' becomes 64 grey. Timer19 is restarted on each deactivation.
     ''' </summary>
-    Private Sub Form1_Deactivate(sender As Object, e As EventArgs)
+    Private Sub Form1_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
         On Error Resume Next
         windowFocused = 0
         If Label13.ForeColor.R > 128 Then
@@ -518,7 +522,7 @@ Partial Public Class Form1
         Timer19.Enabled = True
     End Sub
 
-    Private Sub Form1_Activated(sender As Object, e As EventArgs)
+    Private Sub Form1_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         On Error Resume Next
         windowFocused = 1
         ' While Timer19 is running, reactivation keeps the dimmed colour.

@@ -47,10 +47,10 @@ Partial Public Class Form1
 
 #End Region
 
-    Private WorkDir As String
-    Private WithEvents e As EventArgs
+    Private WorkDir As String = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
+    Private closedOnce As Integer
     '-----Form Closing --------------------------------------------------------------------------------------------------------------------
-    Private Sub Form1_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Each step below still runs if an earlier one fails. A missing script file or an absent
         ' Run value is skipped, so Application.Exit is always reached.
@@ -70,7 +70,8 @@ Partial Public Class Form1
             regKey.DeleteValue("Operation Center Schnellzugriff")
         End If
 
-        Application.Exit()
+        ' Under Mono, Application.Exit raises FormClosing again: closedOnce lets it run only once.
+        If closedOnce = 0 Then closedOnce = 1 : Application.Exit()
 
     End Sub
 

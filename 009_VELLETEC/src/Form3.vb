@@ -14,15 +14,18 @@ Public Class Form3
         Dim path As String = FileIO.SpecialDirectories.MyDocuments
 
         For i = Len(path) To 1 Step -1
-            If Right(Left(path, i), 1) = "\" Then
-                path = Left(path, i)
+            If Strings.Right(Strings.Left(path, i), 1) = "\" Then
+                path = Strings.Left(path, i)
                 GoTo 10
             End If
         Next
 
-        Exit Sub
+        ' Under Mono MyDocuments is the home folder itself, with no "\" in it: that folder is watched.
+        path = path & "/"
 10:
 
+        ' Mono hands the watcher's events to this form only once its window handle exists.
+        CreateHandle()
         FileSystemWatcher1.Path = path
         FileSystemWatcher1.EnableRaisingEvents = True
         Timer1.Enabled = True
@@ -73,35 +76,35 @@ Public Class Form3
         On Error Resume Next
 
         Dim createView = 0
-        If LCase(Right(e.FullPath, 4)) = LCase(".doc") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".xls") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".ppt") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".mdb") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".rtf") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".docx") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".xlsx") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".pptx") Then createView = 1
-        If LCase(Right(e.FullPath, 6)) = LCase(".accdb") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".tmdx") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".pmdx") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".prd") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".csv") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".txt") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".bmp") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".dib") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".jpg") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".jpe") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".jpeg") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".jfif") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".png") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".gif") Then createView = 1
-        If LCase(Right(e.FullPath, 4)) = LCase(".tif") Then createView = 1
-        If LCase(Right(e.FullPath, 5)) = LCase(".tiff") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".doc") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".xls") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".ppt") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".mdb") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".rtf") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".docx") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".xlsx") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".pptx") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 6)) = LCase(".accdb") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".tmdx") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".pmdx") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".prd") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".csv") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".txt") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".bmp") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".dib") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".jpg") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".jpe") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".jpeg") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".jfif") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".png") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".gif") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 4)) = LCase(".tif") Then createView = 1
+        If LCase(Strings.Right(e.FullPath, 5)) = LCase(".tiff") Then createView = 1
         If lastFile = e.FullPath Then Exit Sub
         lastFile = e.FullPath
         If createView = 0 Then Exit Sub
 
-        If LCase(Left(e.FullPath, Len(FileSystemWatcher1.Path & "appdata\"))) = LCase(FileSystemWatcher1.Path & "appdata\") Then
+        If LCase(Strings.Left(e.FullPath, Len(FileSystemWatcher1.Path & "appdata\"))) = LCase(FileSystemWatcher1.Path & "appdata\") Then
             Exit Sub
         End If
 
@@ -139,20 +142,20 @@ Public Class Form3
 
             Dim createViewEnable As Integer = 0
 
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".doc") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".xls") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".ppt") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".mdb") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".rtf") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".docx") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".xlsx") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".pptx") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 6)) = LCase(".accdb") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".tmdx") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".pmdx") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".prd") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".csv") Then createViewEnable = 1
-            If LCase(Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".txt") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".doc") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".xls") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".ppt") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".mdb") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".rtf") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".docx") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".xlsx") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".pptx") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 6)) = LCase(".accdb") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".tmdx") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 5)) = LCase(".pmdx") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".prd") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".csv") Then createViewEnable = 1
+            If LCase(Strings.Right(ListView2.Items(i).SubItems(1).Text, 4)) = LCase(".txt") Then createViewEnable = 1
 
             If createViewEnable = 1 Then
 
@@ -207,7 +210,7 @@ Public Class Form3
         Dim file As String = Dir(WorkDir & "*.Bookmark")
         Do While file <> ""
             counter = counter + 1
-            ListView1.Items.Add(Left(file, Len(file) - 9))
+            ListView1.Items.Add(Strings.Left(file, Len(file) - 9))
             If counter >= 35 Then Exit Do
             file = Dir()
         Loop
@@ -252,13 +255,13 @@ Public Class Form3
                 linkDescription = LineInput(1)
                 linkTarget = LineInput(1)
                 FileClose(1)
-                Dim dat As String = "000080300000005760000932j" & linkDescription & Left(linkDescription, 11) & "604339000" & file & "0400021700800"
+                Dim dat As String = "000080300000005760000932j" & linkDescription & Strings.Left(linkDescription, 11) & "604339000" & file & "0400021700800"
                 Dim dat2 As Integer = 12
                 For i = 1 To Len(dat)
-                    dat2 = dat2 + Asc(Right(Left(dat, i), 1))
+                    dat2 = dat2 + Asc(Strings.Right(Strings.Left(dat, i), 1))
                 Next
                 Dim linkIsSingleArgument As Boolean = InStr(linkDescription, """") = 0
-                If LCase(Left(linkDescription, 6)) = LCase("ftp://") Then
+                If LCase(Strings.Left(linkDescription, 6)) = LCase("ftp://") Then
                     linkIsSingleArgument = linkIsSingleArgument AndAlso linkDescription.IndexOfAny(New Char() {" "c, ControlChars.Tab}) < 0
                 End If
                 If dat2.ToString = linkTarget AndAlso linkIsSingleArgument Then
@@ -273,7 +276,7 @@ Public Class Form3
                     Exit Sub
                 End If
 
-                If LCase(Left(linkDescription, 6)) = LCase("ftp://") Then
+                If LCase(Strings.Left(linkDescription, 6)) = LCase("ftp://") Then
                     If GetSetting("Operation Center x64 Platform", "Settings", "Individual_FTP", "") = "" Then
                         Dim jalmetecCounter = 0
                         For Each p As Process In Process.GetProcesses
@@ -302,17 +305,17 @@ standardFTP:
                     End If
                 End If
 
-                If LCase(Left(linkDescription, 7)) = LCase("http://") Or LCase(Left(linkDescription, 8)) = LCase("https://") Then
+                If LCase(Strings.Left(linkDescription, 7)) = LCase("http://") Or LCase(Strings.Left(linkDescription, 8)) = LCase("https://") Then
 
                     Shell("explorer """ & linkDescription & """", AppWinStyle.NormalFocus, False)
                 Else
 
-                    If LCase(Left(linkDescription, 6)) = LCase("ftp://") Then
+                    If LCase(Strings.Left(linkDescription, 6)) = LCase("ftp://") Then
 
                     Else
 
                         If FileIO.FileSystem.DirectoryExists(linkDescription) Then
-                            If Right(linkDescription, 1) = "\" Then
+                            If Strings.Right(linkDescription, 1) = "\" Then
                             Else
                                 linkDescription = linkDescription & "\"
                             End If
