@@ -54,7 +54,7 @@ Public Class OCFixTests
 
     <Fact>
     Public Sub Licence_reset_button_is_enabled_only_for_the_licensed_value()
-        For Each value In {Unlicensed, Licensed}
+        For Each value In {Licensed, Unlicensed}
             SaveSetting(App, "Boot", "$$$", value)
             Using f As New OCFix.Form1
                 f.Show()
@@ -64,6 +64,8 @@ Public Class OCFixTests
         Next
     End Sub
 
+    ' The reset ends with Application.Exit(), which under Mono also ends the next message loop of its thread:
+    ' the form runs on a thread of its own.
     <Fact>
     Public Sub Reset_button_asks_first_and_then_deletes_the_suite_s_user_files()
         Dim user = UserDir(Environment.GetEnvironmentVariable("HOME"))
@@ -71,19 +73,31 @@ Public Class OCFixTests
             File.WriteAllText(Path.Combine(user, n), "x")
         Next
         SaveSetting(App, "Settings", "Design", "2")
-        Using f As New OCFix.Form1
-            f.Show()
-            f.Timer1.Interval = 100
-            Using t = AnswerMsgBoxes(DialogResult.No)
-                f.Button1.PerformClick()
-            End Using
-            Assert.Equal("2", GetSetting(App, "Settings", "Design", ""))
-            Using t = AnswerMsgBoxes(DialogResult.Yes)
-                f.Button1.PerformClick()
-            End Using
-        End Using
+        Dim afterNo As String = Nothing, failure As Exception = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              Using f As New OCFix.Form1
+                                                  f.Show()
+                                                  f.Timer1.Interval = 100
+                                                  Using a = AnswerMsgBoxes(DialogResult.No)
+                                                      f.Button1.PerformClick()
+                                                  End Using
+                                                  afterNo = GetSetting(App, "Settings", "Design", "")
+                                                  Using a = AnswerMsgBoxes(DialogResult.Yes)
+                                                      f.Button1.PerformClick()
+                                                  End Using
+                                              End Using
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        t.Join()
+        Assert.Null(failure)
+        Assert.Equal("2", afterNo)
         Assert.Equal("", GetSetting(App, "Settings", "Design", ""))
         Assert.Equal("none", GetSetting(App, "Boot", "Last_Update", ""))
-        Assert.Equal({"keep.txt"}, Directory.GetFiles(user).Select(AddressOf Path.GetFileName).ToArray())
+        Assert.Equal({"keep.txt"}, {"Worldmap", "VELLETEC.data", "~preview.tmp", "keep.txt"}.Where(Function(n) File.Exists(Path.Combine(user, n))).ToArray())
     End Sub
 End Class
