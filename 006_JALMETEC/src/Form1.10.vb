@@ -318,9 +318,9 @@ Partial Public Class Form1
                         Exit Sub
                     End If
                 End If
-                ' The request addresses the old name under the current server path. RenameTo gets
-                ' only the new name.
-                Dim myFTPRequest1 As FtpWebRequest = DirectCast(FtpWebRequest.Create(Form2.ComboBox1.Text & Form3.locationServer.Text & ListView2.SelectedItems(0).Text), FtpWebRequest)
+                ' The request addresses the edited item's old name under the current server path.
+                ' RenameTo gets only the new name.
+                Dim myFTPRequest1 As FtpWebRequest = DirectCast(FtpWebRequest.Create(Form2.ComboBox1.Text & Form3.locationServer.Text & labelEditOld), FtpWebRequest)
                 myFTPRequest1.Credentials = New NetworkCredential(Form2.TextBox2.Text, Form2.TextBox4.Text)
                 myFTPRequest1.Method = "RENAME"
                 myFTPRequest1.RenameTo = e.Label

@@ -353,9 +353,9 @@ Partial Public Class Form1
             checkIfOptical(Strings.Left(Form3.locationLocal.Text, 2))
             If Form3.isOptical.Text = "1" Then
                 If Form3.lang.Text = "1" Then
-                    MsgBox("This drive is read-only.", MsgBoxStyle.Critical, "Rename")
+                    MsgBox("This drive is read-only.", MsgBoxStyle.Critical, "New Folder")
                 Else
-                    MsgBox("Dieses Laufwerk kann nicht beschrieben werden.", MsgBoxStyle.Critical, "Umbenennen")
+                    MsgBox("Dieses Laufwerk kann nicht beschrieben werden.", MsgBoxStyle.Critical, "Neuer Ordner")
                 End If
                 Exit Sub
             End If

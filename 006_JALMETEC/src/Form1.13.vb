@@ -177,7 +177,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub HilfeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HilfeToolStripMenuItem.Click
-        'On Error Resume Next
+        On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         ' Shell returns without waiting for the helper, so the wait cursor shows only while it
         ' starts. The helper must be in the application folder.

@@ -169,6 +169,8 @@ weiter1:
             Application.Exit()
         Else
             Form2.ShowDialog()
+            ' Form2 hides itself on Ok; Mono then ends the modal loop but leaves this form disabled.
+            Me.Enabled = True
         End If
     End Sub
 #End Region

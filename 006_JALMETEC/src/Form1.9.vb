@@ -170,10 +170,10 @@ serverFailContinue:
                     Exit For
                 End If
             Next ZZ
-            ' The second field decides the kind: "2" is listed as a folder and "1" as a file, and
-            ' lines with any other value are skipped. This pass adds only folders, so they sort
-            ' ahead of files.
-            If parts(1).ToString = "2" Then
+            ' The leading character of the mode field decides the kind: "d" is listed as a folder
+            ' and "-" as a file, and other lines (links, devices) are skipped. This pass adds only
+            ' folders, so they sort ahead of files.
+            If Strings.Left(parts(0), 1) = "d" Then
                 If Form3.lang.Text = "1" Then
                     ListView2.Items.Add(New ListViewItem(New String() {Dateiname, "", "Folder", "", "", "", ""}, "Ordner"))
                 Else
@@ -190,7 +190,7 @@ serverFailContinue:
             Next Z
             Dim parts() As String = results(i).ToString.Split(" ")
             ansicht = ""
-            If parts(1).ToString = "1" Then
+            If Strings.Left(parts(0), 1) = "-" Then
                 Form3.Temp.Text = ""
                 ' A size is read from field 4 only when field 5 is present.
                 If Len(parts(5).ToString) > 0 Then

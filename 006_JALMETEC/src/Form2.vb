@@ -394,9 +394,11 @@ Public Class Form2
                 End If
                 If Microsoft.VisualBasic.Right(ComboBox1.Text, 1) = "/" Then ComboBox1.Text = Microsoft.VisualBasic.Left(ComboBox1.Text, Len(ComboBox1.Text) - 1)
 
-                If Len(TextBox1.Text) > 0 Then ComboBox1.Text = ComboBox1.Text + ":" + TextBox1.Text
+                ' The port goes into the test address only; Ok appends it to the server field.
+                Dim testServer As String = ComboBox1.Text
+                If Len(TextBox1.Text) > 0 Then testServer = ComboBox1.Text + ":" + TextBox1.Text
 
-                Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(ComboBox1.Text + Form3.locationServer.Text)
+                Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(testServer + Form3.locationServer.Text)
                 request.Credentials = New System.Net.NetworkCredential(TextBox2.Text, TextBox4.Text)
                 request.Method = System.Net.WebRequestMethods.Ftp.ListDirectoryDetails
                 If CheckBox2.Checked = True Then
