@@ -8,7 +8,7 @@ Partial Public Class Form10
     ''' Load handler: it stops on a duplicate start, or else fills the 255 character labels, applies
     ''' language and theme, then centres the window and starts Timer2.
     ''' </summary>
-    Private Sub Form10_Load(sender As Object, e As EventArgs)
+    Private Sub Form10_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Every failing statement is skipped and the next one runs, so an error in one step (a
         ' registry read, another form's control) does not stop the steps after it.
         On Error Resume Next

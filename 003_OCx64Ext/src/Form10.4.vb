@@ -217,7 +217,7 @@ Partial Public Class Form10
     ''' height, then sizes the form's width to the columns used. Only the width is set; the height
     ''' is left to the window.
     ''' </summary>
-    Private Sub Form10_Resize(sender As Object, e As System.EventArgs)
+    Private Sub Form10_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
         ' Any failing Left or Top assignment is skipped and the loop goes on, so the rest of the
         ' table is still laid out.
         On Error Resume Next

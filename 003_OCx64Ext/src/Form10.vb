@@ -3,10 +3,15 @@ Imports System.Speech.Synthesis
 Partial Public Class Form10
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form10_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Dim closingOnce = 0
+
+    Private Sub Form10_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' DeleteSetting throws when the section or key does not exist. Resuming past errors keeps
         ' Application.Exit reachable when no timestamp was saved.
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         ' Stopped first so no tick runs while the application shuts down.
         Timer2.Enabled = False
         If lastTS0 = 1 Then

@@ -7,6 +7,7 @@ Imports System.Net
 ''' "1".
 ''' </summary>
 Public Class Form16
+    Dim closingOnce = 0
 
     ''' <summary>
     ''' lastFontArt is 1 when 9 pt fonts are applied and 0 for 8 pt. lastTS0 is 1 only when Load
@@ -23,6 +24,9 @@ Public Class Form16
 
     Private Sub Form16_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
 
         Timer1.Enabled = False
         Timer3.Enabled = False
@@ -490,7 +494,10 @@ lastTSAusnahme:
                     If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0)) = 2 Then longerTimeout = 40000
 
                     ' Shows the progress dialog and overwrites an existing file of the same name.
+                    Err.Clear()
                     My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", True, longerTimeout, True, CInt(userCancel = 1))
+                    ' Where the progress window cannot be built (Mono), the file is fetched without it.
+                    If Err.Number <> 0 And userCancel = 0 Then My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", False, longerTimeout, True)
 
                     If userCancel = 1 Then
 

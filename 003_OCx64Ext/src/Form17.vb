@@ -4,6 +4,7 @@ Imports System.Management
 Imports System.Threading.Thread
 
 Public Class Form17
+    Dim closingOnce = 0
     ''' <summary>
     ''' Set to 1 only when Load finds this minute already stored, so closing leaves that stored
     ''' timestamp in place.
@@ -80,6 +81,9 @@ Public Class Form17
 
     Private Sub Form17_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer2.Enabled = False
         If (lastTS0 = 1) Then
 

@@ -11,6 +11,7 @@ Imports System.Drawing.Text
 ''' PictureBox1.
 ''' </summary>
 Public Class Form18
+    Dim closingOnce = 0
 
     ''' <summary>
     ''' Saves the capture in the format picked by the file extension. The folder used is remembered
@@ -171,6 +172,9 @@ Public Class Form18
     Private Sub Form18_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'No error handling, no error message in case of an error.
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         
         ' Closing this dialog by any path ends the whole application.
         Application.Exit()

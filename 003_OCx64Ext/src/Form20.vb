@@ -129,7 +129,7 @@ Public Class Form20
 
             'Schattenwurf simulieren
 
-            Dim bmp As New Bitmap(Form18.PictureBox2.Image.Width, Form18.PictureBox2.Image.Height * 1.026)
+            Dim bmp As New Bitmap(Form18.PictureBox2.Image.Width, CInt(Form18.PictureBox2.Image.Height * 1.026))
 
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.Transparent)

@@ -1,4 +1,5 @@
 Public Class Form21
+    Dim closingOnce = 0
     ''' <summary>
     ''' Stays 1 while Load restores the saved checkbox state, so ticking the box from the stored
     ''' setting does not start an area selection.
@@ -11,6 +12,9 @@ Public Class Form21
     Dim JPEGqualNow = 1
     Private Sub Form21_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         ' Every close of this form, including the one in Button2_Click, calls Application.Exit.
         Application.Exit()
     End Sub

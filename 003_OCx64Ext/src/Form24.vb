@@ -3,6 +3,7 @@
 ''' Form25.
 ''' </summary>
 Public Class Form24
+    Dim closingOnce = 0
     Dim bitmap0 As New Bitmap(My.Computer.Screen.Bounds.Width, My.Computer.Screen.Bounds.Height)
     ''' <summary>
     ''' FormClosing cancels every close until this is 1.
@@ -18,6 +19,9 @@ Public Class Form24
     Private Sub Form24_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
         If canQuitNow = 1 Then
+            ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+            If closingOnce = 1 Then Exit Sub
+            closingOnce = 1
             Application.Exit()
         Else
             e.Cancel = True

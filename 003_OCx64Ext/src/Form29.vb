@@ -18,6 +18,8 @@ Partial Public Class Form29
             ' quitNow starts as Nothing, which falls to Case Else, so the first close always goes
             ' through the prompt.
             Case 1
+                ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+                Exit Sub
             Case Else
                 'speichern, wenn gesucht
                 If Changes = 1 Then

@@ -146,7 +146,9 @@ Public Class Form3
 
         Dim BR As String
         For Each dra In diar1
-            BR = dra.FullName
+            ' Parent path and name, so the folder keeps the spelling of dirPath (under Mono FullName
+            ' comes with "/").
+            BR = p & dra.Name
             If Microsoft.VisualBasic.Right(BR, 1) = "\" Then
             Else
                 BR = BR & "\"

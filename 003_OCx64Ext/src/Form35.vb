@@ -347,6 +347,80 @@ Public Class Form35
         End If
     End Sub
 
+    ''' <summary>
+    ''' Shift+click takes the source point and builds the stamp. Then a click or drag copies the source
+    ''' area, weighted by the mask (dark = fully copied), to the mouse; the source moves with the drag.
+    ''' With U held the area under the mask is obscured with its mean colour instead.
+    ''' </summary>
+    Private Sub PictureBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseDown
+        On Error Resume Next
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        Dim a As Integer = TrackBar1.Value * 5
+        If shiftPressed = 1 Then
+            baseX = e.X
+            baseY = e.Y
+            ' The source is read from a copy, so a drag does not copy its own strokes again.
+            bitmap0 = New Bitmap(PictureBox1.Image)
+            sampleTaken = 1
+            updateStamp()
+            Exit Sub
+        End If
+        If uPressed = 0 And sampleTaken = 0 Then Exit Sub
+        If uPressed = 0 And bitmap0 Is Nothing Then Exit Sub
+        If uPressed = 1 Then updateStamp()
+
+        If isMoving = 0 Then
+            ' Each new click is one step that Ctrl+Z can undo.
+            changesOld = changes
+            PictureBox2.Image = PictureBox1.Image.Clone
+            PictureBox1.Image = New Bitmap(PictureBox1.Image)
+            baseX2 = e.X
+            baseY2 = e.Y
+            steps = 1
+            Button6.Enabled = True
+            Me.AcceptButton = Button6
+        End If
+        changes = 1
+
+        Dim bmp As Bitmap = PictureBox1.Image
+        Dim i, j, px, py, sx, sy As Integer
+        Dim meanR, meanG, meanB, cnt As Double
+        If uPressed = 1 Then
+            For i = -a To a
+                For j = -a To a
+                    px = e.X + j : py = e.Y + i
+                    If px >= 0 And py >= 0 And px < bmp.Width And py < bmp.Height Then
+                        Dim c0 As Color = bmp.GetPixel(px, py)
+                        meanR += c0.R : meanG += c0.G : meanB += c0.B : cnt += 1
+                    End If
+                Next
+            Next
+            If cnt = 0 Then Exit Sub
+            meanR /= cnt : meanG /= cnt : meanB /= cnt
+        End If
+        For i = -a To a
+            For j = -a To a
+                px = e.X + j : py = e.Y + i
+                If px < 0 Or py < 0 Or px >= bmp.Width Or py >= bmp.Height Then Continue For
+                Dim m As Color = mxy(j + a, i + a)
+                Dim w As Double = (255 - (CInt(m.R) + m.G + m.B) / 3) / 255 * m.A / 255
+                If w <= 0 Then Continue For
+                Dim dst As Color = bmp.GetPixel(px, py)
+                Dim r, g, b As Double
+                If uPressed = 1 Then
+                    r = meanR : g = meanG : b = meanB
+                Else
+                    sx = baseX + (px - baseX2) : sy = baseY + (py - baseY2)
+                    If sx < 0 Or sy < 0 Or sx >= bitmap0.Width Or sy >= bitmap0.Height Then Continue For
+                    Dim src As Color = bitmap0.GetPixel(sx, sy)
+                    r = src.R : g = src.G : b = src.B
+                End If
+                bmp.SetPixel(px, py, Color.FromArgb(dst.A, CInt(dst.R + (r - dst.R) * w), CInt(dst.G + (g - dst.G) * w), CInt(dst.B + (b - dst.B) * w)))
+            Next
+        Next
+        PictureBox1.Invalidate()
+    End Sub
+
     Private Sub PictureBox1_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp
         On Error Resume Next
         isMoving = 0

@@ -8,12 +8,16 @@ Imports OCx64Ext.My.Resources
 
 Partial Public Class Form36
     Inherits System.Windows.Forms.Form
+    Dim closingOnce = 0
 
     Private Sub Form34_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Errors are skipped so Application.Exit always runs. DeleteSetting throws if the value
         ' was never saved, and DeleteFile throws if the cache file is missing.
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         ' Raised before the cache file is deleted below. The untyped field holds an Object.
         abbruchIndex = 1
         ' GetSetting returns an empty string when nothing is saved, which never equals DateString

@@ -3,6 +3,7 @@ Imports System.Runtime.InteropServices
 Imports System.Text
 
 Public Class Form37
+    Dim closingOnce = 0
     Private countSec, countSecLast, countSecPlay, countSecPlayLast, recordingNow
 
     <DllImport("winmm.dll")>
@@ -37,6 +38,9 @@ Public Class Form37
             DeleteSetting("Operation Center x64 Platform", "Timestamp", "audiorec")
         End If
 
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Application.Exit()
     End Sub
 

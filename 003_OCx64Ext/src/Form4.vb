@@ -1,4 +1,5 @@
 Public Class Form4
+    Dim closingOnce = 0
     ''' <summary>
     ''' 0 while running, 1 after cancel or closing. It is checked after the scan to choose between
     ''' returning to the options and showing the results.
@@ -95,6 +96,9 @@ Public Class Form4
     ''' </summary>
     Private Sub Form4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         abbruch = 1
         Form3.CancelSearch.Text = "1"
         Timer2.Enabled = False
@@ -639,7 +643,8 @@ Public Class Form4
         Dim checkvar1 As String
 
         checkvar0 = ""
-        checkvar1 = FileIO.SpecialDirectories.MyDocuments
+        ' Under Mono the folder comes with "/", the parent is looked for by "\".
+        checkvar1 = FileIO.SpecialDirectories.MyDocuments.Replace("/", "\")
         If Strings.Right(checkvar1, 1) = "\" Then
         Else
             checkvar1 = checkvar1 & "\"
@@ -829,7 +834,7 @@ Public Class Form4
                 If Not System.IO.Directory.Exists(checkvar1) Then
                     ' ignore
                 Else
-                    Form2.Close()
+                    Form3.Close()
                     Form3.Action.Text = "2"
                     Form3.txtSearchSpec.Text = "file*.chk"
                     Form3.dirPath.Text = checkvar1

@@ -3,6 +3,7 @@ Imports System.IO
 Imports System.Net
 
 Public Class Form40
+    Dim closingOnce = 0
 
     Dim lastTS0
     Dim lastTS As String
@@ -34,6 +35,9 @@ Public Class Form40
 
     Private Sub Form40_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer1.Enabled = False
         ' Attributes are reset so a read-only or hidden temp file can still be deleted. Missing
         ' files are ignored by On Error Resume Next.
@@ -69,10 +73,10 @@ Public Class Form40
 
         Dim zaehler As Integer = 0
         For i = 1 To Len(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
-            If Right(Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i), 1) = "\" Then
+            If Strings.Right(Strings.Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i), 1) = "\" Then
                 zaehler = zaehler + 1
                 If zaehler = 3 Then
-                    defaultPath = Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i) & "Downloads\"
+                    defaultPath = Strings.Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i) & "Downloads\"
                     Exit For
                 End If
             End If
@@ -88,7 +92,7 @@ Public Class Form40
 
         ' Timer1 writes the current "HH:mm" here every minute while the form is open. An equal
         ' value means an instance wrote it within this minute, so this one exits.
-        If GetSetting("Operation Center x64 Platform", "Timestamp", "website", "") = Left(TimeString, 5) Then
+        If GetSetting("Operation Center x64 Platform", "Timestamp", "website", "") = Strings.Left(TimeString, 5) Then
             lastTS0 = 1
             Application.Exit()
             Exit Sub
@@ -173,14 +177,14 @@ Public Class Form40
             Exit Sub
         End If
 
-        If LCase(Left(TextBox1.Text, 7)) = "http://" Or LCase(Left(TextBox1.Text, 8)) = "https://" Then
+        If LCase(Strings.Left(TextBox1.Text, 7)) = "http://" Or LCase(Strings.Left(TextBox1.Text, 8)) = "https://" Then
         Else
             TextBox1.Text = "http://" & TextBox1.Text
         End If
 
         Dim counter = 0
         For i = 1 To Len(TextBox1.Text)
-            If Right(Left(TextBox1.Text, i), 1) = "/" Then
+            If Strings.Right(Strings.Left(TextBox1.Text, i), 1) = "/" Then
                 counter = counter + 1
             End If
         Next
@@ -195,14 +199,14 @@ Public Class Form40
         response.Close()
 
         ' The status code is taken as its number, so "30" covers 300 to 309.
-        If Left(response.StatusCode, 2) = "30" Then
+        If Strings.Left(response.StatusCode, 2) = "30" Then
             Dim neueAdr = ""
             For i = 0 To response.Headers.Keys.Count - 1
                 If LCase(response.Headers.Keys(i).ToString) = "location" Then
                     neueAdr = response.Headers(i).ToString
                     ' Only an absolute http(s) Location is used; anything else keeps the typed
                     ' address.
-                    If LCase(Left(neueAdr, 7)) = "http://" Or LCase(Left(neueAdr, 8)) = "https://" Then
+                    If LCase(Strings.Left(neueAdr, 7)) = "http://" Or LCase(Strings.Left(neueAdr, 8)) = "https://" Then
                     Else
                         neueAdr = ""
                     End If
@@ -223,7 +227,7 @@ Public Class Form40
 
                 counter = 0
                 For i = 1 To Len(TextBox1.Text)
-                    If Right(Left(TextBox1.Text, i), 1) = "/" Then
+                    If Strings.Right(Strings.Left(TextBox1.Text, i), 1) = "/" Then
                         counter = counter + 1
                     End If
                 Next
@@ -238,7 +242,7 @@ Public Class Form40
         Form41.listDone.Items.Clear()
         Form41.listHTML.Items.Clear()
 
-        If LCase(Left(TextBox1.Text, 6)) = "ftp://" Then
+        If LCase(Strings.Left(TextBox1.Text, 6)) = "ftp://" Then
             If Form1.lang.Text = "1" Then
                 MsgBox("FTP is not allowed here. Use the FTP function instead.", vbCritical, Me.Text)
             Else
@@ -249,7 +253,7 @@ Public Class Form40
 
         counter = 0
         For i = 1 To Len(TextBox1.Text)
-            If Right(Left(TextBox1.Text, i), 1) = "/" Then
+            If Strings.Right(Strings.Left(TextBox1.Text, i), 1) = "/" Then
                 counter = counter + 1
             End If
         Next
@@ -274,12 +278,12 @@ Public Class Form40
         Dim robotsURL As String
         counter = 0
         For i = 1 To Len(TextBox1.Text)
-            If Right(Left(TextBox1.Text, i), 1) = "/" Then
+            If Strings.Right(Strings.Left(TextBox1.Text, i), 1) = "/" Then
                 counter = counter + 1
             End If
             If counter = 3 Then
-                robotsURL = Left(TextBox1.Text, i) & "robots.txt"
-                thisDomain = Left(TextBox1.Text, i)
+                robotsURL = Strings.Left(TextBox1.Text, i) & "robots.txt"
+                thisDomain = Strings.Left(TextBox1.Text, i)
                 Exit For
             End If
         Next
@@ -353,37 +357,37 @@ Public Class Form40
                     matchFound = 1
                 ElseIf LCase(line) = "user-agent:          operation center platform" Then
                     matchFound = 1
-                ElseIf LCase(Left(line, 11)) = "user-agent:" Then
+                ElseIf LCase(Strings.Left(line, 11)) = "user-agent:" Then
                     matchFound = 0
                 End If
 5:
                 If matchFound = 1 Then
-                    If LCase(Left(line, 9)) = "disallow:" Then
+                    If LCase(Strings.Left(line, 9)) = "disallow:" Then
                         Dim ersterTreffer = 0
                         Dim letzterTreffer = 0
                         ' The value runs from the first non-space after "disallow:" to the last
                         ' non-space. "Disallow:  /private/ " gives "/private/".
                         For i = 10 To Len(line)
-                            If Right(Left(line, i), 1) = " " Then
+                            If Strings.Right(Strings.Left(line, i), 1) = " " Then
                             Else
                                 ersterTreffer = i
                                 Exit For
                             End If
                         Next
                         For i = Len(line) To 1 Step -1
-                            If Right(Left(line, i), 1) = " " Then
+                            If Strings.Right(Strings.Left(line, i), 1) = " " Then
                             Else
                                 letzterTreffer = i
                                 Exit For
                             End If
                         Next
                         ohneWildcards = ""
-                        ohneWildcards = Right(Left(line, letzterTreffer), letzterTreffer - ersterTreffer + 1)
-                        If Right(ohneWildcards, 2) = "/*" Then
-                            ohneWildcards = Left(ohneWildcards, Len(ohneWildcards) - 1)
+                        ohneWildcards = Strings.Right(Strings.Left(line, letzterTreffer), letzterTreffer - ersterTreffer + 1)
+                        If Strings.Right(ohneWildcards, 2) = "/*" Then
+                            ohneWildcards = Strings.Left(ohneWildcards, Len(ohneWildcards) - 1)
                         End If
-                        If Right(ohneWildcards, 1) = "$" Then
-                            ohneWildcards = Left(ohneWildcards, Len(ohneWildcards) - 1)
+                        If Strings.Right(ohneWildcards, 1) = "$" Then
+                            ohneWildcards = Strings.Left(ohneWildcards, Len(ohneWildcards) - 1)
                         End If
                         Form41.listBlocked.Items.Add(ohneWildcards)
                         ' "Disallow: /" in a matching group blocks the whole site.
@@ -584,7 +588,7 @@ Public Class Form40
                 Dim ziel As String = FolderBrowserDialog1.SelectedPath
                 ' The trailing backslash matters because LinkLabel4 appends relative paths
                 ' directly to this text.
-                If Right(ziel, 1) = "\" Then
+                If Strings.Right(ziel, 1) = "\" Then
                 Else
                     ziel = ziel & "\"
                 End If
@@ -599,8 +603,8 @@ Public Class Form40
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         On Error Resume Next
 
-        If lastTS = Left(TimeString, 5) Then Exit Sub
-        lastTS = Left(TimeString, 5)
+        If lastTS = Strings.Left(TimeString, 5) Then Exit Sub
+        lastTS = Strings.Left(TimeString, 5)
         SaveSetting("Operation Center x64 Platform", "Timestamp", "website", lastTS)
 
     End Sub
@@ -618,16 +622,16 @@ Public Class Form40
         ' bare path.
         Dim thisDomain As String
         Dim j
-        If Left(adr, 1) = "/" Then
+        If Strings.Left(adr, 1) = "/" Then
         Else
             thisDomain = ""
             Dim counter = 0
             For i = 1 To Len(adr)
-                If Right(Left(adr, i), 1) = "/" Then
+                If Strings.Right(Strings.Left(adr, i), 1) = "/" Then
                     counter = counter + 1
                 End If
                 If counter = 3 Then
-                    thisDomain = Left(adr, i)
+                    thisDomain = Strings.Left(adr, i)
                     Exit For
                 End If
             Next
@@ -647,17 +651,17 @@ Public Class Form40
 
             Dim rex1 As String
             Dim rex2 As String
-            If Left(adr, 1) = "/" Then
+            If Strings.Left(adr, 1) = "/" Then
                 rex1 = adr
             Else
-                rex1 = Right(adr, Len(adr) - Len(thisDomain) + 1)
+                rex1 = Strings.Right(adr, Len(adr) - Len(thisDomain) + 1)
             End If
             rex2 = Form41.listBlocked.Items(i).ToString
-            If Left(rex1, 1) = "/" Then
+            If Strings.Left(rex1, 1) = "/" Then
             Else
                 rex1 = "/" & rex1
             End If
-            If Left(rex2, 1) = "/" Then
+            If Strings.Left(rex2, 1) = "/" Then
             Else
                 rex2 = "/" & rex2
             End If
@@ -667,14 +671,14 @@ Public Class Form40
             Dim anzahlTreffer0 = 0
             Dim letzterTresser0 As Integer = 1
             For j = 2 To Len(rex1)
-                If Right(Left(rex1, j), 1) = "/" Then
-                    disallowListeVar(anzahlTreffer0) = "/" & Right(Left(rex1, j), (j - letzterTresser0))
+                If Strings.Right(Strings.Left(rex1, j), 1) = "/" Then
+                    disallowListeVar(anzahlTreffer0) = "/" & Strings.Right(Strings.Left(rex1, j), (j - letzterTresser0))
                     letzterTresser0 = j
                     anzahlTreffer0 = anzahlTreffer0 + 1
                 End If
                 If j = Len(rex1) Then
-                    If Right(Left(rex1, j), 1) = "/" Then Continue For
-                    disallowListeVar(anzahlTreffer0) = "/" & Right(Left(rex1, j), (j - letzterTresser0))
+                    If Strings.Right(Strings.Left(rex1, j), 1) = "/" Then Continue For
+                    disallowListeVar(anzahlTreffer0) = "/" & Strings.Right(Strings.Left(rex1, j), (j - letzterTresser0))
                     anzahlTreffer0 = anzahlTreffer0 + 1
                 End If
             Next
@@ -682,21 +686,21 @@ Public Class Form40
             anzahlTreffer = 0
             Dim letzterTresser As Integer = 1
             For j = 2 To Len(rex2)
-                If Right(Left(rex2, j), 1) = "/" Then
-                    disallowListeVar1(anzahlTreffer) = "/" & Right(Left(rex2, j), (j - letzterTresser))
+                If Strings.Right(Strings.Left(rex2, j), 1) = "/" Then
+                    disallowListeVar1(anzahlTreffer) = "/" & Strings.Right(Strings.Left(rex2, j), (j - letzterTresser))
                     letzterTresser = j
                     anzahlTreffer = anzahlTreffer + 1
                 End If
                 If j = Len(rex2) Then
-                    If Right(Left(rex2, j), 1) = "/" Then Continue For
-                    disallowListeVar1(anzahlTreffer) = "/" & Right(Left(rex2, j), (j - letzterTresser))
+                    If Strings.Right(Strings.Left(rex2, j), 1) = "/" Then Continue For
+                    disallowListeVar1(anzahlTreffer) = "/" & Strings.Right(Strings.Left(rex2, j), (j - letzterTresser))
                     anzahlTreffer = anzahlTreffer + 1
                 End If
             Next
 
             ' A rule ending in "/" only names a folder, so the final segment check further down is
             ' skipped for it.
-            If Right(rex2, 1) = "/" Then
+            If Strings.Right(rex2, 1) = "/" Then
                 gefundenNotLast = 1
             End If
 
@@ -706,10 +710,10 @@ Public Class Form40
             For j = 0 To anzahlTreffer - 1
                 ersterTreffer = 0
                 For k = 1 To Len(disallowListeVar1(j))
-                    If Right(Left(disallowListeVar1(j), k), 1) = "*" Then
+                    If Strings.Right(Strings.Left(disallowListeVar1(j), k), 1) = "*" Then
                         ersterTreffer = ersterTreffer + 1
                     Else
-                        disallowListe(ersterTreffer) = disallowListe(ersterTreffer) & Right(Left(disallowListeVar1(j), k), 1)
+                        disallowListe(ersterTreffer) = disallowListe(ersterTreffer) & Strings.Right(Strings.Left(disallowListeVar1(j), k), 1)
                     End If
                 Next
                 If gefundenNotLast = 1 Then
@@ -838,7 +842,7 @@ Public Class Form40
             ' e.g. `  a href="/p.html">`. Setting x1 to x0 + 1 makes the next search start past
             ' this tag.
             x2 = InStr(x0 + 1, liste, ">", CompareMethod.Text)
-            x3 = "  " & Right(Left(liste, x2), x2 - x0)
+            x3 = "  " & Strings.Right(Strings.Left(liste, x2), x2 - x0)
             x1 = x0 + 1
             x4 = 0
             x4 = InStr(1, x3, " href", CompareMethod.Text)
@@ -849,10 +853,10 @@ Public Class Form40
                 ' quote after " href" form x5, and the second quote triggers processing.
                 For i = x4 To Len(x3)
                     If x6 = 1 Then
-                        If Right(Left(x3, i), 1) = """" Or Right(Left(x3, i), 1) = "'" Then
+                        If Strings.Right(Strings.Left(x3, i), 1) = """" Or Strings.Right(Strings.Left(x3, i), 1) = "'" Then
                             GoTo 5
                         Else
-                            x5 = x5 & Right(Left(x3, i), 1)
+                            x5 = x5 & Strings.Right(Strings.Left(x3, i), 1)
                         End If
                     End If
 5:
@@ -860,10 +864,10 @@ Public Class Form40
                     x5 = x5.Replace(vbCr, "")
                     x5 = x5.Replace("\/", "/")
                     x5 = Trim(x5)
-                    If Right(x5, 1) = "\" Then
-                        x5 = Left(x5, Len(x5) - 1)
+                    If Strings.Right(x5, 1) = "\" Then
+                        x5 = Strings.Left(x5, Len(x5) - 1)
                     End If
-                    If Right(Left(x3, i), 1) = """" Or Right(Left(x3, i), 1) = "'" Then
+                    If Strings.Right(Strings.Left(x3, i), 1) = """" Or Strings.Right(Strings.Left(x3, i), 1) = "'" Then
                         If x6 = 0 Then
                             x6 = 1
                         Else
@@ -871,7 +875,7 @@ Public Class Form40
                             ' Fragment-only links, empty values and tel:, data:, mailto: and
                             ' javascript: targets are skipped. GoTo 2 resumes the search for the
                             ' next "<a".
-                            If x5 = "" Or Left(x5, 1) = "#" Or Left(x5, 1) = "&" Or LCase(Left(x5, 4)) = "tel:" Or LCase(Left(x5, 5)) = "data:" Or LCase(Left(x5, 7)) = "mailto:" Or InStr(" " & x5, "javascript:", CompareMethod.Text) > 0 Then
+                            If x5 = "" Or Strings.Left(x5, 1) = "#" Or Strings.Left(x5, 1) = "&" Or LCase(Strings.Left(x5, 4)) = "tel:" Or LCase(Strings.Left(x5, 5)) = "data:" Or LCase(Strings.Left(x5, 7)) = "mailto:" Or InStr(" " & x5, "javascript:", CompareMethod.Text) > 0 Then
                                 GoTo 2
                             End If
                             x4 = 0
@@ -879,103 +883,103 @@ Public Class Form40
                             ' "page.html" and variants of one page share a single entry.
                             x4 = InStr(1, x5, "?", CompareMethod.Text)
                             If x4 > 0 Then
-                                x5 = Left(x5, x4 - 1)
+                                x5 = Strings.Left(x5, x4 - 1)
                             End If
                             x4 = 0
                             x4 = InStr(1, x5, "#", CompareMethod.Text)
                             If x4 > 0 Then
-                                x5 = Left(x5, x4 - 1)
+                                x5 = Strings.Left(x5, x4 - 1)
                             End If
-                            If Left(x5, 9) = "../../../" Then
+                            If Strings.Left(x5, 9) = "../../../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 9)
+                                x5 = Strings.Right(x5, Len(x5) - 9)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 4 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 6) = "../../" Then
+                            If Strings.Left(x5, 6) = "../../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 6)
+                                x5 = Strings.Right(x5, Len(x5) - 6)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 3 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 3) = "../" Then
+                            If Strings.Left(x5, 3) = "../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 3)
+                                x5 = Strings.Right(x5, Len(x5) - 3)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 2 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 2) = "./" Then
-                                x5 = Right(x5, Len(x5) - 2)
+                            If Strings.Left(x5, 2) = "./" Then
+                                x5 = Strings.Right(x5, Len(x5) - 2)
                             End If
                             ' A protocol-relative "//host/a.png" takes the scheme of the page it
                             ' was found on.
-                            If Left(x5, 2) = "//" Then
-                                If LCase(Left(adr, 7)) = "http://" Then
+                            If Strings.Left(x5, 2) = "//" Then
+                                If LCase(Strings.Left(adr, 7)) = "http://" Then
                                     x5 = "http:" & x5
                                 End If
-                                If LCase(Left(adr, 8)) = "https://" Then
+                                If LCase(Strings.Left(adr, 8)) = "https://" Then
                                     x5 = "https:" & x5
                                 End If
                             End If
-                            If Left(x5, 1) = "/" Then
-                                x5 = Left(thisDomain, Len(thisDomain) - 1) & x5
+                            If Strings.Left(x5, 1) = "/" Then
+                                x5 = Strings.Left(thisDomain, Len(thisDomain) - 1) & x5
                             End If
 
-                            If LCase(Left(x5, 7)) = "http://" Or LCase(Left(x5, 8)) = "https://" Or LCase(Left(x5, 6)) = "ftp://" Then
+                            If LCase(Strings.Left(x5, 7)) = "http://" Or LCase(Strings.Left(x5, 8)) = "https://" Or LCase(Strings.Left(x5, 6)) = "ftp://" Then
                             Else
                                 y0 = ""
 
-                                If Right(x5, 1) = "/" Then
-                                    y0 = Left(adr, Len(adr) - 1)
+                                If Strings.Right(x5, 1) = "/" Then
+                                    y0 = Strings.Left(adr, Len(adr) - 1)
                                 Else
                                     For k = Len(adr) To 1 Step -1
-                                        If Right(Left(adr, k), 1) = "/" Then
-                                            y0 = Left(adr, k)
+                                        If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
+                                            y0 = Strings.Left(adr, k)
                                             Exit For
                                         End If
                                     Next
                                 End If
 
                                 If Len(y0) > 0 Then
-                                    If Right(y0, 1) = "/" Then y0 = Left(y0, Len(y0) - 1)
+                                    If Strings.Right(y0, 1) = "/" Then y0 = Strings.Left(y0, Len(y0) - 1)
                                     x5 = y0 & "/" & x5
                                 End If
                             End If
 
                             For k = 0 To Form41.listBlocked.Items.Count - 1
-                                If LCase(Left(x5, Len(Form41.listBlocked.Items(k).ToString))) = LCase(Form41.listBlocked.Items(k).ToString) Then
+                                If LCase(Strings.Left(x5, Len(Form41.listBlocked.Items(k).ToString))) = LCase(Form41.listBlocked.Items(k).ToString) Then
                                     GoTo 2
                                 End If
                             Next
 
-                            If LCase(Left(x5, Len(thisDomain))) <> LCase(thisDomain) Then GoTo 2
+                            If LCase(Strings.Left(x5, Len(thisDomain))) <> LCase(thisDomain) Then GoTo 2
 
                             ' listHTML may receive the same URL several times; the crawl loop
                             ' drops entries already in listDone.
@@ -1010,7 +1014,7 @@ Public Class Form40
         x0 = InStr(x1, liste, "<img", CompareMethod.Text)
         If x0 > 0 Then
             x2 = InStr(x0 + 1, liste, ">", CompareMethod.Text)
-            x3 = "  " & Right(Left(liste, x2), x2 - x0)
+            x3 = "  " & Strings.Right(Strings.Left(liste, x2), x2 - x0)
             x1 = x0 + 1
             x4 = 0
             x4 = InStr(1, x3, " src", CompareMethod.Text)
@@ -1019,112 +1023,112 @@ Public Class Form40
                 x5 = ""
                 For i = x4 To Len(x3)
                     If x6 = 1 Then
-                        If Right(Left(x3, i), 1) = """" Or Right(Left(x3, i), 1) = "'" Then
+                        If Strings.Right(Strings.Left(x3, i), 1) = """" Or Strings.Right(Strings.Left(x3, i), 1) = "'" Then
                             GoTo 25
                         Else
-                            x5 = x5 & Right(Left(x3, i), 1)
+                            x5 = x5 & Strings.Right(Strings.Left(x3, i), 1)
                         End If
                     End If
 25:
-                    If Right(Left(x3, i), 1) = """" Or Right(Left(x3, i), 1) = "'" Then
+                    If Strings.Right(Strings.Left(x3, i), 1) = """" Or Strings.Right(Strings.Left(x3, i), 1) = "'" Then
                         If x6 = 0 Then
                             x6 = 1
                         Else
                             x6 = 0
-                            If x5 = "" Or Left(x5, 1) = "#" Or Left(x5, 1) = "&" Then
+                            If x5 = "" Or Strings.Left(x5, 1) = "#" Or Strings.Left(x5, 1) = "&" Then
                                 GoTo 20
                             End If
                             x4 = 0
                             x4 = InStr(1, x5, "?", CompareMethod.Text)
                             If x4 > 0 Then
-                                x5 = Left(x5, x4 - 1)
+                                x5 = Strings.Left(x5, x4 - 1)
                             End If
                             x4 = 0
                             x4 = InStr(1, x5, "#", CompareMethod.Text)
                             If x4 > 0 Then
-                                x5 = Left(x5, x4 - 1)
+                                x5 = Strings.Left(x5, x4 - 1)
                             End If
-                            If Left(x5, 9) = "../../../" Then
+                            If Strings.Left(x5, 9) = "../../../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 9)
+                                x5 = Strings.Right(x5, Len(x5) - 9)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 4 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 6) = "../../" Then
+                            If Strings.Left(x5, 6) = "../../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 6)
+                                x5 = Strings.Right(x5, Len(x5) - 6)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 3 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 3) = "../" Then
+                            If Strings.Left(x5, 3) = "../" Then
                                 z0 = 0
-                                x5 = Right(x5, Len(x5) - 3)
+                                x5 = Strings.Right(x5, Len(x5) - 3)
                                 y0 = ""
                                 For k = Len(adr) To 1 Step -1
-                                    If Right(Left(adr, k), 1) = "/" Then
+                                    If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
                                         z0 = z0 + 1
                                         If z0 = 2 Then
-                                            y0 = Left(adr, k)
+                                            y0 = Strings.Left(adr, k)
                                             x5 = y0 & x5
                                             Exit For
                                         End If
                                     End If
                                 Next
                             End If
-                            If Left(x5, 2) = "./" Then
-                                x5 = Right(x5, Len(x5) - 2)
+                            If Strings.Left(x5, 2) = "./" Then
+                                x5 = Strings.Right(x5, Len(x5) - 2)
                             End If
-                            If Left(x5, 2) = "//" Then
-                                If LCase(Left(adr, 7)) = "http://" Then
+                            If Strings.Left(x5, 2) = "//" Then
+                                If LCase(Strings.Left(adr, 7)) = "http://" Then
                                     x5 = "http:" & x5
                                 End If
-                                If LCase(Left(adr, 8)) = "https://" Then
+                                If LCase(Strings.Left(adr, 8)) = "https://" Then
                                     x5 = "https:" & x5
                                 End If
                             End If
-                            If Left(x5, 1) = "/" Then
-                                x5 = Left(thisDomain, Len(thisDomain) - 1) & x5
+                            If Strings.Left(x5, 1) = "/" Then
+                                x5 = Strings.Left(thisDomain, Len(thisDomain) - 1) & x5
                             End If
 
-                            If LCase(Left(x5, 7)) = "http://" Or LCase(Left(x5, 8)) = "https://" Or LCase(Left(x5, 6)) = "ftp://" Then
+                            If LCase(Strings.Left(x5, 7)) = "http://" Or LCase(Strings.Left(x5, 8)) = "https://" Or LCase(Strings.Left(x5, 6)) = "ftp://" Then
                             Else
                                 y0 = ""
 
-                                If Right(x5, 1) = "/" Then
-                                    y0 = Left(adr, Len(adr) - 1)
+                                If Strings.Right(x5, 1) = "/" Then
+                                    y0 = Strings.Left(adr, Len(adr) - 1)
                                 Else
                                     For k = Len(adr) To 1 Step -1
-                                        If Right(Left(adr, k), 1) = "/" Then
-                                            y0 = Left(adr, k)
+                                        If Strings.Right(Strings.Left(adr, k), 1) = "/" Then
+                                            y0 = Strings.Left(adr, k)
                                             Exit For
                                         End If
                                     Next
                                 End If
 
                                 If Len(y0) > 0 Then
-                                    If Right(y0, 1) = "/" Then y0 = Left(y0, Len(y0) - 1)
+                                    If Strings.Right(y0, 1) = "/" Then y0 = Strings.Left(y0, Len(y0) - 1)
                                     x5 = y0 & "/" & x5
                                 End If
                             End If
-                            If LCase(Left(x5, Len(thisDomain))) <> LCase(thisDomain) Then GoTo 20
+                            If LCase(Strings.Left(x5, Len(thisDomain))) <> LCase(thisDomain) Then GoTo 20
                             If CheckedListBox1.Items.Contains(x5) Then GoTo 20
                             CheckedListBox1.Items.Add(x5, True)
                             GoTo 20
@@ -1191,13 +1195,13 @@ Public Class Form40
         End If
 
         Dim x0 As String = TextBox2.Text
-        If Right(x0, 1) = "\" Then
+        If Strings.Right(x0, 1) = "\" Then
         Else
             x0 = x0 & "\"
         End If
 
         ' Gets the first two characters of the path, e.g. "D:".
-        Form1.checkIfOptical(Left(x0, 2))
+        Form1.checkIfOptical(Strings.Left(x0, 2))
 
         If Form1.isOptical.Text = "1" Then
             If Form1.lang.Text = "1" Then
@@ -1275,7 +1279,7 @@ Public Class Form40
                 Label9.Text = "Herunterladen von " & CheckedListBox1.CheckedItems(i) & "..."
             End If
             Me.Refresh()
-            x5 = Right(CheckedListBox1.CheckedItems(i).ToString, Len(CheckedListBox1.CheckedItems(i).ToString) - Len(thisDomain)).Replace("/", "\")
+            x5 = Strings.Right(CheckedListBox1.CheckedItems(i).ToString, Len(CheckedListBox1.CheckedItems(i).ToString) - Len(thisDomain)).Replace("/", "\")
             Dim zielPfad As String = ""
             zielPfad = Path.GetFullPath(TextBox2.Text & x5)
             If basisPfad = "" Or zielPfad = "" Or Not zielPfad.StartsWith(basisPfad, StringComparison.OrdinalIgnoreCase) Then
@@ -1290,14 +1294,14 @@ Public Class Form40
             ' Creates the folder up to the last backslash so DownloadFile has a directory to write
             ' into.
             For j = Len(TextBox2.Text & x5) To 1 Step -1
-                If Right(Left(TextBox2.Text & x5, j), 1) = "\" Then
-                    My.Computer.FileSystem.CreateDirectory(Left(TextBox2.Text & x5, j))
+                If Strings.Right(Strings.Left(TextBox2.Text & x5, j), 1) = "\" Then
+                    My.Computer.FileSystem.CreateDirectory(Strings.Left(TextBox2.Text & x5, j))
                     Exit For
                 End If
             Next
 10:
             ' A folder URL or the site root is saved as "index.html" in that folder.
-            If Right(x5, Len("1")) = "\" Then x5 = x5 & "index.html"
+            If Strings.Right(x5, Len("1")) = "\" Then x5 = x5 & "index.html"
             If x5 = "" Then x5 = "index.html"
             ' Only when the folder had entries, attributes are reset so a read-only file of the
             ' same name can be overwritten.

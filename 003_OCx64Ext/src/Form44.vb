@@ -3,6 +3,7 @@
 ''' until the list file has been checked.
 ''' </summary>
 Public Class Form44
+    Dim closingOnce = 0
     ''' <summary>
     ''' Set to 1 when another launch already holds the current minute's timestamp. FormClosing then
     ''' leaves that launch's list file and timestamp alone.
@@ -12,6 +13,9 @@ Public Class Form44
 
     Private Sub Form44_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
 
         ' This launch is only quitting because another one is running, so the shared file and
         ' timestamp must not be removed.

@@ -1,4 +1,5 @@
 Public Class Form46
+    Dim closingOnce = 0
     Dim abbruch = 0
     Dim DriveWatcher As String
     Dim DrivePreSelected As String
@@ -10,6 +11,9 @@ Public Class Form46
 
     Private Sub Form46_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         abbruch = 1
         If insideCrawl = 1 Then
             Form3.CancelSearch.Text = "1"

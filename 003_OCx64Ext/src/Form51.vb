@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Text
 Imports System.Security.Cryptography
 Public Class Form51
+    Dim closingOnce = 0
     Private col As Object = 0
     Private LastColumn As Object = 0
     Private LastColumnSO As Object = 0
@@ -583,6 +584,9 @@ Public Class Form51
 
     Private Sub Form51_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer1.Enabled = False
         DeleteSetting("Operation Center x64 Platform", "Timestamp", "multiple")
         ' Closing this window ends the whole application, not just this form. The timestamp value

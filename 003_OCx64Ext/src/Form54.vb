@@ -4,6 +4,7 @@ Imports System.IO
 ''' start within that same minute exits at once.
 ''' </summary>
 Public Class Form54
+    Dim closingOnce = 0
 
     Dim lastTS As String
     ''' <summary>
@@ -116,6 +117,9 @@ Public Class Form54
 
     Private Sub Form54_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer1.Enabled = False
         ' Removes the timestamp only if this instance owns it.
         If lastTS0 <> 1 Then DeleteSetting("Operation Center x64 Platform", "Timestamp", "export")

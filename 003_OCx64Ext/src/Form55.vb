@@ -1,4 +1,5 @@
 Public Class Form55
+    Dim closingOnce = 0
 
     Dim lastTS0
 
@@ -6,6 +7,9 @@ Public Class Form55
 
     Private Sub Form55_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer1.Enabled = False
         ' Only a window that did not find a duplicate removes the stamp; otherwise closing this
         ' one would clear the stamp of the running window.

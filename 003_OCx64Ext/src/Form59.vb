@@ -3,6 +3,7 @@
 ''' the window shows and prints.
 ''' </summary>
 Public Class Form59
+    Dim closingOnce = 0
     Dim lastTS0
     Dim lastTS As String
     Dim ftTemp As String
@@ -32,6 +33,9 @@ Public Class Form59
     Private Sub Form59_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
 
         Timer1.Enabled = False
 
@@ -223,16 +227,15 @@ Public Class Form59
                 If i > 1 Then
                     dString2 = ""
                     For ii = 1 To 31
-                        ' TryParse skips days a month does not have, such as 31.04 or 29.02 in a
-                        ' common year. This depends on the current culture reading "d.M.yyyy" as
-                        ' day.month.year.
-                        If Date.TryParse(ii.ToString + "." + j.ToString + "." + y, Datum) Then
+                        ' TryParseExact skips days a month does not have, such as 31.04 or 29.02 in
+                        ' a common year. "d.M.yyyy" is read as day.month.year under every culture.
+                        If Date.TryParseExact(ii.ToString + "." + j.ToString + "." + y, "d.M.yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Datum) Then
 
                             ' Each day becomes four characters: a leading space for 1 to 9, the
                             ' number, then two spaces. Blanks are four spaces, so the columns
                             ' match the header "MO  TU  WE  TH  FR  SA".
                             If i = 2 Then
-                                If Weekday(CDate(ii.ToString + "." + j.ToString + "." + y), FirstDayOfWeek.Sunday) = 7 Or Weekday(CDate(ii.ToString + "." + j.ToString + "." + y), FirstDayOfWeek.Sunday) = 1 Then
+                                If Weekday(Datum, FirstDayOfWeek.Sunday) = 7 Or Weekday(Datum, FirstDayOfWeek.Sunday) = 1 Then
                                     dString2 = dString2 + "    "
                                 Else
                                     Dim leerzeichen As String = ""
@@ -240,7 +243,7 @@ Public Class Form59
                                     dString2 = dString2 + leerzeichen & ii.ToString + "  "
                                 End If
                             Else
-                                If Weekday(CDate(ii.ToString + "." + j.ToString + "." + y), FirstDayOfWeek.Sunday) = 7 Or Weekday(CDate(ii.ToString + "." + j.ToString + "." + y), FirstDayOfWeek.Sunday) = 1 Then
+                                If Weekday(Datum, FirstDayOfWeek.Sunday) = 7 Or Weekday(Datum, FirstDayOfWeek.Sunday) = 1 Then
                                     Dim leerzeichen As String = ""
                                     If ii < 10 Then leerzeichen = " "
                                     dString2 = dString2 + leerzeichen & ii.ToString + "  "
@@ -250,7 +253,7 @@ Public Class Form59
                             End If
                             ' Weekday 1 is Sunday, so a week row ends here. Rows run Monday to
                             ' Sunday.
-                            If Weekday(CDate(ii.ToString + "." + j.ToString + "." + y), FirstDayOfWeek.Sunday) = 1 Then
+                            If Weekday(Datum, FirstDayOfWeek.Sunday) = 1 Then
 
                                 ' Only the first week of a month can be short. It is padded on the
                                 ' left to 28 characters, seven cells, so its first day lands in
@@ -843,23 +846,22 @@ Public Class Form59
         buss = Strings.Right(Strings.Left(buss, 5), 2) + "-" + Strings.Left(buss, 2) + "-" + Strings.Right(buss, 4)
 
         Dim nDate As Date
-        ' Convert.ToDateTime parses with the current culture. The day-first strings above read as
-        ' day and month only where that culture orders dates day first.
-        nDate = Convert.ToDateTime(karfreitag)
+        ' The day-first strings above are parsed with their fixed layout, whatever the culture.
+        nDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim oDate As Date
-        oDate = Convert.ToDateTime(karfreitag)
+        oDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim pDate As Date
-        pDate = Convert.ToDateTime(karfreitag)
+        pDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim qDate As Date
-        qDate = Convert.ToDateTime(karfreitag)
+        qDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim rDate As Date
-        rDate = Convert.ToDateTime(karfreitag)
+        rDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim sDate As Date
-        sDate = Convert.ToDateTime(karfreitag)
+        sDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim tDate As Date
-        tDate = Convert.ToDateTime(karfreitag)
+        tDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim uDate As Date
-        uDate = Convert.ToDateTime(karfreitag)
+        uDate = Date.ParseExact(karfreitag, "dd.MM.yyyy", Globalization.CultureInfo.InvariantCulture)
         ' The offsets below count from Easter Sunday. For 2024 (Easter 31.03) they give Good
         ' Friday 29.03, Easter Monday 01.04, Ascension 09.05 (+39), Whit Sunday 19.05 (+49), Whit
         ' Monday 20.05 (+50) and Corpus Christi 30.05 (+60).
@@ -870,13 +872,13 @@ Public Class Form59
         sDate = sDate.AddDays(50)
         tDate = tDate.AddDays(60)
         Dim vDate As Date
-        vDate = Convert.ToDateTime(buss)
+        vDate = Date.ParseExact(buss, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim wDate As Date
-        wDate = Convert.ToDateTime(buss)
+        wDate = Date.ParseExact(buss, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim xDate As Date
-        xDate = Convert.ToDateTime(buss)
+        xDate = Date.ParseExact(buss, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
         Dim zDate As Date
-        zDate = Convert.ToDateTime(buss)
+        zDate = Date.ParseExact(buss, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
         ' The 2nd to 4th Advent Sundays follow the 1st at 7, 14 and 21 days. For 2024 (1st Advent
         ' 01.12) they fall on 08.12, 15.12 and 22.12.
         wDate = wDate.AddDays(7)

@@ -8,12 +8,12 @@ Public Class Form6
 On Error Resume Next
 
         Me.Hide()
-        ' Values 1 and 2 compute the checksum, 3 to 5 open the print dialog, and any other value
-        ' ends the whole process.
+        ' Value 1 computes the MD5 checksum, 2 verifies copied files, 3 to 5 open the print dialog,
+        ' and any other value ends the whole process.
         If GetSetting("Operation Center x64 Platform", "Temporary", "services_param", "") = 1 Then
             GoTo 20
         ElseIf GetSetting("Operation Center x64 Platform", "Temporary", "services_param", "") = 2 Then
-            GoTo 20
+            GoTo 10
         ElseIf GetSetting("Operation Center x64 Platform", "Temporary", "services_param", "") = 3 Or GetSetting("Operation Center x64 Platform", "Temporary", "services_param", "") = 4 Or GetSetting("Operation Center x64 Platform", "Temporary", "services_param", "") = 5 Then
             Form8.Icon = Form1.Icon
             If Form1.lang.Text = "1" Then

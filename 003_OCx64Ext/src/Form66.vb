@@ -1,4 +1,5 @@
 Public Class Form66
+    Dim closingOnce = 0
     Dim noQuit = 0
 
     ''' <summary>
@@ -18,6 +19,9 @@ Public Class Form66
 
     Private Sub Form66_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         ' While noQuit is 0, any close ends the application and removes the "pcinfo" timestamp
         ' first.
         If noQuit = 0 Then

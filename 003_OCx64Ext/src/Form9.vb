@@ -1,4 +1,5 @@
 Public Class Form9
+    Dim closingOnce = 0
     ''' <summary>
     ''' CancelSaving is 0 or 1. It is set by LinkLabel2 or by closing the form, and it is polled
     ''' between chunks.
@@ -18,6 +19,9 @@ Public Class Form9
 
     Private Sub Form9_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+        If closingOnce = 1 Then Exit Sub
+        closingOnce = 1
         Timer3.Enabled = False
         ' Stops a running copy loop at its next chunk check, then closes and deletes the path list
         ' before the whole application exits.

@@ -1,7 +1,9 @@
 Imports System.IO
 
 Public Class Form11
-    Dim lastDrives As String
+    ' Starts as no drive list can be (Nothing equals ""), so the first read also fills the list
+    ' when there is no removable drive.
+    Dim lastDrives As String = "?"
     Dim homePath As String
     Dim initdone = 0
     Dim noMultiSelectCnt = 1

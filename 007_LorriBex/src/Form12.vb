@@ -111,7 +111,8 @@ Public Class Form12
                     orientierung = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
                 End If
 
-                Form4.tempField.Image = Image.FromFile(Form4.Sammelkorb_work.Items(ii_st).ToString)
+                ' Read through a stream: under Mono GDI+ opens a path by itself, past MONO_IOMAP.
+                Form4.tempField.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Form4.Sammelkorb_work.Items(ii_st).ToString)))
 
                 ' Korrektur der Fotoausrichtung für Smartphone-Fotos etc.
                 If orientierung = 3 Then

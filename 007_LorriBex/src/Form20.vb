@@ -47,8 +47,8 @@ Public Class Form20
                 ' Scan from the end for the last dot; c gets the extension without the dot. If the
                 ' name has no dot, c stays empty.
                 For x As Integer = Len(Form4.Sammelkorb_work.Items.Item(i).ToString) To 1 Step -1
-                    If Right(Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x), 1) = "." Then
-                        c = Right(Form4.Sammelkorb_work.Items.Item(i).ToString, Len(Form4.Sammelkorb_work.Items.Item(i).ToString) - x)
+                    If Strings.Right(Strings.Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x), 1) = "." Then
+                        c = Strings.Right(Form4.Sammelkorb_work.Items.Item(i).ToString, Len(Form4.Sammelkorb_work.Items.Item(i).ToString) - x)
                         Exit For
                     End If
                 Next
@@ -58,8 +58,8 @@ Public Class Form20
                 ' placed in the same folder. A path without a backslash leads to the error message
                 ' and Application.Exit.
                 For x As Integer = Len(Form4.Sammelkorb_work.Items.Item(i).ToString) To 1 Step -1
-                    If Right(Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x), 1) = "\" Then
-                        ziel = Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x)
+                    If Strings.Right(Strings.Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x), 1) = "\" Then
+                        ziel = Strings.Left(Form4.Sammelkorb_work.Items.Item(i).ToString, x)
                         GoTo 10
                     End If
                 Next

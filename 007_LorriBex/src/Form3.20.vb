@@ -3,9 +3,6 @@ Imports Microsoft.VisualBasic.FileIO
 Partial Public Class Form3
     Inherits System.Windows.Forms.Form
 
-    Dim justStarted, noStartRepeat, onStartUp, noRefreshSoundNow, shiftPressed,
-        waitAfterRefreshTimer, waitAfterRefreshNow, regFilterWindow0
-
     Private Sub VScrollBar1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles VScrollBar1.KeyDown
         On Error Resume Next
         ' Forwards keys so the form's shortcuts still work while the scroll bar has focus.

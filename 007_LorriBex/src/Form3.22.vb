@@ -150,7 +150,7 @@ Ende:
         finishSammelkorb()
         If Form4.Sammelkorb_work.Items.Count = 0 Then Exit Sub
         ' The first two characters are the drive letter and colon.
-        checkIfOptical(Left(Form4.Location.Text, 2))
+        checkIfOptical(Strings.Left(Form4.Location.Text, 2))
         If Form4.isOptical.Text = "1" Then
             If Form4.lang.Text = "1" Then
                 MsgBox("This drive is read-only.", vbInformation, "Rename")
@@ -317,9 +317,9 @@ Ende:
                 ' The search starts before the trailing backslash. "C:\Fotos\Urlaub\" finds
                 ' position 9 and becomes "C:\Fotos\".
                 For i = Len(Form4.Location.Text) - 1 To 1 Step -1
-                    If Right(Left(Form4.Location.Text, i), 1) = "\" Then
+                    If Strings.Right(Strings.Left(Form4.Location.Text, i), 1) = "\" Then
                         Timer18.Enabled = False
-                        Form4.Location.Text = Left(Form4.Location.Text, i)
+                        Form4.Location.Text = Strings.Left(Form4.Location.Text, i)
                         EinlesenLokal()
                         ListView1.Visible = True
                         ListView1.Focus()

@@ -139,7 +139,10 @@ Partial Public Class Form3
         My.Computer.FileSystem.DeleteFile(MyDocuments & "Operation Center Wallpaper.png")
 
         ' Always written as PNG, whatever the source format.
-        bmp.Save(MyDocuments & "Operation Center Wallpaper.png", Imaging.ImageFormat.Png)
+        ' Saved through a stream: under Mono GDI+ opens a path by itself, past MONO_IOMAP.
+        Using wfs As FileStream = File.Create(MyDocuments & "Operation Center Wallpaper.png")
+            bmp.Save(wfs, Imaging.ImageFormat.Png)
+        End Using
 
         Form4.tempField.Image = Form4.Clear.Image.Clone
 

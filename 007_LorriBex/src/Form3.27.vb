@@ -13,7 +13,7 @@ Partial Public Class Form3
             .DrawLine(New Pen(ToolStrip4.BackColor, 30), _coordinate.Width \ 2, 0, _coordinate.Width \ 2, _coordinate.Bottom)
             ' Pen width is 1% of dpiMeasure.Width, truncated, so 250 gives 2. The line spans 12%
             ' to 76% of Bottom.
-            .DrawLine(New Pen(Color.FromArgb(sepIntense, inR, inG, inB), Fix(Form4.dpiMeasure.Width * 0.01)), _coordinate.Width \ 2, _coordinate.Bottom * 0.12, _coordinate.Width \ 2, _coordinate.Bottom * 0.76)
+            .DrawLine(New Pen(Color.FromArgb(sepIntense, inR, inG, inB), CSng(Fix(Form4.dpiMeasure.Width * 0.01))), CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.12), CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.76))
         End With
     End Sub
 

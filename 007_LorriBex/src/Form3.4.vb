@@ -20,6 +20,8 @@ Public Sub trimDescr()
 
     DscLoc = Form4.Location.Text
     DscOpen = 0
+    ' Without the file, EOF below fails and the loop would never end.
+    If File.Exists(DscLoc & "Descriptions.oc") = False Then Exit Sub
     FileOpen(1, DscLoc & "Descriptions.oc", OpenMode.Input)
     ' This first pass only looks for a stale entry, so the file is rewritten only when something
     ' needs removing.
@@ -252,6 +254,9 @@ End Sub
 
 Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
     On Error Resume Next
+    ' Under Mono Application.Exit raises FormClosing again; the close runs once.
+    If closingOnce = 1 Then Exit Sub
+    closingOnce = 1
     createAbbrechen = 1
     noResizingOneTime = 1
     Dim Laufwerk As String = SpecialDirectories.MyDocuments + "\Operation Center x64 Platform\User\"

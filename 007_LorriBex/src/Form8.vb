@@ -269,7 +269,7 @@ Public Class Form8
 
                         ' The copy is stretched to 100 × 100 whatever the aspect ratio, so every
                         ' image gets the same sample grid.
-                        Dim tmp As New Bitmap(Image.FromFile(ListBox1.Items(i).ToString & fileName), 100, 100)
+                        Dim tmp As New Bitmap(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ListBox1.Items(i).ToString & fileName))), 100, 100)
 
                         Using grafik As Graphics = Graphics.FromImage(tmp)
                             Dim j As Integer, k As Integer

@@ -79,6 +79,25 @@ Public Module Helpers
     End Function
 
     ' Answers every MsgBox shown on this thread from now on with the given result, until the returned timer is disposed.
+    ' Code under test that calls Application.Exit() leaves a quit message behind under Mono, which would end the
+    ' next modal loop (MsgBox, ShowDialog, file dialog) of this process at once: a short dialog takes it up.
+    Public Sub DrainQuit()
+        For i = 1 To 5
+            Dim closedByTimer = False
+            Using f As New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                Dim t As New Timer With {.Interval = 50}
+                AddHandler t.Tick, Sub()
+                                       closedByTimer = True
+                                       f.Close()
+                                   End Sub
+                t.Start()
+                f.ShowDialog()
+                t.Dispose()
+            End Using
+            If closedByTimer Then Exit For
+        Next
+    End Sub
+
     ' True once the running (or last) RunExe has shown a MsgBox whose text contains the given words.
     Public Function MsgBoxShown(Optional text As String = "") As Boolean
         SyncLock RunOutput

@@ -569,7 +569,7 @@ Public Class JALMETECTests
             SelectOnly(F.Form1.ListView1, "a.zip")
             Run(F.Form1, "TestenToolStripMenuItem_Click", F.Form1, EventArgs.Empty)
             Assert.Equal(local & "/a.zip", GetSetting(App, "Settings", "ZIP_Pfad"))
-            Assert.NotEqual("", Started(Path.Combine(BinDir, "OCCmpr.exe") & " /test"))
+            Assert.NotEqual("", Started("OCCmpr.exe /test"))
             ' The folder dialog opens on the local folder; Ok there, and "No" (go on) to the note
             ' that the folder is not empty.
             Using t = WhenShown(Of Form)(Sub(d) Click(AllControls(d).OfType(Of Button)().First(Function(b) b.Text = "OK"))),
@@ -578,7 +578,7 @@ Public Class JALMETECTests
             End Using
             Assert.Equal(local & "/a.zip", GetSetting(App, "Temporary", "ZIP_Source"))
             Assert.Equal(local & "/\", GetSetting(App, "Temporary", "ZIP_Destination"))
-            Assert.NotEqual("", Started(Path.Combine(BinDir, "OCCmpr.exe") & " /unzip"))
+            Assert.NotEqual("", Started("OCCmpr.exe /unzip"))
         Finally
             If stand IsNot Nothing Then File.Delete(stand)
         End Try

@@ -9,6 +9,9 @@ Public Class OCEditTests
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "ocedit-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
+        DrainQuit()
+        ' A user within the trial (other test classes may have left any value).
+        SaveSetting(App, "Settings", "Day", "1")
         Directory.CreateDirectory(dir)
         Directory.CreateDirectory(UserDir(Environment.GetEnvironmentVariable("HOME")))
         ' Fresh default instances for every test.

@@ -1,0 +1,5 @@
+''' <summary>
+''' The frozen screenshot behind Form20's area selection.
+''' </summary>
+Public Class Form19
+End Class

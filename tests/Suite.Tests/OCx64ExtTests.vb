@@ -1,0 +1,639 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+
+' OC-all-CPUs-Ext.exe: the hub's switches (run from bin/ with a fresh HOME) and the tools behind them
+' (in-process, through the default form instances the program itself uses).
+Public Class OCx64ExtTests
+    Private Const App = "Operation Center x64 Platform"
+    Private Const Exe = "OC-all-CPUs-Ext.exe"
+
+    ' The program's default form instances, which its forms use among each other.
+    Private Shared ReadOnly Property Ext As OCx64Ext.My.MyProject.MyForms
+        Get
+            Return OCx64Ext.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Function Field(o As Object, name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    Private Shared Sub Invoke(o As Object, name As String, ParamArray args() As Object)
+        o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(o, args)
+    End Sub
+
+    ' A close that called Application.Exit leaves a quit message behind, which would end the next
+    ' modal loop (MsgBox, ShowDialog) of this process at once: a short dialog takes it up.
+    Private Shared Sub DrainQuit()
+        For i = 1 To 5
+            Dim closedByTimer = False
+            Using f As New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                Dim t As New Timer With {.Interval = 50}
+                AddHandler t.Tick, Sub()
+                                       closedByTimer = True
+                                       f.Close()
+                                   End Sub
+                t.Start()
+                f.ShowDialog()
+                t.Dispose()
+            End Using
+            If closedByTimer Then Exit For
+        Next
+    End Sub
+
+    Private Shared Function TempDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "ocx-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ' A JPEG whose EXIF block holds orientation 6.
+    Private Shared Function JpegWithOrientation6() As String
+        Dim f = Path.Combine(TempDir(), "rot.jpg")
+        Dim ms As New MemoryStream()
+        Using b As New Bitmap(8, 8)
+            b.Save(ms, Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim jpg = ms.ToArray()
+        Dim tiff As Byte() = {&H49, &H49, &H2A, 0, 8, 0, 0, 0, 1, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+        Dim app1 = Text.Encoding.ASCII.GetBytes("Exif" & vbNullChar & vbNullChar).Concat(tiff).ToArray()
+        Dim seg = New Byte() {&HFF, &HE1, CByte((app1.Length + 2) >> 8), CByte((app1.Length + 2) And 255)}.Concat(app1)
+        File.WriteAllBytes(f, jpg.Take(2).Concat(seg).Concat(jpg.Skip(2)).ToArray())
+        Return f
+    End Function
+
+    ' ---- the hub (switches run from bin/) ----
+
+    <Fact>
+    Public Sub Prepare_exits_at_once_and_Quit_all_exits_before_any_tool()
+        Dim home = NewHome()
+        Assert.True(RunExe(home, Exe, "/prepare", 30))
+        Assert.False(Directory.Exists(Path.Combine(home, ".mono", "registry")))
+        home = NewHome()
+        SeedReg(home, "Temporary", "Quit_all", "1")
+        Assert.True(RunExe(home, Exe, "/notizzettel", 30))
+    End Sub
+
+    <Fact>
+    Public Sub Chkorientation_writes_the_exif_orientation_and_exits()
+        Dim home = NewHome()
+        SeedReg(home, "Temporary", "Check_Orientation_of", JpegWithOrientation6())
+        SeedReg(home, "Temporary", "Check_Orientation_res", "99999")
+        Assert.True(RunExe(home, Exe, "/chkorientation", 30))
+        Assert.Equal("6", ReadReg(home, "Temporary", "Check_Orientation_res"))
+    End Sub
+
+    <Fact>
+    Public Sub Msge_and_msgf_play_their_signal_and_exit()
+        For Each sw In {"/msge", "/msgf"}
+            Assert.True(RunExe(NewHome(), Exe, sw, 30))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Services_md5_writes_the_checksum_of_services_file()
+        Dim home = NewHome()
+        Dim f = Path.Combine(TempDir(), "a.txt")
+        File.WriteAllText(f, "abc")
+        SeedReg(home, "Temporary", "services_param", "1")
+        SeedReg(home, "Temporary", "services_file", f)
+        Assert.True(RunExe(home, Exe, "/services", 30))
+        Assert.Equal("900150983CD24FB0D6963F7D28E17F72", ReadReg(home, "Temporary", "services"))
+    End Sub
+
+    <Fact>
+    Public Sub Sysclean0_measures_without_showing_and_reports_to_the_registry()
+        Dim home = NewHome()
+        Dim tmp = TempDir()
+        Dim old = Path.Combine(tmp, "old.tmp")
+        File.WriteAllBytes(old, New Byte(1233) {})
+        ' Files of any age: under Mono the creation time of a file cannot be set back.
+        SeedReg(home, "Settings", "Bereinigen_Op2", "0")
+        Dim before = Environment.GetEnvironmentVariable("TMPDIR")
+        Environment.SetEnvironmentVariable("TMPDIR", tmp)
+        Try
+            Assert.True(RunExe(home, Exe, "/sysclean0", 120))
+        Finally
+            Environment.SetEnvironmentVariable("TMPDIR", before)
+        End Try
+        Assert.Equal("1", ReadReg(home, "Temporary", "Check_Clean"))
+        Assert.Equal("1234", ReadReg(home, "Temporary", "Can_Clean"))
+    End Sub
+
+    <Fact>
+    Public Sub Wallpaper_power_restart_and_feedback_make_their_call_and_exit()
+        ' user32, explorer and OC-all-CPUs.exe are not here: each switch makes its call and ends.
+        For Each sw In {"/wallpaper", "/power", "/restart", "/feedback"}
+            Assert.True(RunExe(NewHome(), Exe, sw, 30), sw)
+        Next
+    End Sub
+
+    ' ---- the tools (in-process) ----
+
+    <Fact>
+    Public Sub Notes_and_todo_list_round_trip_through_the_settings()
+        SaveSetting(App, "Settings", "notizzettel", "one")
+        SaveSetting(App, "Settings", "todo_list", "[x] done" & vbLf & "open" & vbLf)
+        Using f As New OCx64Ext.Form15
+            f.Show()
+            Assert.Equal("one", f.TextBox1.Text)
+            Assert.True(f.CheckedListBox1.GetItemChecked(0))
+            Assert.Equal("open", f.CheckedListBox1.Items(1).ToString)
+            f.TextBox3.Text = "three"
+            f.TabControl1.SelectedIndex = 3
+            f.TextBox4.Text = "new task"
+            f.Button1.PerformClick()
+            f.saveNotes()
+        End Using
+        Assert.Equal("three", GetSetting(App, "Settings", "notizzettel3"))
+        Assert.Equal("[x] done" & vbLf & "open" & vbLf & "new task" & vbLf, GetSetting(App, "Settings", "todo_list"))
+    End Sub
+
+    <Fact>
+    Public Sub Help_opens_the_page_of_its_topic_number_and_tips_show_tips()
+        Using f As New OCx64Ext.Form27
+            f.showTopic("help69")
+            Assert.Equal("Kalender", f.Label1.Text)
+            Assert.Contains("Feiertagen", f.TextBox1.Text)
+            f.showTopic("help")
+            Assert.Equal(41, f.ListBox1.Items.Count)
+            f.showTopic("tips")
+            Assert.StartsWith("Tipp", f.Label1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Extended_clipboard_keeps_new_texts_once_and_copies_one_back()
+        Dim dir = Path.Combine(UserDir(Environment.GetEnvironmentVariable("HOME")), "Eclpb")
+        Clipboard.SetText("first copy")
+        Using f As New OCx64Ext.Form26
+            f.Show()
+            f.keepClipboard()
+            Clipboard.SetText("second copy")
+            f.keepClipboard()
+            Assert.Equal(2, Directory.GetFiles(dir, "*.txt").Length)
+            Assert.Equal("second copy", f.ListBox1.Items(0).ToString)
+            f.ListBox1.SelectedIndex = 1
+            f.Button1.PerformClick()
+            Assert.Equal("first copy", Clipboard.GetText())
+            f.keepClipboard()
+            Assert.Equal(2, Directory.GetFiles(dir, "*.txt").Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Services_verify_copied_files_reaches_the_sha256_window()
+        Dim home = NewHome()
+        Dim a = Path.Combine(TempDir(), "a.txt")
+        File.WriteAllText(a, "abc")
+        File.WriteAllLines(Path.Combine(UserDir(home), "~sha256_verify_t1.tmp"), {a, a})
+        SeedReg(home, "Temporary", "services_param", "2")
+        SeedReg(home, "Temporary", "services_param2", "t1")
+        ' The MD5 branch would end the process at once and empty Temporary\services.
+        Assert.False(RunExe(home, Exe, "/services", 15))
+        Assert.Null(ReadReg(home, "Temporary", "services"))
+    End Sub
+
+    <Fact>
+    Public Sub Print_service_spreads_the_text_over_pages_and_fits_the_image()
+        Dim u = UserDir(Environment.GetEnvironmentVariable("HOME"))
+        File.WriteAllText(Path.Combine(u, "~print.txt"), String.Join(vbCrLf, Enumerable.Range(1, 200).Select(Function(i) "line " & i)))
+        File.Delete(Path.Combine(u, "~print.rtf"))
+        SaveSetting(App, "Temporary", "services_param", "3")
+        SaveSetting(App, "Settings", "Print_Orientation", "2")
+        Dim f = Ext.Form8
+        Assert.Equal(1, f.loadJob())
+        Assert.Equal("", GetSetting(App, "Temporary", "services_param"))
+        Dim pages = 0
+        Using bmp As New Bitmap(300, 300), g = Graphics.FromImage(bmp)
+            Dim e As Printing.PrintPageEventArgs
+            Do
+                e = New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 280, 200), New Rectangle(0, 0, 300, 300), f.PrintDocument1.DefaultPageSettings)
+                f.PrintDocument1_PrintPage(f, e)
+                pages += 1
+            Loop While e.HasMorePages And pages < 100
+        End Using
+        Assert.InRange(pages, 2, 99)
+        ' services_param 4: the image named in Temporary\printimg, fitted into the margins.
+        Dim img = Path.Combine(TempDir(), "red.png")
+        Using b As New Bitmap(10, 10), g = Graphics.FromImage(b), fs = File.Create(img)
+            g.Clear(Color.Red)
+            b.Save(fs, Imaging.ImageFormat.Png)
+        End Using
+        SaveSetting(App, "Temporary", "services_param", "4")
+        SaveSetting(App, "Temporary", "printimg", img)
+        Assert.Equal(1, f.loadJob())
+        Using bmp As New Bitmap(300, 300), g = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            f.PrintDocument1_PrintPage(f, New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 300, 200), New Rectangle(0, 0, 300, 300), f.PrintDocument1.DefaultPageSettings))
+            Assert.Equal(Color.Red.ToArgb(), bmp.GetPixel(150, 100).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Text_module_dialog_adds_and_edits_with_line_breaks_kept_as_backslash_n()
+        DrainQuit()
+        Ext.Form13.Show()
+        Dim n = Ext.Form13.ListView1.Items.Count
+        Ext.Form14.Show()
+        Ext.Form14.initForm()
+        Ext.Form14.TextBox1.Text = "Dear Sir," & vbCrLf & "thanks"
+        Ext.Form14.Button1.PerformClick()
+        Assert.Equal(n + 1, Ext.Form13.ListView1.Items.Count)
+        Dim it = Ext.Form13.ListView1.Items(n)
+        Assert.Equal("Dear Sir,\nthanks", it.SubItems(1).Text)
+        Assert.Equal("Dear Sir,  thanks", it.Text)
+        it.Selected = True
+        Ext.Form14.Text = "Textbaustein bearbeiten"
+        Ext.Form14.Show()
+        Ext.Form14.initForm()
+        Ext.Form14.TextBox1.Text = "Hello"
+        Ext.Form14.Button1.PerformClick()
+        Assert.Equal(n + 1, Ext.Form13.ListView1.Items.Count)
+        Assert.Equal("Hello", Ext.Form13.ListView1.Items(n).SubItems(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Applications_list_holds_the_start_menu_shortcuts_and_one_becomes_a_bookmark()
+        DrainQuit()
+        Dim menu = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Windows", "Start Menu", "Programs")
+        Directory.CreateDirectory(menu)
+        File.WriteAllText(Path.Combine(menu, "Editor.lnk"), "x")
+        Ext.Form36.Show()
+        Invoke(Ext.Form28, "Timer1_Tick", Ext.Form28, EventArgs.Empty)
+        Dim it = Ext.Form36.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Editor")
+        Assert.EndsWith("Editor.lnk", it.SubItems(1).Text)
+        Assert.True(File.Exists(it.SubItems(1).Text))
+        Dim bm = Path.Combine(UserDir(Environment.GetEnvironmentVariable("HOME")), "Editor.Bookmark")
+        Ext.Form36.ListView1.Visible = True
+        Ext.Form36.ListView1.SelectedIndices.Add(it.Index)
+        Using AnswerMsgBoxes(DialogResult.OK)
+            Invoke(Ext.Form36, "AnwendungAlsLesezeichenSpeichernToolStripMenuItem_Click", Ext.Form36, EventArgs.Empty)
+        End Using
+        Assert.Equal(it.SubItems(1).Text, File.ReadAllLines(bm)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Search_by_name_lists_the_matching_files_below_the_documents()
+        DrainQuit()
+        Dim d = Environment.GetEnvironmentVariable("HOME")
+        d = Path.Combine(d, "docs")
+        Directory.CreateDirectory(d)
+        File.WriteAllText(Path.Combine(d, "report_2024.txt"), "x")
+        File.WriteAllText(Path.Combine(d, "other.txt"), "x")
+        Ext.Form36.Show()
+        Invoke(Ext.Form36, "LinkLabel2_LinkClicked", Ext.Form36, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Ext.Form36.TextBox2.Enabled = True
+        Ext.Form36.TextBox1.Text = "report"
+        Invoke(Ext.Form36, "Button2_Click", Ext.Form36, EventArgs.Empty)
+        Dim names = Ext.Form36.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
+        Assert.Contains("report_2024.txt", names)
+        Assert.DoesNotContain("other.txt", names)
+    End Sub
+
+    <Fact>
+    Public Sub Mass_capture_saves_numbered_files_in_the_chosen_format()
+        Dim d = TempDir()
+        SaveSetting(App, "Settings", "Screen_Capture_Dir", d & "/")
+        SaveSetting(App, "Settings", "Screen_Capture_Format", "PNG (*.png)")
+        SaveSetting(App, "Settings", "Screen_Capture_Ausschnitt", "1")
+        SaveSetting(App, "Settings", "Screen_Capture_Area_X1", "10")
+        SaveSetting(App, "Settings", "Screen_Capture_Area_Y1", "10")
+        SaveSetting(App, "Settings", "Screen_Capture_Area_X2", "40")
+        SaveSetting(App, "Settings", "Screen_Capture_Area_Y2", "30")
+        Using f As New OCx64Ext.Form22
+            Assert.EndsWith("Capture_0001.png", f.captureNow())
+            Dim second = f.captureNow()
+            Assert.EndsWith("Capture_0002.png", second)
+            Using fs = File.OpenRead(second), b As New Bitmap(fs)
+                Assert.Equal(New Size(40, 30), b.Size)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Colour_picker_shows_the_pixel_under_the_mouse_and_guards_a_second_start()
+        Dim bmp As New Bitmap(20, 20)
+        bmp.SetPixel(5, 7, Color.FromArgb(10, 20, 200))
+        Ext.Form24.BackgroundImage = bmp
+        Ext.Form24.cacheBitmap()
+        Invoke(Ext.Form24, "Form24_MouseMove", Ext.Form24, New MouseEventArgs(MouseButtons.None, 0, 5, 7, 0))
+        Assert.Equal("RGB: 10 / 20 / 200" & vbCrLf & "HEX: 0A14C8", Ext.Form25.Label2.Text)
+        Ext.Form25.Show()
+        Assert.Equal(Left(TimeString, 5), GetSetting(App, "Timestamp", "color"))
+        Ext.Form25.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Recording_quality_is_saved_with_its_exact_item_text()
+        Ext.Form38.Show()
+        Ext.Form38.initForm()
+        Assert.Equal("48.000 kHz, 16 Bit, Stereo", Ext.Form38.ComboBox1.Text)
+        Ext.Form38.ComboBox1.SelectedIndex = 0
+        Ext.Form38.Button1.PerformClick()
+        Assert.Equal("11.025 kHz, 8 Bit, Mono", GetSetting(App, "Settings", "Rec_Quality"))
+    End Sub
+
+    <Fact>
+    Public Sub Storage_usage_sorts_sizes_into_folders_and_categories()
+        DrainQuit()
+        Dim d = TempDir()
+        File.WriteAllBytes(Path.Combine(d, "a.mp3"), New Byte(2047) {})
+        File.WriteAllBytes(Path.Combine(d, "letter.docx"), New Byte(1023) {})
+        Ext.Form11.drivePath = d & "/"
+        Ext.Form11.Show()
+        Ext.Form11.startScan()
+        Assert.Contains("Freier Speicherplatz", Ext.Form11.TextBox1.Text)
+        Assert.Contains(" 1 Datei ", Ext.Form11.Label6.Text)
+        Assert.Contains(" 1 Datei ", Ext.Form11.Label8.Text)
+        Assert.NotNull(Ext.Form11.PictureBox1.Image)
+        Ext.Form11.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Pc_information_lists_the_system_and_guards_while_open()
+        Dim f = Ext.Form32
+        f.collectInfo()
+        Assert.Contains("Computername:", f.TextBox1.Text)
+        Assert.Contains(Environment.ProcessorCount.ToString, f.TextBox1.Text)
+        Assert.Contains("ARBEITSSPEICHER", f.TextBox1.Text)
+        Assert.Equal(Left(TimeString, 5), GetSetting(App, "Timestamp", "pcinfo"))
+        f.Show()
+        f.Close()
+        Assert.Equal("", GetSetting(App, "Timestamp", "pcinfo"))
+        SaveSetting(App, "Timestamp", "pcinfo", Left(TimeString, 5))
+        Assert.Equal(0, Ext.Form1.startTool("/pc"))
+        Assert.False(Ext.Form66.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Data_recovery_demo_refuses_the_second_use()
+        DrainQuit()
+        SaveSetting(App, "Settings", "DrCnt0", "1")
+        Dim seen As New List(Of String)
+        Ext.Form9.Show()
+        Using AnswerMsgBoxes(DialogResult.OK, seen)
+            Invoke(Ext.Form9, "Button1_Click", Ext.Form9, EventArgs.Empty)
+        End Using
+        ' The first use would go on past the notice to ask for a selection: a second MsgBox.
+        Assert.Single(seen)
+        Assert.Contains("Demoversion", seen(0))
+        Ext.Form9.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Calendar_gives_the_movable_holidays_under_english_and_german_culture()
+        SaveSetting(App, "Settings", "Full_Date", "1")
+        Dim old = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            For Each c In {"en-US", "de-DE"}
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(c)
+                Dim f As New OCx64Ext.Form59
+                f.feierTage("2024")
+                Dim t = CStr(Field(f, "ftTemp")).Replace("/", ".")
+                Assert.Contains("Ostersonntag: 31.03.2024", t)
+                Assert.Contains("1. Advent: 01.12.2024", t)
+                Assert.Contains("Buß- und Bettag: 20.11.2024", t)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = old
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Crop_cuts_the_chosen_edges_and_keeps_an_undo_copy()
+        Ext.Form29.PictureBox2.Image = New Bitmap(90, 60)
+        Ext.Form33.HScrollBar1.Maximum = 30
+        Ext.Form33.HScrollBar4.Maximum = 20
+        Ext.Form33.HScrollBar1.Value = 10
+        Ext.Form33.HScrollBar4.Value = 5
+        Invoke(Ext.Form33, "Button6_Click", Ext.Form33, EventArgs.Empty)
+        Assert.Equal(New Size(80, 55), Ext.Form29.PictureBox2.Image.Size)
+        Assert.Equal(New Size(80, 55), Ext.Form29.PictureBox1.Image.Size)
+        Assert.Equal(New Size(90, 60), Ext.Form29.undoImage.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub Correction_stamp_copies_the_shift_clicked_source_to_the_click_point()
+        Dim img As New Bitmap(100, 100)
+        Using g = Graphics.FromImage(img)
+            g.Clear(Color.White)
+            g.FillRectangle(Brushes.Red, 0, 0, 30, 30)
+        End Using
+        Using f As New OCx64Ext.Form35
+            f.PictureBox1.Image = img
+            f.initForm()
+            f.TrackBar1.Value = 2
+            f.GetType().GetField("shiftPressed", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)
+            Invoke(f, "PictureBox1_MouseDown", f, New MouseEventArgs(MouseButtons.Left, 1, 15, 15, 0))
+            f.GetType().GetField("shiftPressed", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 0)
+            Invoke(f, "PictureBox1_MouseDown", f, New MouseEventArgs(MouseButtons.Left, 1, 70, 70, 0))
+            Dim after = CType(f.PictureBox1.Image, Bitmap)
+            Assert.Equal(Color.Red.ToArgb(), after.GetPixel(70, 70).ToArgb())
+            Assert.Equal(Color.White.ToArgb(), after.GetPixel(95, 95).ToArgb())
+            Assert.Equal(Color.White.ToArgb(), img.GetPixel(70, 70).ToArgb())
+            Assert.True(f.Button6.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Indexed_search_is_refused_in_the_SE_edition()
+        Dim home = NewHome()
+        SeedReg(home, "Boot", "$$$", "6400000008020400800000000105a_00000000cccdc813000000550007800")
+        SeedReg(home, "Settings", "Longer_Timeout", "9")
+        Assert.True(RunExe(home, Exe, "/search3", 60, Function() MsgBoxShown("SE-Version")))
+        Assert.True(MsgBoxShown("nicht verfügbar"))
+        Assert.False(File.Exists(Path.Combine(UserDir(home), "~indexedsearch.tmp")))
+    End Sub
+
+    <Fact>
+    Public Sub Search_in_descriptions_finds_the_file_by_its_description()
+        DrainQuit()
+        Dim d = Environment.GetEnvironmentVariable("HOME")
+        File.WriteAllText(Path.Combine(d, "q3.xlsx"), "x")
+        File.WriteAllLines(Path.Combine(d, "Descriptions.oc"), {"q3.xlsx", "quarterly numbers"})
+        Ext.Form36.Show()
+        Invoke(Ext.Form36, "search1")
+        Invoke(Ext.Form36, "LinkLabel2_LinkClicked", Ext.Form36, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Ext.Form36.TextBox1.Text = "quarterly"
+        Invoke(Ext.Form36, "Button2_Click", Ext.Form36, EventArgs.Empty)
+        Assert.Contains("q3.xlsx", Ext.Form36.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub Symbol_double_click_copies_it_to_the_clipboard()
+        Ext.Form55.initForm()
+        Ext.Form55.Show()
+        Ext.Form55.ListBox1.SelectedIndex = 4
+        Invoke(Ext.Form55, "ListBox1_DoubleClick", Ext.Form55, EventArgs.Empty)
+        Assert.Equal(Ext.Form55.ListBox1.Items(4).ToString, Clipboard.GetText())
+        Ext.Form55.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Peditor_switch_loads_the_image_into_the_editor()
+        Dim img = Path.Combine(TempDir(), "p.png")
+        Using b As New Bitmap(64, 48), fs = File.Create(img)
+            b.Save(fs, Imaging.ImageFormat.Png)
+        End Using
+        Ext.Form1.loadEditorImage(img)
+        Assert.Equal(img, Ext.Form29.Dateiname.Text)
+        Assert.Equal(New Size(64, 48), Ext.Form29.PictureBox2.Image.Size)
+        Assert.Contains("64x48", Ext.Form29.Label9.Text)
+        Ext.Form29.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Mosaic_cancel_marks_the_caption_and_colour_correction_saves_its_sliders()
+        Ext.Form30.Show()
+        Ext.Form30.initForm()
+        Ext.Form30.Button2.PerformClick()
+        Assert.Equal("Mosaik ", Ext.Form30.Text)
+        Ext.Form48.Show()
+        Ext.Form48.initForm()
+        Ext.Form48.TrackBar1.Value = 5
+        Ext.Form48.TrackBar3.Value = -25
+        Assert.Equal("5", GetSetting(App, "Settings", "Korrektur_R"))
+        Assert.Equal("-25", GetSetting(App, "Settings", "Korrektur_B"))
+        Ext.Form48.Button2.PerformClick()
+        Assert.Equal("0", GetSetting(App, "Settings", "Korrektur_R"))
+    End Sub
+
+    <Fact>
+    Public Sub Fire_slide_show_shows_the_next_picture_and_lights_the_fire()
+        Dim img = Path.Combine(TempDir(), "s.bmp")
+        Using b As New Bitmap(30, 20), fs = File.Create(img)
+            b.Save(fs, Imaging.ImageFormat.Bmp)
+        End Using
+        Ext.Form43.DateiOps.Items.Clear()
+        Ext.Form43.DateiOps.Items.Add(img)
+        Ext.Form56.loadValues()
+        Invoke(Ext.Form56, "NextImage")
+        Assert.Equal(New Size(30, 20), Ext.Form56.Leinwand.Image.Size)
+        Using bmp As New Bitmap(100, 100), g = Graphics.FromImage(bmp)
+            Invoke(Ext.Form56, "Leinwand_Paint", Ext.Form56.Leinwand, New PaintEventArgs(g, New Rectangle(0, 0, 100, 100)))
+        End Using
+        Assert.True(Ext.Form56.fireTimer.Enabled)
+        Ext.Form56.fireTimer.Enabled = False
+    End Sub
+
+    <Fact>
+    Public Sub Check_drive_writes_the_chkdsk_batch_with_the_chosen_switches()
+        DrainQuit()
+        Ext.Form46.Show()
+        Ext.Form46.ComboBox1.Items.Add("D: [Data]")
+        Ext.Form46.ComboBox1.SelectedIndex = Ext.Form46.ComboBox1.Items.Count - 1
+        Ext.Form46.CheckBox1.Enabled = True
+        Ext.Form46.CheckBox1.Checked = True
+        Ext.Form46.CheckBox2.Enabled = True
+        Ext.Form46.CheckBox2.Checked = True
+        Invoke(Ext.Form46, "LinkLabel1_LinkClicked", Ext.Form46, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Dim bat = File.ReadAllLines(Path.Combine(UserDir(Environment.GetEnvironmentVariable("HOME")), "~checkdrive.bat"))
+        Assert.Contains("chkdsk D: /F /R", bat)
+    End Sub
+
+    <Fact>
+    Public Sub Download_manager_fetches_the_listed_url_from_a_local_server()
+        DrainQuit()
+        Dim port = 18000 + New Random().Next(2000)
+        Dim listener As New Net.HttpListener()
+        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Start()
+        Dim serve = Task.Run(Sub()
+                                 Try
+                                     Do
+                                         Dim ctx = listener.GetContext()
+                                         Dim body = Text.Encoding.ASCII.GetBytes("hello download")
+                                         ctx.Response.ContentLength64 = body.Length
+                                         ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                         ctx.Response.Close()
+                                     Loop
+                                 Catch
+                                 End Try
+                             End Sub)
+        Dim d = TempDir()
+        Try
+            Ext.Form16.Show()
+            Ext.Form16.TextBox1.Text = "http://127.0.0.1:" & port & "/file.txt"
+            Ext.Form16.TextBox2.Text = d & "/"
+            Using AnswerMsgBoxes(DialogResult.OK)
+                Invoke(Ext.Form16, "LinkLabel3_LinkClicked", Ext.Form16, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            End Using
+            Assert.Equal("hello download", File.ReadAllText(Path.Combine(d, "file.txt")))
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Duplicate_files_search_lists_the_files_whose_name_is_found_twice()
+        DrainQuit()
+        UserDir(Environment.GetEnvironmentVariable("HOME"))
+        Dim d = TempDir()
+        Directory.CreateDirectory(Path.Combine(d, "sub"))
+        File.WriteAllText(Path.Combine(d, "a.txt"), "one")
+        File.WriteAllText(Path.Combine(d, "sub", "a.txt"), "two")
+        File.WriteAllText(Path.Combine(d, "c.txt"), "three")
+        Ext.Form49.TextBox1.Text = d
+        Ext.Form49.TextBox2.Text = "*.*"
+        Dim found As New List(Of String)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               If Ext.Form51.Visible Then
+                                   t.Stop()
+                                   found.AddRange(Ext.Form51.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                                   Ext.Form51.Close()
+                               End If
+                           End Sub
+        t.Start()
+        Ext.Form50.initForm()
+        Invoke(Ext.Form50, "Timer1_Tick", Ext.Form50, EventArgs.Empty)
+        t.Dispose()
+        found.Sort()
+        Assert.Equal({"a.txt", "a.txt"}, found.ToArray())
+    End Sub
+
+    ' A web server on 127.0.0.1 that answers each path with the given text and records what was asked.
+    Private Shared Function Serve(pages As Dictionary(Of String, String), asked As List(Of String)) As Net.HttpListener
+        Dim listener As New Net.HttpListener()
+        listener.Prefixes.Add("http://127.0.0.1:" & (18000 + New Random().Next(4000)) & "/")
+        listener.Start()
+        Task.Run(Sub()
+                     Try
+                         Do
+                             Dim ctx = listener.GetContext()
+                             SyncLock asked : asked.Add(ctx.Request.Url.AbsolutePath) : End SyncLock
+                             Dim body = Text.Encoding.ASCII.GetBytes(If(pages.ContainsKey(ctx.Request.Url.AbsolutePath), pages(ctx.Request.Url.AbsolutePath), ""))
+                             ctx.Response.StatusCode = If(pages.ContainsKey(ctx.Request.Url.AbsolutePath), 200, 404)
+                             ctx.Response.ContentLength64 = body.Length
+                             ctx.Response.OutputStream.Write(body, 0, body.Length)
+                             ctx.Response.Close()
+                         Loop
+                     Catch
+                     End Try
+                 End Sub)
+        Return listener
+    End Function
+
+    <Fact>
+    Public Sub Website_download_stops_where_robots_txt_disallows_everything()
+        DrainQuit()
+        Dim asked As New List(Of String)
+        Dim pages As New Dictionary(Of String, String) From {{"/", "<a href='/b.html'>b</a>"}, {"/robots.txt", "User-agent: *" & vbLf & "Disallow: /" & vbLf}}
+        Dim listener = Serve(pages, asked)
+        Try
+            UserDir(Environment.GetEnvironmentVariable("HOME"))
+            Ext.Form40.Show()
+            Ext.Form40.TextBox1.Text = listener.Prefixes.First()
+            Using AnswerMsgBoxes(DialogResult.OK)
+                Invoke(Ext.Form40, "LinkLabel3_LinkClicked", Ext.Form40, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            End Using
+            Assert.Contains("/", Ext.Form41.listBlocked.Items.Cast(Of Object)().Select(Function(i) i.ToString))
+            Assert.Contains("/robots.txt", asked)
+            Assert.DoesNotContain("/b.html", asked)
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
+End Class
