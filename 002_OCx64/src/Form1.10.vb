@@ -10,7 +10,6 @@ Imports System.Media
 Imports System.Web.HttpUtility
 Imports System.Runtime.InteropServices
 Imports System.Security.AccessControl
-Imports System.Data.SQLite
 Imports System.Security.Permissions
 Imports System.Security.Principal
 
@@ -193,7 +192,7 @@ OnToPreview:
 
         ' An empty path or one ending in "\.." clears the detail labels and goes straight to type
         ' detection.
-        If dn = "" Or Right(dn, 3) = "\.." Then
+        If dn = "" Or Strings.Right(dn, 3) = "\.." Then
             If Form2.lang.Text = "1" Then
                 Label1.Text = "Nothing selected"
             Else
@@ -222,7 +221,7 @@ OnToPreview:
         ' run slightly past that limit.
         Do
             If Form2.quickviewPre.Width > (Vorschau.Width - (Label1.Left * 4)) Then
-                Form2.quickviewPre.Text = Left(Form2.quickviewPre.Text, Len(Form2.quickviewPre.Text) - 1)
+                Form2.quickviewPre.Text = Strings.Left(Form2.quickviewPre.Text, Len(Form2.quickviewPre.Text) - 1)
                 t = 1
             Else
                 Exit Do
@@ -320,63 +319,63 @@ GoOn:
         ' Each matching test overwrites pz, so a later line wins. The length passed to Right
         ' equals each suffix's length, so ".js" does not match ".json" and ".htm" does not match
         ' ".html".
-        If LCase(Right(dn, 4)) = ".bmp" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".dib" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".gif" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".jpg" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".jpe" Then [pz] = 1
-        If LCase(Right(dn, 5)) = ".jpeg" Then [pz] = 1
-        If LCase(Right(dn, 5)) = ".jfif" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".png" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".tif" Then [pz] = 1
-        If LCase(Right(dn, 5)) = ".tiff" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".wmf" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".rle" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".ico" Then [pz] = 1
-        If LCase(Right(dn, 4)) = ".asm" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".asp" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".bas" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".bat" Then [pz] = 2
-        If LCase(Right(dn, 2)) = ".c" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".cpp" Then [pz] = 2
-        If LCase(Right(dn, 3)) = ".cs" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".css" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".diz" Then [pz] = 2
-        If LCase(Right(dn, 5)) = ".html" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".htm" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".inf" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".ini" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".log" Then [pz] = 2
-        If LCase(Right(dn, 5)) = ".java" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".jsp" Then [pz] = 2
-        If LCase(Right(dn, 3)) = ".js" Then [pz] = 2
-        If LCase(Right(dn, 5)) = ".json" Then [pz] = 2
-        If LCase(Right(dn, 3)) = ".md" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".mkd" Then [pz] = 2
-        If LCase(Right(dn, 9)) = ".markdown" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".nfo" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".php" Then [pz] = 2
-        If LCase(Right(dn, 3)) = ".py" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".pyw" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".reg" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".rtf" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".sql" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".tsv" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".txt" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".url" Then [pz] = 2
-        If LCase(Right(dn, 3)) = ".vb" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".vbs" Then [pz] = 2
-        If LCase(Right(dn, 5)) = ".wdco" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".yml" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".xml" Then [pz] = 2
-        If LCase(Right(dn, 4)) = ".csv" Then [pz] = 3
-        If LCase(Right(dn, 5)) = ".docx" Then [pz] = 4
-        If LCase(Right(dn, 4)) = ".odt" Then [pz] = 4
-        If LCase(Right(dn, 4)) = ".iso" Then [pz] = 5
-        If LCase(Right(dn, 4)) = ".zip" Then [pz] = 6
-        If LCase(Right(dn, 4)) = ".pdf" Then [pz] = 7
-        If LCase(Right(dn, 4)) = ".wav" Then [pz] = 8
-        If LCase(Right(dn, 4)) = ".vcf" Then [pz] = 10
+        If LCase(Strings.Right(dn, 4)) = ".bmp" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".dib" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".gif" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".jpg" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".jpe" Then [pz] = 1
+        If LCase(Strings.Right(dn, 5)) = ".jpeg" Then [pz] = 1
+        If LCase(Strings.Right(dn, 5)) = ".jfif" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".png" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".tif" Then [pz] = 1
+        If LCase(Strings.Right(dn, 5)) = ".tiff" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".wmf" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".rle" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".ico" Then [pz] = 1
+        If LCase(Strings.Right(dn, 4)) = ".asm" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".asp" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".bas" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".bat" Then [pz] = 2
+        If LCase(Strings.Right(dn, 2)) = ".c" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".cpp" Then [pz] = 2
+        If LCase(Strings.Right(dn, 3)) = ".cs" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".css" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".diz" Then [pz] = 2
+        If LCase(Strings.Right(dn, 5)) = ".html" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".htm" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".inf" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".ini" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".log" Then [pz] = 2
+        If LCase(Strings.Right(dn, 5)) = ".java" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".jsp" Then [pz] = 2
+        If LCase(Strings.Right(dn, 3)) = ".js" Then [pz] = 2
+        If LCase(Strings.Right(dn, 5)) = ".json" Then [pz] = 2
+        If LCase(Strings.Right(dn, 3)) = ".md" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".mkd" Then [pz] = 2
+        If LCase(Strings.Right(dn, 9)) = ".markdown" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".nfo" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".php" Then [pz] = 2
+        If LCase(Strings.Right(dn, 3)) = ".py" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".pyw" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".reg" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".rtf" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".sql" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".tsv" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".txt" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".url" Then [pz] = 2
+        If LCase(Strings.Right(dn, 3)) = ".vb" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".vbs" Then [pz] = 2
+        If LCase(Strings.Right(dn, 5)) = ".wdco" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".yml" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".xml" Then [pz] = 2
+        If LCase(Strings.Right(dn, 4)) = ".csv" Then [pz] = 3
+        If LCase(Strings.Right(dn, 5)) = ".docx" Then [pz] = 4
+        If LCase(Strings.Right(dn, 4)) = ".odt" Then [pz] = 4
+        If LCase(Strings.Right(dn, 4)) = ".iso" Then [pz] = 5
+        If LCase(Strings.Right(dn, 4)) = ".zip" Then [pz] = 6
+        If LCase(Strings.Right(dn, 4)) = ".pdf" Then [pz] = 7
+        If LCase(Strings.Right(dn, 4)) = ".wav" Then [pz] = 8
+        If LCase(Strings.Right(dn, 4)) = ".vcf" Then [pz] = 10
 
         ' Each setting holds "extension|folder|program" separated by pipes. Five pipes are
         ' appended so Split always yields indexes 1 and 2, even for a short setting.
@@ -386,14 +385,14 @@ GoOn:
         ' A configured extension counts only when its program exists under either Program Files
         ' folder. These checks run after the built-in list, so they override it, and ".pages"
         ' below overrides them.
-        If LCase(Right(dn, Len(packer0(0)))) = LCase(packer0(0)) Then
+        If LCase(Strings.Right(dn, Len(packer0(0)))) = LCase(packer0(0)) Then
             If File.Exists("C:\Program Files\" & packer0(1) & "\" & packer0(2)) = True Or File.Exists("C:\Program Files (x86)\" & packer0(1) & "\" & packer0(2)) = True Then [pz] = 11
         End If
-        If LCase(Right(dn, Len(packer1(0)))) = LCase(packer1(0)) Then
+        If LCase(Strings.Right(dn, Len(packer1(0)))) = LCase(packer1(0)) Then
             If File.Exists("C:\Program Files\" & packer1(1) & "\" & packer1(2)) = True Or File.Exists("C:\Program Files (x86)\" & packer1(1) & "\" & packer1(2)) = True Then [pz] = 12
         End If
 
-        If LCase(Right(dn, 6)) = ".pages" Then [pz] = 14
+        If LCase(Strings.Right(dn, 6)) = ".pages" Then [pz] = 14
 
         ' With this setting on, any unclassified file is shown as plain text.
         If [pz] = 0 Then If GetSetting("Operation Center x64 Platform", "Settings", "Preview_also_unknown", CStr(0)) = 1 Then [pz] = 2
@@ -563,7 +562,7 @@ StartPreview:
 
             t = 0
 
-            If LCase(Right(dn, 4)) = ".jpg" Or LCase(Right(dn, 4)) = ".jpe" Or LCase(Right(dn, 5)) = ".jpeg" Or LCase(Right(dn, 5)) = ".jfif" Or LCase(Right(dn, 4)) = ".png" Or LCase(Right(dn, 4)) = ".tif" Or LCase(Right(dn, 5)) = ".tiff" = True Then
+            If LCase(Strings.Right(dn, 4)) = ".jpg" Or LCase(Strings.Right(dn, 4)) = ".jpe" Or LCase(Strings.Right(dn, 5)) = ".jpeg" Or LCase(Strings.Right(dn, 5)) = ".jfif" Or LCase(Strings.Right(dn, 4)) = ".png" Or LCase(Strings.Right(dn, 4)) = ".tif" Or LCase(Strings.Right(dn, 5)) = ".tiff" = True Then
                 ' A separate helper reads the orientation and answers through the registry. The
                 ' old result is deleted first so the wait below cannot pick up the previous file's
                 ' answer. Then the path is stored and the helper is started hidden.
@@ -595,7 +594,7 @@ StartPreview:
 
             ' A GIF is redrawn onto a new bitmap of its own size, so the shown copy no longer
             ' reads from fs, which is closed below.
-            If LCase(Right(dn, 4)) = ".gif" Then
+            If LCase(Strings.Right(dn, 4)) = ".gif" Then
                 Using resizer = Graphics.FromImage(tempImage)
                     resizer.DrawImage(Image.FromStream(fs), 0, 0, tempImage.Width, tempImage.Height)
                 End Using
@@ -724,7 +723,7 @@ SkipImgStream:
             If f = 1 Then GoTo SkipTextFile
 
             If quickviewOn2ndScreen = 1 Then
-                If LCase(Right(dn, 4)) = ".rtf" Then
+                If LCase(Strings.Right(dn, 4)) = ".rtf" Then
                     Form23.RichTextBox1.ReadOnly = False
                     Form23.RichTextBox1.Clear()
                     Form23.RichTextBox1.Rtf = My.Computer.FileSystem.ReadAllText(dn, System.Text.Encoding.ASCII)
@@ -739,7 +738,7 @@ SkipImgStream:
 
                 Me.Activate()
             Else
-                If LCase(Right(dn, 4)) = ".rtf" Then
+                If LCase(Strings.Right(dn, 4)) = ".rtf" Then
                     ' ReadOnly is lifted while the RTF is loaded and set again afterwards, so the
                     ' preview stays read-only.
                     RichTextBox1.ReadOnly = False
@@ -854,20 +853,20 @@ SkipTextFile:
                 If une = 1 Then
                     une = 0
                     For i As Integer = 1 To Len(inhalt)
-                        If Right(Left(inhalt, i), 1) = ";" Then sep = ";"
+                        If Strings.Right(Strings.Left(inhalt, i), 1) = ";" Then sep = ";"
                     Next
                 End If
 
                 ' A separator is appended unless the line already ends in one. This closes the
                 ' last field, so the column count equals the separator count: "a;b;c" becomes
                 ' "a;b;c;", three columns.
-                If Right(inhalt, 1) = sep Then
+                If Strings.Right(inhalt, 1) = sep Then
                 Else
                     inhalt = inhalt & sep
                 End If
 
                 For i As Integer = 1 To Len(inhalt)
-                    If Right(Left(inhalt, i), 1) = sep Then column = column + 1
+                    If Strings.Right(Strings.Left(inhalt, i), 1) = sep Then column = column + 1
                 Next
 
                 If quickviewOn2ndScreen = 1 Then
@@ -903,7 +902,7 @@ SkipTextFile:
                 If GetSetting("Operation Center x64 Platform", "Settings", "Preview_convert_UTF8", CStr(1)) = 1 Then
                     ' A leading UTF-8 byte-order mark, which appears as three characters in
                     ' single-byte text, is dropped.
-                    If Left(inhalt, 3) = "ï»¿" Then inhalt = Right(inhalt, Len(inhalt) - 3)
+                    If Strings.Left(inhalt, 3) = "ï»¿" Then inhalt = Strings.Right(inhalt, Len(inhalt) - 3)
 
                     inhalt = inhalt.Replace("Ã¤", "ä")
                     inhalt = inhalt.Replace("Ã¶", "ö")
@@ -961,7 +960,7 @@ SkipTextFile:
                 ' index of the grid row being filled.
                 If inhalt = "" Then
                 Else
-                    If Right(inhalt, 1) = sep Then
+                    If Strings.Right(inhalt, 1) = sep Then
                     Else
                         inhalt = inhalt & sep
                     End If
@@ -975,7 +974,7 @@ SkipTextFile:
                     ' Characters collect in singleCell until a separator comes. The separator
                     ' writes the cell to the current column of row lnc and starts the next cell.
                     For i As Integer = 1 To Len(inhalt)
-                        If Right(Left(inhalt, i), 1) = sep Then
+                        If Strings.Right(Strings.Left(inhalt, i), 1) = sep Then
                             If quickviewOn2ndScreen = 1 Then
                                 Form23.DataGridView1.CurrentCell = Form23.DataGridView1(column, lnc)
                                 Form23.DataGridView1.CurrentCell.Value = singleCell
@@ -987,7 +986,7 @@ SkipTextFile:
                             singleCell = ""
                             column = column + 1
                         Else
-                            singleCell = singleCell & Right(Left(inhalt, i), 1)
+                            singleCell = singleCell & Strings.Right(Strings.Left(inhalt, i), 1)
                         End If
 
                         ' The 5-second cap counts from the start of the second pass. When it is
@@ -1265,7 +1264,7 @@ SkipZipPreview:
                 ' This takes a window from one character before the match to 2047 after it. At
                 ' str_pos 100, Left keeps 2148 characters and Right keeps the last 2050, starting
                 ' at position 99.
-                Dim str_part As String = Right(Left(pdfText, str_pos + 2048), 2050)
+                Dim str_part As String = Strings.Right(Strings.Left(pdfText, str_pos + 2048), 2050)
                 Dim ren As Integer = 0
 
                 ' ren goes from 0 to 1 at the key, to 2 at the next "(", and to 3 at ")".
@@ -1273,20 +1272,20 @@ SkipZipPreview:
                 ' string after the key: "/Title (Report)" gives "Report". The closing ")" is
                 ' gathered too and is cut off in state 3.
                 For i As Integer = 1 To Len(str_part)
-                    If LCase(Right(Left(str_part, i + 6), 7)) = "/author" Then ren = 1
+                    If LCase(Strings.Right(Strings.Left(str_part, i + 6), 7)) = "/author" Then ren = 1
 
                     If ren = 2 Then
-                        If Right(Left(str_part, i), 1) = ")" Then ren = 3
+                        If Strings.Right(Strings.Left(str_part, i), 1) = ")" Then ren = 3
 
-                        autor = autor & Right(Left(str_part, i), 1)
+                        autor = autor & Strings.Right(Strings.Left(str_part, i), 1)
                     End If
 
                     If ren = 1 Then
-                        If Right(Left(str_part, i), 1) = "(" Then ren = 2
+                        If Strings.Right(Strings.Left(str_part, i), 1) = "(" Then ren = 2
                     End If
 
                     If ren = 3 Then
-                        autor = Left(autor, Len(autor) - 1)
+                        autor = Strings.Left(autor, Len(autor) - 1)
                         Exit For
                     End If
                 Next
@@ -1296,24 +1295,24 @@ SkipZipPreview:
 
             str_pos = InStr(1, pdfText, "/title", CompareMethod.Text)
             If str_pos > 0 Then
-                Dim str_part As String = Right(Left(pdfText, str_pos + 2048), 2050)
+                Dim str_part As String = Strings.Right(Strings.Left(pdfText, str_pos + 2048), 2050)
                 Dim ren As Integer = 0
 
                 For i As Integer = 1 To Len(str_part)
-                    If LCase(Right(Left(str_part, i + 5), 6)) = "/title" Then ren = 1
+                    If LCase(Strings.Right(Strings.Left(str_part, i + 5), 6)) = "/title" Then ren = 1
 
                     If ren = 2 Then
-                        If Right(Left(str_part, i), 1) = ")" Then ren = 3
+                        If Strings.Right(Strings.Left(str_part, i), 1) = ")" Then ren = 3
 
-                        title = title & Right(Left(str_part, i), 1)
+                        title = title & Strings.Right(Strings.Left(str_part, i), 1)
                     End If
 
                     If ren = 1 Then
-                        If Right(Left(str_part, i), 1) = "(" Then ren = 2
+                        If Strings.Right(Strings.Left(str_part, i), 1) = "(" Then ren = 2
                     End If
 
                     If ren = 3 Then
-                        title = Left(title, Len(title) - 1)
+                        title = Strings.Left(title, Len(title) - 1)
                         Exit For
                     End If
                 Next
@@ -1577,8 +1576,8 @@ OthersTasksel:
 
                     ' The EXIF task is offered only for JPEG and TIFF names. PNG gets none,
                     ' although its orientation is checked above.
-                    If LCase(Right(dn, 4)) = ".jpg" Or LCase(Right(dn, 4)) = ".jpe" Or LCase(Right(dn, 5)) = ".jpeg" _
-                     Or LCase(Right(dn, 5)) = ".jfif" Or LCase(Right(dn, 4)) = ".tif" Or LCase(Right(dn, 5)) = ".tiff" = True Then
+                    If LCase(Strings.Right(dn, 4)) = ".jpg" Or LCase(Strings.Right(dn, 4)) = ".jpe" Or LCase(Strings.Right(dn, 5)) = ".jpeg" _
+                     Or LCase(Strings.Right(dn, 5)) = ".jfif" Or LCase(Strings.Right(dn, 4)) = ".tif" Or LCase(Strings.Right(dn, 5)) = ".tiff" = True Then
                         taskSel5.Text = "Show EXIF Data"
                     Else
                         taskSel5.Text = ""
@@ -1607,8 +1606,8 @@ OthersTasksel:
                         taskSel4.Text = ""
                     End If
 
-                    If LCase(Right(dn, 4)) = ".jpg" Or LCase(Right(dn, 4)) = ".jpe" Or LCase(Right(dn, 5)) = ".jpeg" _
-                     Or LCase(Right(dn, 5)) = ".jfif" Or LCase(Right(dn, 4)) = ".tif" Or LCase(Right(dn, 5)) = ".tiff" = True Then
+                    If LCase(Strings.Right(dn, 4)) = ".jpg" Or LCase(Strings.Right(dn, 4)) = ".jpe" Or LCase(Strings.Right(dn, 5)) = ".jpeg" _
+                     Or LCase(Strings.Right(dn, 5)) = ".jfif" Or LCase(Strings.Right(dn, 4)) = ".tif" Or LCase(Strings.Right(dn, 5)) = ".tiff" = True Then
                         taskSel5.Text = "EXIF-Daten zeigen"
                     Else
                         taskSel5.Text = ""
@@ -1675,7 +1674,7 @@ OthersTasksel:
 
                     ' On OS versions starting with "6.0" or "6.1" there is no mount task, and the
                     ' burn task moves into the first free slot.
-                    If Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
+                    If Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
                         taskSel2.Text = ""
                     Else
                         taskSel2.Text = "Open Image as Drive"
@@ -1692,7 +1691,7 @@ OthersTasksel:
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    If Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
+                    If Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
                         taskSel0.Text = ""
                     Else
                         taskSel0.Text = "Open Image as Drive"
@@ -1718,7 +1717,7 @@ OthersTasksel:
                     taskSel0.Text = "In anderes Fenster kopieren"
                     taskSel1.Text = "In anderes Fenster verschieben"
 
-                    If Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
+                    If Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
                         taskSel2.Text = ""
                     Else
                         taskSel2.Text = "Abbild als Laufwerk öffnen"
@@ -1735,7 +1734,7 @@ OthersTasksel:
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    If Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
+                    If Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.0" Or Strings.Left(My.Computer.Info.OSVersion.ToString(), 3) = "6.1" Then
                         taskSel0.Text = ""
                     Else
                         taskSel0.Text = "Abbild als Laufwerk öffnen"
@@ -1806,13 +1805,13 @@ OthersTasksel:
                     taskSel1.Text = "Move to Other File Window"
                     ' The leading dot is stripped and the configured extension upper-cased, so
                     ' ".abc" gives "Extract ABC Archive".
-                    taskSel2.Text = "Extract " & UCase(Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
-                    taskSel3.Text = "Test " & UCase(Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
+                    taskSel2.Text = "Extract " & UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
+                    taskSel3.Text = "Test " & UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    taskSel0.Text = "Extract " & UCase(Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
-                    taskSel1.Text = "Test " & UCase(Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
+                    taskSel0.Text = "Extract " & UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
+                    taskSel1.Text = "Test " & UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & " Archive"
 
                     taskSel2.Text = ""
                     taskSel3.Text = ""
@@ -1823,13 +1822,13 @@ OthersTasksel:
                 If ZweitesDateifensterToolStripMenuItem1.Checked = True Then
                     taskSel0.Text = "In anderes Fenster kopieren"
                     taskSel1.Text = "In anderes Fenster verschieben"
-                    taskSel2.Text = UCase(Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv extrahieren"
-                    taskSel3.Text = UCase(Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv testen"
+                    taskSel2.Text = UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv extrahieren"
+                    taskSel3.Text = UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv testen"
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    taskSel0.Text = UCase(Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv extrahieren"
-                    taskSel1.Text = UCase(Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv testen"
+                    taskSel0.Text = UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv extrahieren"
+                    taskSel1.Text = UCase(Strings.Right(packer0(0), Len(packer0(0)) - 1)) & "-Archiv testen"
 
                     taskSel2.Text = ""
                     taskSel3.Text = ""
@@ -1846,13 +1845,13 @@ OthersTasksel:
                 If ZweitesDateifensterToolStripMenuItem1.Checked = True Then
                     taskSel0.Text = "Copy to Other File Window"
                     taskSel1.Text = "Move to Other File Window"
-                    taskSel2.Text = "Extract " & UCase(Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
-                    taskSel3.Text = "Test " & UCase(Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
+                    taskSel2.Text = "Extract " & UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
+                    taskSel3.Text = "Test " & UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    taskSel0.Text = "Extract " & UCase(Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
-                    taskSel1.Text = "Test " & UCase(Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
+                    taskSel0.Text = "Extract " & UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
+                    taskSel1.Text = "Test " & UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & " Archive"
 
                     taskSel2.Text = ""
                     taskSel3.Text = ""
@@ -1863,13 +1862,13 @@ OthersTasksel:
                 If ZweitesDateifensterToolStripMenuItem1.Checked = True Then
                     taskSel0.Text = "In anderes Fenster kopieren"
                     taskSel1.Text = "In anderes Fenster verschieben"
-                    taskSel2.Text = UCase(Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv extrahieren"
-                    taskSel3.Text = UCase(Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv testen"
+                    taskSel2.Text = UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv extrahieren"
+                    taskSel3.Text = UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv testen"
                     taskSel4.Text = ""
                     taskSel5.Text = ""
                 Else
-                    taskSel0.Text = UCase(Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv extrahieren"
-                    taskSel1.Text = UCase(Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv testen"
+                    taskSel0.Text = UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv extrahieren"
+                    taskSel1.Text = UCase(Strings.Right(packer1(0), Len(packer1(0)) - 1)) & "-Archiv testen"
 
                     taskSel2.Text = ""
                     taskSel3.Text = ""

@@ -27,19 +27,19 @@ Partial Public Class Form1
             ' becomes "TEL:TYPE=CELL:123" and the prefix checks below match with or without
             ' parameters. Six characters are enough to cover "EMAIL;" and "TITLE;".
             For y = 1 To 6
-                If Right(Left(zweck, y), 1) = ";" Then
-                    zweck = Left(zweck, y - 1) & ":" & Right(zweck, Len(zweck) - y)
+                If Strings.Right(Strings.Left(zweck, y), 1) = ";" Then
+                    zweck = Strings.Left(zweck, y - 1) & ":" & Strings.Right(zweck, Len(zweck) - y)
                     Exit For
                 End If
             Next
             ' N and FN both write wert, so whichever comes later in the file is shown.
-            If Left(zweck, 2) = "N:" Then
-                wert = Right(zweck, Len(zweck) - 2)
+            If Strings.Left(zweck, 2) = "N:" Then
+                wert = Strings.Right(zweck, Len(zweck) - 2)
                 ' Starting at 3 skips the colon at position 2 and finds one that ends a parameter
                 ' part. For example, "N:CHARSET=UTF-8:Doe;John" gives "Doe;John".
                 For i = 3 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        wert = Right(zweck, Len(zweck) - i)
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        wert = Strings.Right(zweck, Len(zweck) - i)
                         Exit For
                     End If
                 Next
@@ -50,11 +50,11 @@ Partial Public Class Form1
                 Next
                 wert = wert.Replace(";", ", ")
             End If
-            If Left(zweck, 3) = "FN:" Then
-                wert = Right(zweck, Len(zweck) - 3)
+            If Strings.Left(zweck, 3) = "FN:" Then
+                wert = Strings.Right(zweck, Len(zweck) - 3)
                 For i = 4 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        wert = Right(zweck, Len(zweck) - i)
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        wert = Strings.Right(zweck, Len(zweck) - i)
                         Exit For
                     End If
                 Next
@@ -62,22 +62,22 @@ Partial Public Class Form1
             ' Only ADR lines with a second colon (a parameter part) are added. "work" is checked
             ' after "home", so it wins, and "fax" is appended. The #...# markers are replaced with
             ' language text further down.
-            If Left(zweck, 4) = "ADR:" Then
-                adr = Right(zweck, Len(zweck) - 4)
+            If Strings.Left(zweck, 4) = "ADR:" Then
+                adr = Strings.Right(zweck, Len(zweck) - 4)
                 For i = 5 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        If InStr(Left(zweck, i), "home", CompareMethod.Text) > 0 Then
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        If InStr(Strings.Left(zweck, i), "home", CompareMethod.Text) > 0 Then
                             art = "#HOME#"
                         End If
-                        If InStr(Left(zweck, i), "work", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "work", CompareMethod.Text) > 0 Then
                             art = "#WORK#"
                         End If
-                        If InStr(Left(zweck, i), "fax", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "fax", CompareMethod.Text) > 0 Then
                             art &= "#FAX#"
                         End If
-                        art &= Right(zweck, Len(zweck) - i)
-                        If Left(art, 1) = ";" Then art = Right(art, Len(art) - 1)
-                        If Right(art, 1) = ";" Then art = Left(art, Len(art) - 1)
+                        art &= Strings.Right(zweck, Len(zweck) - i)
+                        If Strings.Left(art, 1) = ";" Then art = Strings.Right(art, Len(art) - 1)
+                        If Strings.Right(art, 1) = ";" Then art = Strings.Left(art, Len(art) - 1)
                         adr1 &= art & vbCrLf
                         Exit For
                     End If
@@ -91,27 +91,27 @@ Partial Public Class Form1
                 ' far.
                 adr = adr1 & vbCrLf
             End If
-            If Left(zweck, 4) = "ORG:" Then
-                org = Right(zweck, Len(zweck) - 4)
+            If Strings.Left(zweck, 4) = "ORG:" Then
+                org = Strings.Right(zweck, Len(zweck) - 4)
                 For i = 5 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        org = Right(zweck, Len(zweck) - i)
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        org = Strings.Right(zweck, Len(zweck) - i)
                         Exit For
                     End If
                 Next
                 For d = 1 To 5
                     org = org.Replace(";;", ";")
                 Next
-                If Left(org, 1) = ";" Then org = Right(org, Len(org) - 1)
-                If Right(org, 1) = ";" Then org = Left(org, Len(org) - 1)
+                If Strings.Left(org, 1) = ";" Then org = Strings.Right(org, Len(org) - 1)
+                If Strings.Right(org, 1) = ";" Then org = Strings.Left(org, Len(org) - 1)
                 org = org.Replace(";", ", ")
                 org = Trim(org)
             End If
-            If Left(zweck, 6) = "TITLE:" Then
-                title = Right(zweck, Len(zweck) - 6)
+            If Strings.Left(zweck, 6) = "TITLE:" Then
+                title = Strings.Right(zweck, Len(zweck) - 6)
                 For i = 7 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        title = Right(zweck, Len(zweck) - i)
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        title = Strings.Right(zweck, Len(zweck) - i)
                         Exit For
                     End If
                 Next
@@ -119,26 +119,26 @@ Partial Public Class Form1
             ' "TEL:" is cut off first so the scan from 1 finds the colon that ends the parameters.
             ' "TEL:TYPE=CELL:+49 1" becomes "#CELL#+49 1". A TEL line without parameters adds
             ' nothing.
-            If Left(zweck, 4) = "TEL:" Then
-                zweck = Right(zweck, Len(zweck) - 4)
+            If Strings.Left(zweck, 4) = "TEL:" Then
+                zweck = Strings.Right(zweck, Len(zweck) - 4)
                 art = ""
                 For i = 1 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        If InStr(Left(zweck, i), "cell", CompareMethod.Text) > 0 Then
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        If InStr(Strings.Left(zweck, i), "cell", CompareMethod.Text) > 0 Then
                             art = "#CELL#"
                         End If
-                        If InStr(Left(zweck, i), "home", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "home", CompareMethod.Text) > 0 Then
                             art = "#HOME#"
                         End If
-                        If InStr(Left(zweck, i), "work", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "work", CompareMethod.Text) > 0 Then
                             art = "#WORK#"
                         End If
-                        If InStr(Left(zweck, i), "fax", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "fax", CompareMethod.Text) > 0 Then
                             art &= "#FAX#"
                         End If
-                        art &= Right(zweck, Len(zweck) - i)
-                        If Left(art, 1) = ";" Then art = Right(art, Len(art) - 1)
-                        If Right(art, 1) = ";" Then art = Left(art, Len(art) - 1)
+                        art &= Strings.Right(zweck, Len(zweck) - i)
+                        If Strings.Left(art, 1) = ";" Then art = Strings.Right(art, Len(art) - 1)
+                        If Strings.Right(art, 1) = ";" Then art = Strings.Left(art, Len(art) - 1)
                         tel1 &= art & vbCrLf
                         Exit For
                     End If
@@ -151,18 +151,18 @@ Partial Public Class Form1
             End If
             ' Matches "EMAIL" without the colon, so "EMAIL:" and converted "EMAIL;" lines both
             ' pass. Only the last email line is kept, because email is overwritten each time.
-            If Left(zweck, 5) = "EMAIL" Then
+            If Strings.Left(zweck, 5) = "EMAIL" Then
                 For i = 5 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        email = Right(zweck, Len(zweck) - i)
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        email = Strings.Right(zweck, Len(zweck) - i)
                         Exit For
                     End If
                 Next
                 For d = 1 To 5
                     email = email.Replace(";;", ";")
                 Next
-                If Left(email, 1) = ";" Then email = Right(email, Len(email) - 1)
-                If Right(email, 1) = ";" Then email = Left(email, Len(email) - 1)
+                If Strings.Left(email, 1) = ";" Then email = Strings.Right(email, Len(email) - 1)
+                If Strings.Right(email, 1) = ";" Then email = Strings.Left(email, Len(email) - 1)
                 email = email.Replace(";", ", ")
                 ' The value is taken after the first colon, so parameter text such as
                 ' "TYPE=PREF,INTERNET:" can remain. Only these exact spellings are removed; any
@@ -176,18 +176,18 @@ Partial Public Class Form1
                 email = Trim(email)
             End If
             ' Same scheme as TEL but without fax. A URL line needs a parameter part to be added.
-            If Left(zweck, 4) = "URL:" Then
-                zweck = Right(zweck, Len(zweck) - 4)
+            If Strings.Left(zweck, 4) = "URL:" Then
+                zweck = Strings.Right(zweck, Len(zweck) - 4)
                 art = ""
                 For i = 1 To Len(zweck)
-                    If Right(Left(zweck, i), 1) = ":" Then
-                        If InStr(Left(zweck, i), "home", CompareMethod.Text) > 0 Then
+                    If Strings.Right(Strings.Left(zweck, i), 1) = ":" Then
+                        If InStr(Strings.Left(zweck, i), "home", CompareMethod.Text) > 0 Then
                             art = "#HOME#"
                         End If
-                        If InStr(Left(zweck, i), "work", CompareMethod.Text) > 0 Then
+                        If InStr(Strings.Left(zweck, i), "work", CompareMethod.Text) > 0 Then
                             art = "#WORK#"
                         End If
-                        art &= Right(zweck, Len(zweck) - i)
+                        art &= Strings.Right(zweck, Len(zweck) - i)
                         link1 &= art & vbCrLf
                         Exit For
                     End If
@@ -195,8 +195,8 @@ Partial Public Class Form1
                 For d = 1 To 5
                     link1 = link1.Replace(";;", ";")
                 Next
-                If Left(art, 1) = ";" Then art = Right(zweck, Len(zweck) - 1)
-                If Right(art, 1) = ";" Then art = Left(zweck, Len(zweck) - 1)
+                If Strings.Left(art, 1) = ";" Then art = Strings.Right(zweck, Len(zweck) - 1)
+                If Strings.Right(art, 1) = ";" Then art = Strings.Left(zweck, Len(zweck) - 1)
                 link1 = link1.Replace(";", ", ")
                 link = link1 & vbCrLf
             End If

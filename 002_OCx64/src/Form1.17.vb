@@ -260,7 +260,7 @@ Partial Public Class Form1
             End If
 
             If v = 112 Then
-                OperationCenterHilfeToolStripMenuItem_Click(Me, e())
+                OperationCenterHilfeToolStripMenuItem_Click(Me, EventArgs.Empty)
             End If
 
             If v = 113 Then
@@ -284,7 +284,7 @@ Partial Public Class Form1
             End If
 
             If v = 118 Then
-                OrdnerToolStripMenuItem_Click(Me, e())
+                OrdnerToolStripMenuItem_Click(Me, EventArgs.Empty)
             End If
 
             If v = 119 Then

@@ -244,4 +244,32 @@ Partial Public Class Form1
     End Sub
 
 
+
+    Private Sub ListView1_MouseUp(sender As Object, e As MouseEventArgs) Handles ListView1.MouseUp
+        On Error Resume Next
+        If ListView1.SelectedItems.Count = 0 Then Quickview("", 1)
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+        On Error Resume Next
+        Timer37.Enabled = False
+        Dim exists As Integer = 0
+        If scrollViaKeys = 1 Then GoTo 10
+        If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & ListView1.SelectedItems.Item(0).Text) Then
+            exists = 1
+        End If
+        If My.Computer.FileSystem.FileExists(Form2.Location.Text & ListView1.SelectedItems.Item(0).Text) Then
+            exists = 1
+        End If
+        If ListView1.SelectedItems.Item(0).Text = ".." Then
+            exists = 1
+        End If
+        If exists = 0 Then
+            EinlesenLokal()
+            Exit Sub
+        End If
+10:
+        Timer9.Enabled = False
+        Timer9.Enabled = True
+    End Sub
 End Class

@@ -1118,6 +1118,7 @@ Partial Class Form1
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 1
         '
         'Nav

@@ -563,4 +563,38 @@ Partial Public Class Form1
         NavCDrv1cl()
 
     End Sub
+
+    Private Sub Panel5_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Panel5.MouseDown
+        On Error Resume Next
+        Dim fenst As String = Form2.Fenster.Text
+        hideMenus()
+        If fenst = "2" Then
+            ListView2.Focus()
+        Else
+            ListView1.Focus()
+        End If
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            oldY = e.Y
+        End If
+    End Sub
+
+    Private Sub Panel5_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Panel5.MouseMove
+        On Error Resume Next
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            If Dateifenster1.Height - (oldY - e.Y) < 0 Then
+            Else
+                Dateifenster2.Height = Dateifenster2.Height + (oldY - e.Y)
+            End If
+            Timer2.Enabled = False
+            Timer2.Enabled = True
+        End If
+    End Sub
+
+    Private Sub Panel5_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Panel5.MouseUp
+        On Error Resume Next
+        If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            Dim percentP As Double = Dateifenster2.Height / (Dateifenster1.Height + Dateifenster2.Height)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_Breite", percentP)
+        End If
+    End Sub
 End Class

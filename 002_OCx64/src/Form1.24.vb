@@ -523,4 +523,18 @@ PrintFormattings:
     End Sub
 
 
+
+    Private Sub ToolStripButton3_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStripButton3.MouseDown
+        On Error Resume Next
+        If e.Button = MouseButtons.Left Then
+            Dim countC As String = Form2.Fenster.Text
+            hideMenus()
+            If countC = "2" Then
+                ListView2.Focus()
+            Else
+                ListView1.Focus()
+            End If
+            Löschen()
+        End If
+    End Sub
 End Class

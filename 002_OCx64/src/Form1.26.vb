@@ -479,4 +479,73 @@ Partial Public Class Form1
         ' The button text is the file name without ".Bookmark", and openFav receives it as is.
         openFav(Fav0.Text)
     End Sub
+
+    ''' <summary>
+    ''' Opens the bookmark WorkDir\name.Bookmark: line 1 is the target, line 2 the checksum that
+    ''' Form26 wrote. ftp:// goes to the FTP client, a folder to the active pane, a file or web
+    ''' address to the shell.
+    ''' </summary>
+    Public Sub openFav(name As String)
+        On Error Resume Next
+        Dim a As String = Form2.Fenster.Text
+        hideMenus()
+        Form2.Fenster.Text = a
+        Dim linkDescription As String = ""
+        Dim linkTarget As String = ""
+        FileOpen(1, Form2.WorkDir.Text & name & ".Bookmark", OpenMode.Input)
+        linkDescription = LineInput(1)
+        linkTarget = LineInput(1)
+        FileClose(1)
+        Dim dat As String = "000080300000005760000932j" & linkDescription & Strings.Left(linkDescription, 11) & "604339000" & name & "0400021700800"
+        Dim dat2 As Integer = 12
+        For i = 1 To Len(dat)
+            dat2 = dat2 + Asc(Strings.Right(Strings.Left(dat, i), 1))
+        Next
+        If linkDescription = "" Or dat2.ToString <> linkTarget Then
+            If Form2.lang.Text = "1" Then
+                MsgBox("This Bookmark is damaged or it was tried to be manipulated. Please delete it and create it again.", vbCritical, "Bookmarks")
+            Else
+                MsgBox("Dieses Lesezeichen ist beschädigt oder es wurde zu manipulieren versucht. Bitte löschen Sie es und erstellen Sie es neu.", vbCritical, "Lesezeichen")
+            End If
+            Exit Sub
+        End If
+        If LCase(Strings.Left(linkDescription, 6)) = "ftp://" Then
+            If My.Computer.FileSystem.FileExists(GetSetting("Operation Center x64 Platform", "Settings", "Individual_FTP", "")) Then
+                Shell(GetSetting("Operation Center x64 Platform", "Settings", "Individual_FTP", ""), AppWinStyle.NormalFocus, False)
+            Else
+                Shell(My.Application.Info.DirectoryPath & "\JALMETEC.exe " & linkDescription, AppWinStyle.NormalFocus, False)
+            End If
+        ElseIf My.Computer.FileSystem.DirectoryExists(linkDescription) Then
+            If Strings.Right(linkDescription, 1) <> "\" Then linkDescription = linkDescription & "\"
+            openVerlauf(linkDescription)
+        ElseIf My.Computer.FileSystem.FileExists(linkDescription) Or LCase(Strings.Left(linkDescription, 4)) = "http" Then
+            Shell("explorer """ & linkDescription & """", AppWinStyle.NormalFocus, False)
+        Else
+            Dim ask
+            If Form2.lang.Text = "1" Then
+                ask = MsgBox("The object this bookmark refers to does not exist anymore. Do you want to remove the bookmark?", vbQuestion + vbYesNo, "Bookmarks")
+            Else
+                ask = MsgBox("Das Objekt, auf welches das Lesezeichen verweist, existiert nicht mehr. Möchten Sie das Lesezeichen entfernen?", vbQuestion + vbYesNo, "Lesezeichen")
+            End If
+            If ask = vbYes Then deleteFav(name)
+        End If
+    End Sub
+
+    Sub deleteFav(name As String)
+        On Error Resume Next
+        IO.File.SetAttributes(Form2.WorkDir.Text & name & ".Bookmark", FileAttribute.Normal)
+        My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text & name & ".Bookmark")
+        EinlesenFavoriten()
+    End Sub
+
+    ''' <summary>
+    ''' Manage bookmarks: shows the bookmarks bar with its list, where Del removes the selected one.
+    ''' </summary>
+    Private Sub LesezeichenVerwaltenToolStripButton_Click(sender As Object, e As EventArgs) Handles LesezeichenVerwaltenToolStripButton.Click
+        On Error Resume Next
+        FavMenu.Visible = False
+        If LesezeichenAnwendungenToolStripMenuItem.Checked = False Then LesezeichenAnwendungenToolStripMenuItem_Click(Me, e)
+        EinlesenFavoriten()
+        ListView3.Focus()
+    End Sub
 End Class

@@ -259,4 +259,108 @@ Partial Public Class Form1
             e.Cancel = True
         End If
     End Sub
+
+    Private Sub Tab1_MouseDown(sender As Object, e As MouseEventArgs) Handles Tab1.MouseDown
+        On Error Resume Next
+        tab1_tab2close = 1
+        If e.Button = MouseButtons.Left Then
+            tab1click()
+        End If
+    End Sub
+    Sub tab1click()
+        On Error Resume Next
+        If tab1_tab = 1 Then
+            hideMenus()
+            Form2.Fenster.Text = 1
+            ListView1.Focus()
+        Else
+            Dim bcb = Form2.backCol2.BackColor
+            Dim bcf = Form2.backCol3.BackColor
+            If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Dunkelgrau" Then
+                bcf = Color.FromArgb(68, 70, 73)
+            End If
+            If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Schwarz" Then
+                bcb = Color.FromArgb(24, 24, 24)
+                bcf = Color.FromArgb(48, 48, 48)
+            End If
+            If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Blau" Then
+                bcb = Color.FromArgb(110, 125, 173)
+            End If
+            If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Sandstein" Then
+                bcb = Color.FromArgb(237, 231, 225)
+            End If
+            If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Weiß" Then
+                bcb = Color.FromArgb(244, 244, 244)
+            End If
+
+            If Tab1.Text = "Tab +" Then
+                tab1Save(0)
+                tab1Save(1)
+
+                Tab1b.Top = Tab1.Top
+                Tab1b.Visible = True
+
+                Tab1.Text = "Tab 1"
+                resizingTabs()
+                Tab1.BackColor = bcb
+                Tab1b.BackColor = bcf
+                hideMenus()
+                Form2.Fenster.Text = 1
+                ListView1.Focus()
+                tab1_tab = 2
+            Else
+                tab1Save(1)
+                tab1Load(0)
+                Tab1.BackColor = bcf
+                Tab1b.BackColor = bcb
+                hideMenus()
+                Form2.Fenster.Text = 1
+                ListView1.Focus()
+                tab1_tab = 1
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Slot 0 is the first tab of a pane (tabN_location0), slot 1 the second (tabN_location); each
+    ''' keeps the folder and the index of the top item of the list.
+    ''' </summary>
+    Sub tab1Save(slot As Integer)
+        On Error Resume Next
+        Dim top As Integer = 0
+        If ListView1.TopItem IsNot Nothing Then top = ListView1.TopItem.Index
+        If slot = 0 Then
+            tab1_location0 = Form2.Location.Text
+            tab1_max0 = top
+        Else
+            tab1_location = Form2.Location.Text
+            tab1_max = top
+        End If
+    End Sub
+    Sub tab2Save(slot As Integer)
+        On Error Resume Next
+        Dim top As Integer = 0
+        If ListView2.TopItem IsNot Nothing Then top = ListView2.TopItem.Index
+        If slot = 0 Then
+            tab2_location0 = Form2.Location_b.Text
+            tab2_max0 = top
+        Else
+            tab2_location = Form2.Location_b.Text
+            tab2_max = top
+        End If
+    End Sub
+    Sub tab1Load(slot As Integer)
+        On Error Resume Next
+        Form2.Fenster.Text = 1
+        If slot = 0 Then Form2.Location.Text = tab1_location0 Else Form2.Location.Text = tab1_location
+        EinlesenLokal()
+        If slot = 0 Then ListView1.TopItem = ListView1.Items(tab1_max0) Else ListView1.TopItem = ListView1.Items(tab1_max)
+    End Sub
+    Sub tab2Load(slot As Integer)
+        On Error Resume Next
+        Form2.Fenster.Text = 2
+        If slot = 0 Then Form2.Location_b.Text = tab2_location0 Else Form2.Location_b.Text = tab2_location
+        EinlesenLokal()
+        If slot = 0 Then ListView2.TopItem = ListView2.Items(tab2_max0) Else ListView2.TopItem = ListView2.Items(tab2_max)
+    End Sub
 End Class

@@ -85,6 +85,82 @@ Partial Public Class Form1
     ''' <summary>
     ''' Each favourite button opens the folder named by its own text.
     ''' </summary>
+    Private Sub Fav1_Click(sender As Object, e As EventArgs) Handles Fav1.Click
+        On Error Resume Next
+        Call openFav(Fav1.Text)
+    End Sub
+    Private Sub Fav2_Click(sender As Object, e As EventArgs) Handles Fav2.Click
+        On Error Resume Next
+        Call openFav(Fav2.Text)
+    End Sub
+    Private Sub Fav3_Click(sender As Object, e As EventArgs) Handles Fav3.Click
+        On Error Resume Next
+        Call openFav(Fav3.Text)
+    End Sub
+    Private Sub Fav4_Click(sender As Object, e As EventArgs) Handles Fav4.Click
+        On Error Resume Next
+        Call openFav(Fav4.Text)
+    End Sub
+    Private Sub Fav5_Click(sender As Object, e As EventArgs) Handles Fav5.Click
+        On Error Resume Next
+        Call openFav(Fav5.Text)
+    End Sub
+    Private Sub Fav6_Click(sender As Object, e As EventArgs) Handles Fav6.Click
+        On Error Resume Next
+        Call openFav(Fav6.Text)
+    End Sub
+    Private Sub Fav7_Click(sender As Object, e As EventArgs) Handles Fav7.Click
+        On Error Resume Next
+        Call openFav(Fav7.Text)
+    End Sub
+    Private Sub Fav8_Click(sender As Object, e As EventArgs) Handles Fav8.Click
+        On Error Resume Next
+        Call openFav(Fav8.Text)
+    End Sub
+    Private Sub Fav9_Click(sender As Object, e As EventArgs) Handles Fav9.Click
+        On Error Resume Next
+        Call openFav(Fav9.Text)
+    End Sub
+    Private Sub Fav10_Click(sender As Object, e As EventArgs) Handles Fav10.Click
+        On Error Resume Next
+        Call openFav(Fav10.Text)
+    End Sub
+    Private Sub Fav11_Click(sender As Object, e As EventArgs) Handles Fav11.Click
+        On Error Resume Next
+        Call openFav(Fav11.Text)
+    End Sub
+    Private Sub Fav12_Click(sender As Object, e As EventArgs) Handles Fav12.Click
+        On Error Resume Next
+        Call openFav(Fav12.Text)
+    End Sub
+    Private Sub Fav13_Click(sender As Object, e As EventArgs) Handles Fav13.Click
+        On Error Resume Next
+        Call openFav(Fav13.Text)
+    End Sub
+    Private Sub Fav14_Click(sender As Object, e As EventArgs) Handles Fav14.Click
+        On Error Resume Next
+        Call openFav(Fav14.Text)
+    End Sub
+    Private Sub Fav15_Click(sender As Object, e As EventArgs) Handles Fav15.Click
+        On Error Resume Next
+        Call openFav(Fav15.Text)
+    End Sub
+    Private Sub Fav16_Click(sender As Object, e As EventArgs) Handles Fav16.Click
+        On Error Resume Next
+        Call openFav(Fav16.Text)
+    End Sub
+    Private Sub Fav17_Click(sender As Object, e As EventArgs) Handles Fav17.Click
+        On Error Resume Next
+        Call openFav(Fav17.Text)
+    End Sub
+    Private Sub Fav18_Click(sender As Object, e As EventArgs) Handles Fav18.Click
+        On Error Resume Next
+        Call openFav(Fav18.Text)
+    End Sub
+    Private Sub Fav19_Click(sender As Object, e As EventArgs) Handles Fav19.Click
+        On Error Resume Next
+        Call openFav(Fav19.Text)
+    End Sub
     Private Sub Fav20_Click(sender As Object, e As EventArgs) Handles Fav20.Click
         On Error Resume Next
         Call openFav(Fav20.Text)

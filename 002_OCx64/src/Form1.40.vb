@@ -484,4 +484,21 @@ Partial Public Class Form1
         Call maximizeWindow()
     End Sub
 
+
+    ' PictureBox6/7/4 are minimise, maximise and close of the full-screen header (windowPanel),
+    ' as PictureBox5/3/2 are of windowPanel0.
+    Private Sub PictureBox6_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseDown
+        On Error Resume Next
+        PictureBox5_MouseDown(sender, e)
+    End Sub
+
+    Private Sub PictureBox7_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox7.MouseDown
+        On Error Resume Next
+        PictureBox3_MouseDown(sender, e)
+    End Sub
+
+    Private Sub PictureBox4_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox4.MouseDown
+        On Error Resume Next
+        PictureBox2_MouseDown(sender, e)
+    End Sub
 End Class

@@ -298,6 +298,15 @@ Partial Public Class Form1
         If e.KeyCode = Keys.Enter Then
             openFav(ListView3.SelectedItems(0).Text)
         End If
+        If e.KeyCode = Keys.Delete Then
+            Dim ask
+            If Form2.lang.Text = "1" Then
+                ask = MsgBox("Delete the bookmark """ & ListView3.SelectedItems(0).Text & """?", vbQuestion + vbYesNo, "Manage Bookmarks")
+            Else
+                ask = MsgBox("Das Lesezeichen """ & ListView3.SelectedItems(0).Text & """ löschen?", vbQuestion + vbYesNo, "Lesezeichen verwalten")
+            End If
+            If ask = vbYes Then deleteFav(ListView3.SelectedItems(0).Text)
+        End If
     End Sub
 
     Private Sub TextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.GotFocus

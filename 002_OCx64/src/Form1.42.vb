@@ -287,57 +287,57 @@ Partial Public Class Form1
         Mover_BR2_MouseMove(Me, e)
     End Sub
 
-    Private Sub Mover_TR2b_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TR2b_MouseDown(sender As Object, e As MouseEventArgs) Handles Mover_TR2b.MouseDown
         On Error Resume Next
         Mover_TR2_MouseDown(Me, e)
     End Sub
 
-    Private Sub Mover_TR2b_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TR2b_MouseMove(sender As Object, e As MouseEventArgs) Handles Mover_TR2b.MouseMove
         On Error Resume Next
         Mover_TR2_MouseMove(Me, e)
     End Sub
 
-    Private Sub Mover_BLb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_BLb_MouseDown(sender As Object, e As MouseEventArgs) Handles Mover_BLb.MouseDown
         On Error Resume Next
         Mover_BL_MouseDown(Me, e)
     End Sub
 
-    Private Sub Mover_BLb_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_BLb_MouseMove(sender As Object, e As MouseEventArgs) Handles Mover_BLb.MouseMove
         On Error Resume Next
         Mover_BL_MouseMove(Me, e)
     End Sub
 
-    Private Sub Mover_BRb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_BRb_MouseDown(sender As Object, e As MouseEventArgs) Handles Mover_BRb.MouseDown
         On Error Resume Next
         Mover_BR_MouseDown(Me, e)
     End Sub
 
-    Private Sub Mover_BRb_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_BRb_MouseMove(sender As Object, e As MouseEventArgs) Handles Mover_BRb.MouseMove
         On Error Resume Next
         Mover_BR_MouseMove(Me, e)
     End Sub
 
-    Private Sub Mover_TLb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TLb_MouseDown(sender As Object, e As MouseEventArgs) Handles Mover_TLb.MouseDown
         On Error Resume Next
         Mover_TL_MouseDown(Me, e)
     End Sub
 
-    Private Sub Mover_TLb_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TLb_MouseMove(sender As Object, e As MouseEventArgs) Handles Mover_TLb.MouseMove
         On Error Resume Next
         Mover_TL_MouseMove(Me, e)
     End Sub
 
-    Private Sub Mover_TRb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TRb_MouseDown(sender As Object, e As MouseEventArgs) Handles Mover_TRb.MouseDown
         On Error Resume Next
         Mover_TR_MouseDown(Me, e)
     End Sub
 
-    Private Sub Mover_TRb_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Mover_TRb_MouseMove(sender As Object, e As MouseEventArgs) Handles Mover_TRb.MouseMove
         On Error Resume Next
         Mover_TR_MouseMove(Me, e)
     End Sub
 
-    Private Sub ToolStripButton32_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub ToolStripButton32_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStripButton32.MouseDown
         On Error Resume Next
         ' Only the left button opens the tree view. The pane is refocused first, because hiding
         ' the menus moves focus.
@@ -354,7 +354,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton33_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub ToolStripButton33_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStripButton33.MouseDown
         On Error Resume Next
         ' Same as the tree view button, but opens FTP.
         If e.Button = MouseButtons.Left Then
@@ -370,7 +370,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer17_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer17_Tick(sender As Object, e As EventArgs) Handles Timer17.Tick
         On Error Resume Next
         ' Nothing happens unless a move or resize is in progress, or while minimized.
         If MoveResize = 0 Then Exit Sub
@@ -427,7 +427,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Panel16_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Panel16_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel16.MouseDown
         On Error Resume Next
         ' Dragging is ignored while the bookmark panel is narrower than twice smallBookmarksWidth.
         If leftContainer.Width < Form2.smallBookmarksWidth.Width * 2 Then Exit Sub
@@ -444,7 +444,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Panel16_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Panel16_MouseMove(sender As Object, e As MouseEventArgs) Handles Panel16.MouseMove
         On Error Resume Next
         If leftContainer.Width < Form2.smallBookmarksWidth.Width * 2 Then Exit Sub
         If e.Button = MouseButtons.Left Then
@@ -489,7 +489,7 @@ outOfLoop:
         Panel10.Width = Panel8.Width - Panel10.Left
     End Sub
 
-    Private Sub Panel16_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Panel16_MouseUp(sender As Object, e As MouseEventArgs) Handles Panel16.MouseUp
         On Error Resume Next
         If leftContainer.Width < Form2.smallBookmarksWidth.Width * 2 Then Exit Sub
         If e.Button = MouseButtons.Left Then
@@ -536,13 +536,13 @@ outOfLoop:
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub FotoverwaltungToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FotoverwaltungToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FotoverwaltungToolStripMenuItem.Click
         On Error Resume Next
         checkHideMenu()
         OCFV()
     End Sub
 
-    Private Sub Timer18_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer18_Tick(sender As Object, e As EventArgs) Handles Timer18.Tick
         On Error Resume Next
         Timer18.Enabled = False
         AufAktualisierungenPrüfenToolStripMenuItem_Click(Me, e)
@@ -580,7 +580,7 @@ outOfLoop:
         ToolStripTextBox1.Focus()
     End Sub
 
-    Sub ToolStripButton34_Click(sender As Object, e As EventArgs)
+    Sub ToolStripButton34_Click(sender As Object, e As EventArgs) Handles ToolStripButton34.Click
         On Error Resume Next
         Dim actFw As String
         actFw = Form2.Fenster.Text
@@ -608,7 +608,7 @@ outOfLoop:
         leaveQuickview = 0
     End Sub
 
-    Private Sub ToolStripButton35_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton35_Click(sender As Object, e As EventArgs) Handles ToolStripButton35.Click
         On Error Resume Next
         Dim actFw As String
         actFw = Form2.Fenster.Text

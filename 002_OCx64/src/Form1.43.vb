@@ -16,7 +16,7 @@ Partial Public Class Form1
     End Sub
 
     'Beendet das Programm
-    Private Sub BeendenToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub BeendenToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles BeendenToolStripMenuItem1.Click
         On Error Resume Next
         ' The flag is set before the close handler is called, so it is already 1 while that
         ' handler runs.
@@ -25,7 +25,7 @@ Partial Public Class Form1
     End Sub
 
     'Aktiviert Auswahlmenü des Laufwerks links
-    Private Sub LaufwerkWechselnLinksToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LaufwerkWechselnLinksToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LaufwerkWechselnLinksToolStripMenuItem.Click
         On Error Resume Next
         ' Focus moves to ToolStrip2 so the drive menu can be used from the keyboard.
         navOpenedByKey = 1
@@ -34,7 +34,7 @@ Partial Public Class Form1
     End Sub
 
     'Aktiviert Auswahlmenü des Laufwerks rechts
-    Private Sub LaufwerkWechselnRechtsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LaufwerkWechselnRechtsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LaufwerkWechselnRechtsToolStripMenuItem.Click
         On Error Resume Next
         navOpenedByKey = 1
         showNavRight()
@@ -42,25 +42,25 @@ Partial Public Class Form1
     End Sub
 
     'Menü-Eintrag Suchen
-    Private Sub SuchenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SuchenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SuchenToolStripMenuItem.Click
         On Error Resume Next
         showSearchMenu()
     End Sub
 
     'Menü-Eintrag Organisieren
-    Private Sub OrganisierenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OrganisierenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OrganisierenToolStripMenuItem.Click
         On Error Resume Next
         showMainMenu()
     End Sub
 
     'Menü-Eintrag Layout
-    Private Sub LayoutToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LayoutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LayoutToolStripMenuItem.Click
         On Error Resume Next
         showLayoutMenu()
     End Sub
 
     'Menu Neu
-    Private Sub NeuToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub NeuToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles NeuToolStripMenuItem1.Click
         On Error Resume Next
         ' Label3 is filled before Form15.initForm runs.
         Label3.Text = tbCopy
@@ -69,7 +69,7 @@ Partial Public Class Form1
     End Sub
 
     ' Datei mit Parameter öffnen
-    Private Sub ÖffnenUndParameterÜbergebenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ÖffnenUndParameterÜbergebenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ÖffnenUndParameterÜbergebenToolStripMenuItem.Click
         On Error Resume Next
         Form22.initform()
         Form22.ShowDialog()
@@ -209,7 +209,7 @@ Partial Public Class Form1
     End Sub
 
     'Handles - Netzlaufwerk verbinden
-    Private Sub networkLink_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub networkLink_MouseDown(sender As Object, e As MouseEventArgs) Handles networkLink.MouseDown
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The target pane is made active before the handler is called, since
@@ -233,7 +233,7 @@ Partial Public Class Form1
     End Sub
 
     'Handles - Mover links
-    Private Sub Panel12_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Panel12_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel12.MouseDown
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             oldX = e.X
@@ -250,7 +250,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Panel12_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Panel12_MouseMove(sender As Object, e As MouseEventArgs) Handles Panel12.MouseMove
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' oldX is only set on MouseDown, so each move is measured from the grab point. The
@@ -289,7 +289,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Panel12_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Panel12_MouseUp(sender As Object, e As MouseEventArgs) Handles Panel12.MouseUp
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Stored as a fraction of the screen width rather than the form width. Example: 480 /
@@ -310,7 +310,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer20_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer20_Tick(sender As Object, e As EventArgs) Handles Timer20.Tick
         On Error Resume Next
         ' Single shot that records the welcome window as shown.
         Timer20.Enabled = False
@@ -318,14 +318,14 @@ Partial Public Class Form1
     End Sub
 
     'Handles - Dateiabläufe starten
-    Private Sub taskSel4_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub taskSel4_MouseDown(sender As Object, e As MouseEventArgs) Handles taskSel4.MouseDown
         On Error Resume Next
         If e.Button = MouseButtons.Left Then
             taskselExec(taskSel4.Text)
         End If
     End Sub
 
-    Private Sub BildschirmAufStandbySchaltenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BildschirmAufStandbySchaltenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BildschirmAufStandbySchaltenToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         checkHideMenu()
@@ -334,7 +334,7 @@ Partial Public Class Form1
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub Timer21_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer21_Tick(sender As Object, e As EventArgs) Handles Timer21.Tick
         On Error Resume Next
         ' Single shot: the sound plays once, then the second stage starts.
         Timer21.Enabled = False
@@ -344,7 +344,7 @@ Partial Public Class Form1
         Timer22.Enabled = True
     End Sub
 
-    Private Sub monitorOffField_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub monitorOffField_MouseEnter(sender As Object, e As EventArgs) Handles monitorOffField.MouseEnter
         On Error Resume Next
         ' Entering the field restarts Timer21 from zero. Standby follows only if the pointer stays
         ' through both the Timer21 and Timer22 intervals.
@@ -353,7 +353,7 @@ Partial Public Class Form1
         Timer21.Enabled = True
     End Sub
 
-    Private Sub monitorOffField_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub monitorOffField_MouseLeave(sender As Object, e As EventArgs) Handles monitorOffField.MouseLeave
         On Error Resume Next
         ' Leaving the field cancels both stages, including a standby already counting down on
         ' Timer22.
@@ -361,7 +361,7 @@ Partial Public Class Form1
         Timer22.Enabled = False
     End Sub
 
-    Private Sub Timer22_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer22_Tick(sender As Object, e As EventArgs) Handles Timer22.Tick
         On Error Resume Next
         ' Single shot, so standby is triggered once per hover.
         Timer22.Enabled = False

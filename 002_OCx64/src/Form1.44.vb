@@ -263,7 +263,7 @@ Partial Public Class Form1
         showColorGradientAgain()
     End Sub
 
-    Private Sub Mover_BLb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Mover_BLb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Mover_BLb.MouseUp
         On Error Resume Next
         showColorGradientAgain()
     End Sub
@@ -283,7 +283,7 @@ Partial Public Class Form1
         showColorGradientAgain()
     End Sub
 
-    Private Sub Mover_BRb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Mover_BRb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Mover_BRb.MouseUp
         On Error Resume Next
         showColorGradientAgain()
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class Form1
         showColorGradientAgain()
     End Sub
 
-    Private Sub Mover_TLb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Mover_TLb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Mover_TLb.MouseUp
         On Error Resume Next
         showColorGradientAgain()
     End Sub
@@ -343,12 +343,12 @@ Partial Public Class Form1
         showColorGradientAgain()
     End Sub
 
-    Private Sub Mover_TR2b_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Mover_TR2b_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Mover_TR2b.MouseUp
         On Error Resume Next
         showColorGradientAgain()
     End Sub
 
-    Private Sub Mover_TRb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Mover_TRb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Mover_TRb.MouseUp
         On Error Resume Next
         showColorGradientAgain()
     End Sub

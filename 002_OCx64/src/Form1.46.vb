@@ -341,7 +341,7 @@ EinlesenLokal()
 End If
 End Sub
 
-Private Sub Timer19_Tick(sender As Object, e As EventArgs)
+Private Sub Timer19_Tick(sender As Object, e As EventArgs) Handles Timer19.Tick
 On Error Resume Next
 ' Disables itself on the first tick, so the timer fires once per start.
 Timer19.Enabled = False

@@ -40,7 +40,7 @@ Partial Public Class Form1
         If mft = 10 Then Timer35.Enabled = False
     End Sub
 
-    Private Sub Jahreszahl_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Jahreszahl_MouseDown(sender As Object, e As MouseEventArgs) Handles Jahreszahl.MouseDown
         On Error Resume Next
 
         If e.Button <> MouseButtons.Left Then

@@ -641,6 +641,7 @@ Partial Class Form1
         '
         'Timer6
         '
+        Me.Timer6.Enabled = True
         Me.Timer6.Interval = 1000
         '
         'SearchMenu
@@ -953,7 +954,7 @@ Partial Class Form1
         Me.Mover_Tb.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Mover_Tb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Tb.Name = "Mover_Tb"
-        Me.Mover_Tb.Size = New System.Drawing.Size(30000, 2)
+        Me.Mover_Tb.Size = New System.Drawing.Size(20000, 2)
         Me.Mover_Tb.TabIndex = 4
         Me.Mover_Tb.TabStop = False
         '
@@ -1013,7 +1014,7 @@ Partial Class Form1
         Me.Mover_Lb.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Mover_Lb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Lb.Name = "Mover_Lb"
-        Me.Mover_Lb.Size = New System.Drawing.Size(2, 30000)
+        Me.Mover_Lb.Size = New System.Drawing.Size(2, 20000)
         Me.Mover_Lb.TabIndex = 6
         Me.Mover_Lb.TabStop = False
         '
@@ -1085,7 +1086,7 @@ Partial Class Form1
         Me.Mover_Rb.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Mover_Rb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Rb.Name = "Mover_Rb"
-        Me.Mover_Rb.Size = New System.Drawing.Size(2, 30000)
+        Me.Mover_Rb.Size = New System.Drawing.Size(2, 20000)
         Me.Mover_Rb.TabIndex = 5
         Me.Mover_Rb.TabStop = False
         '
@@ -1146,7 +1147,7 @@ Partial Class Form1
         Me.Mover_Bb.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Mover_Bb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Bb.Name = "Mover_Bb"
-        Me.Mover_Bb.Size = New System.Drawing.Size(30000, 2)
+        Me.Mover_Bb.Size = New System.Drawing.Size(20000, 2)
         Me.Mover_Bb.TabIndex = 5
         Me.Mover_Bb.TabStop = False
         '

@@ -6,6 +6,7 @@ Partial Public Class Form1
         ' Any runtime error skips only the failing statement and the load goes on, so a bad saved
         ' value leaves that control as designed instead of stopping start-up.
         On Error Resume Next
+        Form2.initRes()
 
         ' The two defaults differ ("-" and ""), so if neither key exists the self-test values are
         ' refreshed. They are skipped only when both stored strings are equal.
@@ -116,7 +117,7 @@ Partial Public Class Form1
         ' searched, the name is matched without regard to case, and the 7 characters of "windir="
         ' are cut off. If no entry matches, WinDir keeps its text.
         Dim x As Integer
-        For x = 0 To 255
+        For x = 1 To 255
             If LCase(Strings.Left(Environ(x), 7)) = "windir=" Then
                 Form2.WinDir.Text = Strings.Right(Environ(x), Len(Environ(x)) - 7)
                 Exit For
@@ -883,7 +884,7 @@ Partial Public Class Form1
         ' Only this exact stored value hides the buy item. Any other value, including none, shows
         ' it and moves menuRight to the right end of MenuStrip1. For example, Left 0, Width 800
         ' and a 120-pixel menuRight give a Left of 680.
-        If GetSetting("Operation Center x64 Platform", "Boot", "$$$", "") = "6400000008020400000000000103a_00000000ccccc813000000000007800" Then ' Premium freigeschaltet
+        If GetSetting("Operation Center x64 Platform", "Boot", "$$$", "") = "6400000008020400000000000105a_00000000ccccc813000000000007800" Then ' Premium freigeschaltet
         Else
             FreischaltcodekaufenToolStripMenuItem1.Visible = True
             menuRight.Left = MenuStrip1.Left + MenuStrip1.Width - menuRight.Width

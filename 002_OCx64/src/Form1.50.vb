@@ -455,7 +455,7 @@ Partial Public Class Form1
         ToolStrip1_MouseLeave(Me, e)
     End Sub
 
-    Private Sub Panel16_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub Panel16_MouseEnter(sender As Object, e As EventArgs) Handles Panel16.MouseEnter
         On Error Resume Next
         ToolStrip1_MouseLeave(Me, e)
     End Sub

@@ -642,6 +642,7 @@ Partial Class Form1
         '
         'Timer35
         '
+        Me.Timer35.Enabled = True
         Me.Timer35.Interval = 20
         '
         'dekorBottom

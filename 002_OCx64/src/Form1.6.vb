@@ -6,7 +6,6 @@ Imports System.Diagnostics
 Imports Microsoft.VisualBasic.Devices
 Imports Microsoft.VisualBasic.FileIO
 Imports System.IO.Compression
-Imports System.IO.Compression.FileSystem
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -17,9 +16,13 @@ Partial Public Class Form1
         If goingFull = 1 Then Exit Sub
         resizing(1)
     End Sub
+    ' Application.Exit() at the end of Ende raises FormClosing again, which calls Ende: it runs once.
+    Dim endeRuns = 0
     Sub Ende()
         ' Any missing or locked file is skipped and the remaining cleanup and saving still run.
         On Error Resume Next
+        If endeRuns = 1 Then Exit Sub
+        endeRuns = 1
         Dim appdatadir As String, apppath As String
         appdatadir = FileIO.SpecialDirectories.AllUsersApplicationData & "\"
         ' Attributes are reset first because a read-only, hidden or system file cannot be deleted

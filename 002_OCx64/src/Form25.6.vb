@@ -111,7 +111,7 @@ Partial Public Class Form25
         MsgBox(Microsoft.VisualBasic.Left(ipats2, Len(ipats2) - 5), vbInformation, "Protocol")
     End Sub
 
-    Private Sub CheckBox13_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox13_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox13.CheckedChanged
         On Error Resume Next
         Button3.Enabled = True
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class Form25
         fontPanel.Visible = False
     End Sub
 
-    Private Sub Form25_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Form25_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
         If fontPanel.Visible = True Then
             fontPanel.Visible = False
@@ -186,7 +186,7 @@ Partial Public Class Form25
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub Form25_Load(sender As Object, e As EventArgs)
+    Private Sub Form25_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
 End Class

@@ -3,6 +3,9 @@ Option Explicit On
 Partial Public Class Form25
     Inherits System.Windows.Forms.Form
 
+    Dim oldDesign As String
+    Dim old2ndScreen
+
     ''' <summary>
     ''' Fills every page of the options dialog from the stored settings, in English when Form2.lang
     ''' is "1" and in German otherwise. It can be called again: each list is cleared before it is

@@ -455,7 +455,7 @@ Public Class Form39
 
     '--- Fenster verschieben ---
 
-    Private Sub Label1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseDown
         On Error Resume Next
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Form1.Activate()
@@ -464,7 +464,7 @@ Public Class Form39
         End If
     End Sub
 
-    Private Sub Label1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove
         On Error Resume Next
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' The window moves by the mouse offset from the point where the button was pressed.
@@ -473,7 +473,7 @@ Public Class Form39
         End If
     End Sub
 
-    Private Sub Label1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseUp
         On Error Resume Next
         LinkLabel2.Focus()
     End Sub

@@ -64,6 +64,7 @@ Public Class Form41
                 TextBox1.Text = VB.Left(Form2.Location.Text, 2) & TextBox1.Text
             End If
         End If
+        ' A full path is "X:\...", or under Mono a Linux path starting with "/".
         If Form2.lang.Text = "1" Then
             ' "..\x" has "\" as its third character and would pass the check below, so the leading
             ' dot has to be caught here.
@@ -73,7 +74,7 @@ Public Class Form41
             End If
             ' The third character must be "\", which demands the "X:\" form. "C:\a" passes, while
             ' "C:a" and "a\b" are refused.
-            If VB.Right(VB.Left(TextBox1.Text, 3), 1) <> "\" Then
+            If VB.Right(VB.Left(TextBox1.Text, 3), 1) <> "\" And VB.Left(TextBox1.Text, 1) <> "/" Then
                 MsgBox("Please enter a full path.", MsgBoxStyle.Critical, Me.Text)
                 Exit Sub
             End If
@@ -82,7 +83,7 @@ Public Class Form41
                 MsgBox("Bitte geben Sie einen vollständigen Pfad ein.", MsgBoxStyle.Information, Me.Text)
                 Exit Sub
             End If
-            If VB.Right(VB.Left(TextBox1.Text, 3), 1) <> "\" Then
+            If VB.Right(VB.Left(TextBox1.Text, 3), 1) <> "\" And VB.Left(TextBox1.Text, 1) <> "/" Then
                 MsgBox("Bitte geben Sie einen vollständigen Pfad ein.", MsgBoxStyle.Critical, Me.Text)
                 Exit Sub
             End If

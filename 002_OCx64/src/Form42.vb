@@ -106,8 +106,8 @@ Public Class Form42
                         ' with no dot gives "". A name whose only dot is the first character
                         ' becomes its own whole extension.
                         For x = Len(Form1.ListView2.SelectedItems(i).Text) To 1 Step -1
-                            If Right(Left(Form1.ListView2.SelectedItems(i).Text, x), 1) = "." Then
-                                extension = "." & Right(Form1.ListView2.SelectedItems(i).Text, Len(Form1.ListView2.SelectedItems(i).Text) - x)
+                            If Strings.Right(Strings.Left(Form1.ListView2.SelectedItems(i).Text, x), 1) = "." Then
+                                extension = "." & Strings.Right(Form1.ListView2.SelectedItems(i).Text, Len(Form1.ListView2.SelectedItems(i).Text) - x)
                                 Exit For
                             End If
                         Next
@@ -151,7 +151,7 @@ NextPv:
                             ' Upper-cases the first character and lower-cases all the rest,
                             ' extension included. For example, "mY File.TXT" becomes "My
                             ' file.txt".
-                            Rename(Form2.Location_b.Text & Form1.ListView2.SelectedItems(i).Text, Form2.Location_b.Text & UCase(Left(Form1.ListView2.SelectedItems(i).Text, 1)) & LCase(Right(Form1.ListView2.SelectedItems(i).Text, Len(Form1.ListView2.SelectedItems(i).Text) - 1)))
+                            Rename(Form2.Location_b.Text & Form1.ListView2.SelectedItems(i).Text, Form2.Location_b.Text & UCase(Strings.Left(Form1.ListView2.SelectedItems(i).Text, 1)) & LCase(Strings.Right(Form1.ListView2.SelectedItems(i).Text, Len(Form1.ListView2.SelectedItems(i).Text) - 1)))
                         End If
                         If Err.Number > 0 Then
                             rename_err = 1
@@ -199,8 +199,8 @@ NextPv:
                     For i = 0 To Form1.ListView1.SelectedItems.Count - 1
                         extension = ""
                         For x = Len(Form1.ListView1.SelectedItems(i).Text) To 1 Step -1
-                            If Right(Left(Form1.ListView1.SelectedItems(i).Text, x), 1) = "." Then
-                                extension = "." & Right(Form1.ListView1.SelectedItems(i).Text, Len(Form1.ListView1.SelectedItems(i).Text) - x)
+                            If Strings.Right(Strings.Left(Form1.ListView1.SelectedItems(i).Text, x), 1) = "." Then
+                                extension = "." & Strings.Right(Form1.ListView1.SelectedItems(i).Text, Len(Form1.ListView1.SelectedItems(i).Text) - x)
                                 Exit For
                             End If
                         Next
@@ -228,7 +228,7 @@ NextPz:
                             Rename(Form2.Location.Text & Form1.ListView1.SelectedItems(i).Text, Form2.Location.Text & LCase(Form1.ListView1.SelectedItems(i).Text))
                         End If
                         If ComboBox1.Text = "Nur den ersten Buchstaben großschreiben" Or ComboBox1.Text = "Covert first letter to Upper Case" Then
-                            Rename(Form2.Location.Text & Form1.ListView1.SelectedItems(i).Text, Form2.Location.Text & UCase(Left(Form1.ListView1.SelectedItems(i).Text, 1)) & LCase(Right(Form1.ListView1.SelectedItems(i).Text, Len(Form1.ListView1.SelectedItems(i).Text) - 1)))
+                            Rename(Form2.Location.Text & Form1.ListView1.SelectedItems(i).Text, Form2.Location.Text & UCase(Strings.Left(Form1.ListView1.SelectedItems(i).Text, 1)) & LCase(Strings.Right(Form1.ListView1.SelectedItems(i).Text, Len(Form1.ListView1.SelectedItems(i).Text) - 1)))
                         End If
                         If Err.Number > 0 Then
                             rename_err = 1

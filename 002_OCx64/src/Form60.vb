@@ -129,7 +129,7 @@ Public Class Form60
         Else
             CLT &= ".zip"
         End If
-        If InStr(CLT, "\", 1) > 0 Then
+        If InStr(CLT, "\") > 0 Then
             Form1.SaveFileDialog1.FileName = CLT
         Else
             If Form2.Fenster.Text = "2" Then

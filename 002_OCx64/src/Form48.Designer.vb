@@ -1,0 +1,123 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form48
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = False
+        Me.Label1.Location = New System.Drawing.Point(11, 14)
+        Me.Label1.Size = New System.Drawing.Size(408, 60)
+        Me.Label1.Text = ""
+        Me.Label1.Name = "Label1"
+        '
+        'LinkLabel2
+        '
+        Me.LinkLabel2.AutoSize = True
+        Me.LinkLabel2.Location = New System.Drawing.Point(11, 80)
+        Me.LinkLabel2.Size = New System.Drawing.Size(80, 13)
+        Me.LinkLabel2.Text = "Liste anzeigen"
+        Me.LinkLabel2.Visible = False
+        Me.LinkLabel2.Name = "LinkLabel2"
+        '
+        'ProgressBar1
+        '
+        Me.ProgressBar1.Location = New System.Drawing.Point(14, 100)
+        Me.ProgressBar1.Size = New System.Drawing.Size(405, 14)
+        Me.ProgressBar1.Name = "ProgressBar1"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(252, 132)
+        Me.Button1.Margin = New System.Windows.Forms.Padding(2)
+        Me.Button1.Size = New System.Drawing.Size(80, 26)
+        Me.Button1.Text = "Ja"
+        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.Name = "Button1"
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(336, 132)
+        Me.Button2.Margin = New System.Windows.Forms.Padding(2)
+        Me.Button2.Size = New System.Drawing.Size(80, 26)
+        Me.Button2.Text = "Nein"
+        Me.Button2.UseVisualStyleBackColor = True
+        Me.Button2.Name = "Button2"
+        '
+        'ListBox1
+        '
+        Me.ListBox1.FormattingEnabled = True
+        Me.ListBox1.IntegralHeight = False
+        Me.ListBox1.Location = New System.Drawing.Point(14, 170)
+        Me.ListBox1.Size = New System.Drawing.Size(405, 120)
+        Me.ListBox1.Visible = False
+        Me.ListBox1.Name = "ListBox1"
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1
+        '
+        'Form48
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(249, Byte), Integer))
+        Me.AcceptButton = Me.Button1
+        Me.CancelButton = Me.Button2
+        Me.ClientSize = New System.Drawing.Size(433, 170)
+        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ProgressBar1)
+        Me.Controls.Add(Me.LinkLabel2)
+        Me.Controls.Add(Me.Label1)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Form48"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Sicher löschen"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents ListBox1 As ListBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+End Class
