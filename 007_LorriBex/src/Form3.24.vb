@@ -305,13 +305,13 @@ beginndateicheck:
         Dim Node5 As New TreeNode
 
         If Form4.Location.Text = "Suchergebnis" Then
-            ' The first 3 characters give the drive root, e.g. "C:\Photos" gives "C:\". A search
+            ' The root gives the drive, e.g. "C:\Photos" gives "C:\" ("/" under Mono). A search
             ' result has no folder path in Location, so the first result's drive is used.
-            Node5.Text = Strings.Left(Form4.Dateien.Items(0).ToString, 3)
-            Node5.Tag = Strings.Left(Form4.Dateien.Items(0).ToString, 3)
+            Node5.Text = IO.Path.GetPathRoot(Form4.Dateien.Items(0).ToString)
+            Node5.Tag = IO.Path.GetPathRoot(Form4.Dateien.Items(0).ToString)
         Else
-            Node5.Text = Strings.Left(Form4.Location.Text, 3)
-            Node5.Tag = Strings.Left(Form4.Location.Text, 3)
+            Node5.Text = IO.Path.GetPathRoot(Form4.Location.Text)
+            Node5.Tag = IO.Path.GetPathRoot(Form4.Location.Text)
         End If
 
         ' The empty placeholder child makes the root node expandable before its folders are read.

@@ -281,6 +281,9 @@ Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handl
     SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Window_height", Me.Height)
     ' Lets pending window messages run before the application exits.
     Application.DoEvents()
+    ' Raised by Application.Exit itself, which ends the program once the forms are closed: an End
+    ' here, inside its closing of the forms, makes Mono wait 40 s for the finalizers at exit.
+    If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
     Application.Exit()
     End
 End Sub

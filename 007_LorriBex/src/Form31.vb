@@ -294,12 +294,12 @@ Public Class Form31
 
         ' For a search result the drive comes from the first listed file.
         If Form4.Location.Text = "Suchergebnis" Then
-            nodes.Text = Strings.Left(Form4.Dateien.Items.Item(0).ToString, 3)
-            nodes.Tag = Strings.Left(Form4.Dateien.Items.Item(0).ToString, 3)
+            nodes.Text = IO.Path.GetPathRoot(Form4.Dateien.Items.Item(0).ToString)
+            nodes.Tag = IO.Path.GetPathRoot(Form4.Dateien.Items.Item(0).ToString)
         Else
-            ' The first three characters are the drive root, e.g. "D:\Fotos\" gives "D:\".
-            nodes.Text = Strings.Left(Form4.Location.Text, 3)
-            nodes.Tag = Strings.Left(Form4.Location.Text, 3)
+            ' The path root is the drive root, e.g. "D:\Fotos\" gives "D:\" ("/" under Mono).
+            nodes.Text = IO.Path.GetPathRoot(Form4.Location.Text)
+            nodes.Tag = IO.Path.GetPathRoot(Form4.Location.Text)
         End If
 
         nodes.Nodes.Add("")

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Xml.Linq
 
+
 ' Shared test helpers: the Mono registry of a test's own HOME, starting a suite exe from bin/,
 ' and answering a MsgBox that the code under test shows.
 Public Module Helpers

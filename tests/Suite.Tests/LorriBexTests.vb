@@ -12,6 +12,40 @@ Public Class LorriBexTests
     Private ReadOnly F4 As Form4 = LorriBex.My.MyProject.Forms.Form4
     Private ReadOnly User As String = FileIO.SpecialDirectories.MyDocuments & "/" & App & "/User/"
 
+    ' Where a suite exe is not built beside the program (a test run of this file alone), a script
+    ' stands there that only waits, so that the command the code starts can be read.
+    Shared Sub New()
+        For Each n In {"OC-all-CPUs-Ext.exe", "OCCmpr.exe"}
+            Dim p = Path.Combine(BinDir, n)
+            If File.Exists(p) Then Continue For
+            File.WriteAllText(p, "#!/bin/sh" & vbLf & "sleep 20" & vbLf)
+            Process.Start("chmod", "+x """ & p & """").WaitForExit()
+        Next
+    End Sub
+
+    ' Waits for a process started by this one whose command line holds every part, ends it by its
+    ' pid and returns its command line (Nothing when none came).
+    Private Shared Function Started(ParamArray parts() As String) As String
+        Dim me_ = Process.GetCurrentProcess().Id.ToString()
+        Dim until = DateTime.Now.AddSeconds(8)
+        Do
+            For Each d In Directory.GetDirectories("/proc")
+                Try
+                    Dim cmd = File.ReadAllText(d & "/cmdline").Replace(ChrW(0), " ")
+                    Dim ppid = File.ReadAllLines(d & "/status").First(Function(l) l.StartsWith("PPid:")).Substring(5).Trim()
+                    If ppid = me_ AndAlso parts.All(Function(x) cmd.Contains(x)) Then
+                        Process.GetProcessById(CInt(Path.GetFileName(d))).Kill()
+                        Return cmd
+                    End If
+                Catch
+                End Try
+            Next
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Loop While DateTime.Now < until
+        Return Nothing
+    End Function
+
     ' A new folder holding the named red 64x48 images; returned with a trailing "/".
     Private Shared Function Pics(ParamArray names() As String) As String
         Dim d = Path.Combine(NewHome(), "pics") & "/"
@@ -168,6 +202,7 @@ Public Class LorriBexTests
         Dim d = Pics("a.png", "b.png")
         Show(d)
         Run(F3, "ToolStripButton10_Click", F3, EventArgs.Empty)
+        Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/slideshow"))
         Assert.Equal({d & "\a.png", d & "\b.png"}, File.ReadAllLines(User & "~slideshow.tmp"))
     End Sub
 
@@ -214,6 +249,7 @@ Public Class LorriBexTests
         F3.FolderBrowserDialog1.SelectedPath = dest
         LorriBex.My.MyProject.Forms.Form15.initForm(0)
         LorriBex.My.MyProject.Forms.Form15.ShowDialog()
+        Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/services"))
         Assert.True(File.Exists(dest & "a.png") And File.Exists(dest & "b.png"))
         Assert.Equal("2", GetSetting(App, "Temporary", "services_param"))
         Assert.True(File.Exists(User & "~sha256_verify_" & GetSetting(App, "Temporary", "services_param2") & ".tmp"))
@@ -390,6 +426,7 @@ Public Class LorriBexTests
         Show(Pics("a.bmp"))
         SelectOne(0)
         Run(F3, "ToolStripButton17_Click", F3, EventArgs.Empty)
+        Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/wallpaper"))
         Using i = Image.FromStream(New MemoryStream(File.ReadAllBytes(User & "Operation Center Wallpaper.png")))
             Assert.Equal(New Size(64, 48), i.Size)
         End Using
@@ -484,6 +521,151 @@ Public Class LorriBexTests
         Assert.Equal({"Foto (1).png", "Foto (2).png"}, Names())
     End Sub
 
+    <Fact>
+    Public Sub Folder_tree_opens_the_chosen_folder()
+        Dim d = Pics("t.png")
+        Show(Pics("a.png"))
+        Run(F3, "ToolStripButton32_Click", F3, EventArgs.Empty)
+        Dim f31 = LorriBex.My.MyProject.Forms.Form31
+        Dim node = f31.TreeView1.Nodes(0)
+        For Each teil In d.Trim("/"c).Split("/"c)
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = teil)
+        Next
+        f31.TreeView1.SelectedNode = node
+        f31.Button1.PerformClick()
+        f31.Close()
+        Assert.Equal({"t.png"}, Names())
+    End Sub
+
+    <Fact>
+    Public Sub Copied_path_pasted_back_opens_that_folder()
+        Dim d = Pics("p.png")
+        Show(d)
+        Run(F3, "ToolStripMenuItem3_Click", F3, EventArgs.Empty)
+        Show(Pics("a.png", "b.png"))
+        Run(F3, "PfadAusZwischenablageeinfügenToolStripMenuItem1_Click", F3, EventArgs.Empty)
+        Assert.Equal({"p.png"}, Names())
+    End Sub
+
+    <Fact>
+    Public Sub Only_an_empty_folder_is_deleted_from_the_navigation_list()
+        Dim d = Pics("a.png")
+        Directory.CreateDirectory(d & "leer")
+        Directory.CreateDirectory(d & "voll")
+        File.WriteAllText(d & "voll/x.txt", "x")
+        Show(d)
+        Dim h = F3.ListView1.Handle
+        For Each n In {"leer", "voll"}
+            F3.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = n).Selected = True
+            Using AnswerMsgBoxes(DialogResult.Yes)
+                Run(F3, "OrdnerlöschenToolStripMenuItem_Click", F3, EventArgs.Empty)
+            End Using
+        Next
+        Assert.False(Directory.Exists(d & "leer"))
+        Assert.True(Directory.Exists(d & "voll"))
+        Assert.DoesNotContain("leer", F3.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub Selected_photo_is_shown_on_the_second_screen()
+        Show(Pics("a.bmp", "b.bmp"))
+        Dim f10 = LorriBex.My.MyProject.Forms.Form10
+        f10.PictureBox1.Image = Nothing
+        ' As the start sets it with Preview_on_2nd_Screen = 1 and a second screen found.
+        SetField(F3, "quickviewOn2ndScreen", 1)
+        Try
+            F3.Auswaehlen(1)
+        Finally
+            SetField(F3, "quickviewOn2ndScreen", 0)
+        End Try
+        Assert.Equal(New Size(64, 48), f10.PictureBox1.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub Help_key_starts_the_help_of_the_hub()
+        F3.HelpToolStripMenuItem.PerformClick()
+        Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/help50"))
+    End Sub
+
+    <Fact>
+    Public Sub Edit_keys_F4_and_Ctrl_E_hand_the_photo_to_the_picture_editor()
+        SaveSetting(App, "Settings", "Internal_Editor", "1")
+        Dim d = Pics("a.bmp", "b.bmp")
+        Show(d)
+        For Each item In {F3.EditToolStripMenuItem, F3.EditToolStripMenuItem1}
+            SelectOne(1)
+            item.PerformClick()
+            Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/peditor" & d & "\b.bmp"))
+        Next
+    End Sub
+
+    ' Accepts the folder dialog that the code shows (under Mono a form) with the folder given.
+    Private Function AcceptFolder(folder As String) As Timer
+        F3.FolderBrowserDialog1.SelectedPath = folder
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Visible AndAlso f.GetType().Name = "DialogForm" AndAlso f.AcceptButton IsNot Nothing Then CType(f.AcceptButton, Button).PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub Copy_key_F5_copies_into_the_chosen_folder()
+        SaveSetting(App, "Settings", "Copy_SHA256_Check", 0)
+        Dim d = Pics("a.png")
+        Dim dest = Pics()
+        Show(d)
+        F3.AlleAuswählen()
+        Using AcceptFolder(dest)
+            F3.CopyToolStripMenuItem.PerformClick()
+        End Using
+        Assert.True(File.Exists(dest & "a.png") And File.Exists(d & "a.png"))
+    End Sub
+
+    <Fact>
+    Public Sub Move_keys_F6_and_Ctrl_X_move_into_the_chosen_folder()
+        For Each item In {F3.MoveToolStripMenuItem, F3.MoveToolStripMenuItem1}
+            Dim d = Pics("a.png")
+            Dim dest = Pics()
+            Show(d)
+            F3.AlleAuswählen()
+            Using AcceptFolder(dest)
+                item.PerformClick()
+            End Using
+            Assert.True(File.Exists(dest & "a.png") And Not File.Exists(d & "a.png"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Print_key_Ctrl_P_opens_print_with_the_selected_photo()
+        Dim d = Pics("a.bmp", "b.bmp")
+        Show(d)
+        SelectOne(1)
+        Dim f32 = LorriBex.My.MyProject.Forms.Form32
+        Dim shown As String = Nothing
+        Using WhenShown(Function() f32, Sub()
+                                            shown = f32.Label1.Text
+                                            f32.Button2.PerformClick()
+                                        End Sub)
+            F3.PrintToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal(d & "\b.bmp", shown)
+    End Sub
+
+    <Fact>
+    Public Sub Full_screen_key_F11_fits_the_window_to_the_screen_and_back()
+        Dim before As New Rectangle(30, 40, 500, 400)
+        F3.Bounds = before
+        F3.FullScreenToolStripMenuItem.PerformClick()
+        Assert.Equal(Screen.PrimaryScreen.WorkingArea, F3.Bounds)
+        F3.FullScreenToolStripMenuItem.PerformClick()
+        Assert.Equal(before, F3.Bounds)
+    End Sub
+
     ' Types a file name into the file dialog with the given title (under Mono a form) and accepts it.
     Private Shared Function FileDialogAnswer(title As String, name As String) As Timer
         Dim t As New Timer With {.Interval = 300}
@@ -532,6 +714,7 @@ Public Class LorriBexTests
         Using FileDialogAnswer("In ZIP-Archiv packen", d & "fotos.zip")
             Run(F3, "ToolStripButton15_Click", F3, EventArgs.Empty)
         End Using
+        Assert.NotNull(Started("OCCmpr.exe", "/zip"))
         Assert.Equal(d & "fotos.zip", GetSetting(App, "Settings", "ZIP_Pfad"))
         Assert.Equal({"a.png", "b.png"}, Directory.GetFiles(User & "ZIP").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n))
     End Sub
