@@ -165,18 +165,10 @@ Public Class Form5
             Next
         End If
 
-        ' The ZIP work folder becomes the archive chosen in Form60 (Settings/ZIP_Compr_Level:
-        ' 0 none, 1 fast, missing or 2 best).
+        ' The ZIP work folder is handed to OCCmpr.exe, which packs it into the archive chosen in
+        ' Form60 (Settings/ZIP_Pfad, ZIP_Compr_Level) and empties it again.
         If isZip Then
-            If Form2.lang.Text = "1" Then Label1.Text = "Creating " + Form1.SaveFileDialog1.FileName + "..." Else Label1.Text = "Erstelle " + Form1.SaveFileDialog1.FileName + "..."
-            Refresh()
-            Dim level As IO.Compression.CompressionLevel = IO.Compression.CompressionLevel.Optimal
-            If GetSetting("Operation Center x64 Platform", "Settings", "ZIP_Compr_Level", 2) = 0 Then level = IO.Compression.CompressionLevel.NoCompression
-            If GetSetting("Operation Center x64 Platform", "Settings", "ZIP_Compr_Level", 2) = 1 Then level = IO.Compression.CompressionLevel.Fastest
-            My.Computer.FileSystem.DeleteFile(Form1.SaveFileDialog1.FileName)
-            Err.Clear()
-            IO.Compression.ZipFile.CreateFromDirectory(Zielpfad.TrimEnd("\"c), Form1.SaveFileDialog1.FileName, level, False)
-            If Err.Number > 0 Then abbruch = 2
+            Shell(My.Application.Info.DirectoryPath & "\OCCmpr.exe /zip", AppWinStyle.NormalFocus, False)
         End If
 
         ProgressBar1.Value = ProgressBar1.Maximum

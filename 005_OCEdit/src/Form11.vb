@@ -34,7 +34,7 @@ Public Class Form11
     Private Sub HelpToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext /help44", AppWinStyle.NormalFocus)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -217,7 +217,7 @@ Partial Public Class Form2
 
         Me.Cursor = Cursors.WaitCursor
         checkHideMenu()
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext /help44", AppWinStyle.NormalFocus)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", AppWinStyle.NormalFocus)
 
         Me.Cursor = Cursors.Arrow
     End Sub

@@ -157,7 +157,7 @@ Partial Public Class Form4
         ' If Shell fails, the error is ignored and the cursor is still reset.
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext /help44", vbNormalFocus)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", vbNormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -18,7 +18,7 @@ Public Class Form6
         Me.Cursor = Cursors.WaitCursor
         ' Shell does not wait for the help program to finish. If it fails, the error is ignored
         ' and the cursor is still reset.
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext /help44", AppWinStyle.NormalFocus)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -68,7 +68,7 @@ Public Class Form8
 		On Error Resume Next
 
 		Cursor = Cursors.WaitCursor
-		Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext /help44", AppWinStyle.NormalFocus)
+		Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", AppWinStyle.NormalFocus)
 		Cursor = Cursors.Arrow
 
 	End Sub

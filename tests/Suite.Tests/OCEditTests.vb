@@ -67,17 +67,43 @@ Public Class OCEditTests
 
     ' Ends, by their ids, the processes that this test process started for the named exe (Mono
     ' starts a Shell-ed suite exe when it stands in bin/, as in the whole suite's run).
-    Private Shared Sub EndChildren(exe As String)
+    Private Shared Function EndChildren(exe As String) As List(Of String)
         Dim own = Process.GetCurrentProcess().Id.ToString()
+        Dim found As New List(Of String)
         For Each d In Directory.GetDirectories("/proc").Where(Function(x) Path.GetFileName(x).All(AddressOf Char.IsDigit))
             Try
-                If File.ReadAllText(Path.Combine(d, "stat")).Split(")"c).Last().Split(" "c)(2) = own AndAlso File.ReadAllText(Path.Combine(d, "cmdline")).Contains(exe) Then
+                Dim cmd = File.ReadAllText(Path.Combine(d, "cmdline")).Replace(ChrW(0), " ").Trim()
+                If File.ReadAllText(Path.Combine(d, "stat")).Split(")"c).Last().Split(" "c)(2) = own AndAlso cmd.Contains(exe) Then
+                    found.Add(cmd)
                     Process.GetProcessById(CInt(Path.GetFileName(d))).Kill()
                 End If
             Catch ex As Exception
             End Try
         Next
-    End Sub
+        Return found
+    End Function
+
+    ' Runs a menu handler and returns the command line of the OC-all-CPUs-Ext.exe it started (ended by its pid).
+    ' Where bin/ holds no OC-all-CPUs-Ext.exe (a run of this file alone), a script that only waits stands in.
+    Private Shared Function ExtCommand(f2 As OCEdit.Form2, handler As String) As String
+        Dim ext = Path.Combine(BinDir, "OC-all-CPUs-Ext.exe")
+        Dim fake = Not File.Exists(ext)
+        If fake Then
+            File.WriteAllText(ext, "#!/bin/sh" & vbLf & "sleep 10" & vbLf)
+            Process.Start("chmod", "+x """ & ext & """").WaitForExit()
+        End If
+        Try
+            Run(f2, handler, Nothing, EventArgs.Empty)
+            For i = 1 To 50
+                Dim seen = EndChildren("OC-all-CPUs-Ext")
+                If seen.Count > 0 Then Return String.Join(vbLf, seen)
+                Threading.Thread.Sleep(100)
+            Next
+            Return ""
+        Finally
+            If fake Then File.Delete(ext)
+        End Try
+    End Function
 
     Private Function NewFile(name As String, text As String) As String
         Dim p = Path.Combine(dir, name)
@@ -173,26 +199,20 @@ Public Class OCEditTests
     End Sub
 
     <Fact>
-    Public Sub OpenDocx_GoesThroughTheConverterHandOver()
+    Public Sub OpenDocx_RunsTheRealConverterAndShowsItsText()
         Dim user = UserDir(Environment.GetEnvironmentVariable("HOME"))
-        Dim docx = NewFile("w.docx", "PK")
-        ' OCPreviewExt's side of the contract: read xmldoc_preview, write ~preview.tmp, clear the key.
-        Dim seen As String = Nothing
-        Dim converter As New Threading.Thread(Sub()
-                                                  For i = 1 To 100
-                                                      seen = GetSetting(App, "Temporary", "xmldoc_preview", "")
-                                                      If seen <> "" Then Exit For
-                                                      Threading.Thread.Sleep(100)
-                                                  Next
-                                                  File.WriteAllText(Path.Combine(user, "~preview.tmp"), "{\rtf1 Vorschau\par}")
-                                                  SaveSetting(App, "Temporary", "xmldoc_preview", "")
-                                              End Sub)
-        converter.Start()
-        Run(F.Form2, "loadAtStart", docx)
-        converter.Join()
+        Dim docx = Path.Combine(dir, "w.docx")
+        Using z = IO.Compression.ZipFile.Open(docx, IO.Compression.ZipArchiveMode.Create), w As New StreamWriter(z.CreateEntry("word/document.xml").Open())
+            w.Write("<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf & "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>Vorschau aus Word</w:t></w:r></w:p></w:body></w:document>")
+        End Using
+        ' loadAtStart starts bin\OCPreviewExt.exe /xmldoc_preview and waits until it clears xmldoc_preview.
+        ' Should the converter not answer, the code's "could not be loaded" box and its Application.Exit must not block the run.
+        Using AnswerMsgBoxes(DialogResult.OK)
+            Run(F.Form2, "loadAtStart", docx)
+        End Using
+        DrainQuit()
         EndChildren("OCPreviewExt.exe")
-        Assert.Equal(docx, seen)
-        Assert.Equal("Vorschau", Txt(F.Form2).Trim())
+        Assert.Contains("Vorschau aus Word", Txt(F.Form2))
         Assert.False(File.Exists(Path.Combine(user, "~preview.tmp")))
     End Sub
 
@@ -526,6 +546,16 @@ Public Class OCEditTests
         Assert.Equal("a" & vbLf & "b", Txt(f2).TrimEnd())
         Run(f2, "ToolStripButton14_Click", Nothing, EventArgs.Empty)
         Assert.Equal("ab", Txt(f2).TrimEnd())
+    End Sub
+
+    <Fact>
+    Public Sub ExtHelpersAndHelp_StartExtWithTheirSwitch()
+        Dim f2 = Load("x.txt", "x")
+        Assert.EndsWith("OC-all-CPUs-Ext.exe /ascii", ExtCommand(f2, "ASCIICodeTabelleToolStripMenuItem_Click"))
+        Assert.EndsWith("OC-all-CPUs-Ext.exe /textbausteine", ExtCommand(f2, "TextbausteineToolStripMenuItem_Click"))
+        Assert.EndsWith("OC-all-CPUs-Ext.exe /eclp", ExtCommand(f2, "ErweiterteZwischenablageToolStripMenuItem_Click"))
+        Assert.EndsWith("OC-all-CPUs-Ext.exe /symbole", ExtCommand(f2, "SymboleUndEmojisToolStripMenuItem_Click"))
+        Assert.EndsWith("OC-all-CPUs-Ext.exe /help44", ExtCommand(f2, "OperationCenterHilfeToolStripMenuItem_Click"))
     End Sub
 
     <Fact>

@@ -5,8 +5,43 @@ Imports Xunit
 ' OC-all-CPUs-Ext.exe: the hub's switches (run from bin/ with a fresh HOME) and the tools behind them
 ' (in-process, through the default form instances the program itself uses).
 Public Class OCx64ExtTests
+    Implements IDisposable
     Private Const App = "Operation Center x64 Platform"
     Private Const Exe = "OC-all-CPUs-Ext.exe"
+
+    ' The suite's exes that ran before this test: a test ends, by pid, each one it caused (the code under
+    ' test starts the real exes of bin/, e.g. /restart starts OC-all-CPUs.exe, Form40 restarts /website).
+    Private ReadOnly before As Dictionary(Of Integer, String) = BinProcesses()
+
+    ' The running processes whose command line names this run's bin/ folder, by pid.
+    Friend Shared Function BinProcesses() As Dictionary(Of Integer, String)
+        Dim d As New Dictionary(Of Integer, String)
+        For Each p In Directory.GetDirectories("/proc")
+            Dim id As Integer
+            Try
+                If Integer.TryParse(Path.GetFileName(p), id) Then d(id) = File.ReadAllText(p & "/cmdline").Replace(vbNullChar, " ")
+            Catch
+            End Try
+        Next
+        Return d.Where(Function(x) x.Value.Contains(BinDir) AndAlso x.Key <> Process.GetCurrentProcess().Id).ToDictionary(Function(x) x.Key, Function(x) x.Value)
+    End Function
+
+    ' After each test: its children are ended, and its forms disposed (an Application.Exit elsewhere would close
+    ' them, and a closing form may ask a question); a MsgBox on the way is answered, a quit message taken up.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each p In BinProcesses().Except(before)
+            Try
+                Process.GetProcessById(p.Key).Kill()
+            Catch
+            End Try
+        Next
+        Using AnswerMsgBoxes(DialogResult.No)
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(OCx64Ext.Form1).Assembly).ToList()
+                f.Dispose()
+            Next
+        End Using
+        DrainQuit()
+    End Sub
 
     ' The program's default form instances, which its forms use among each other.
     Private Shared ReadOnly Property Ext As OCx64Ext.My.MyProject.MyForms
@@ -21,25 +56,6 @@ Public Class OCx64ExtTests
 
     Private Shared Sub Invoke(o As Object, name As String, ParamArray args() As Object)
         o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(o, args)
-    End Sub
-
-    ' A close that called Application.Exit leaves a quit message behind, which would end the next
-    ' modal loop (MsgBox, ShowDialog) of this process at once: a short dialog takes it up.
-    Private Shared Sub DrainQuit()
-        For i = 1 To 5
-            Dim closedByTimer = False
-            Using f As New Form With {.ShowInTaskbar = False, .Opacity = 0}
-                Dim t As New Timer With {.Interval = 50}
-                AddHandler t.Tick, Sub()
-                                       closedByTimer = True
-                                       f.Close()
-                                   End Sub
-                t.Start()
-                f.ShowDialog()
-                t.Dispose()
-            End Using
-            If closedByTimer Then Exit For
-        Next
     End Sub
 
     Private Shared Function TempDir() As String
@@ -233,7 +249,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Text_module_dialog_adds_and_edits_with_line_breaks_kept_as_backslash_n()
-        DrainQuit()
         Ext.Form13.Show()
         Dim n = Ext.Form13.ListView1.Items.Count
         Ext.Form14.Show()
@@ -256,7 +271,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Applications_list_holds_the_start_menu_shortcuts_and_one_becomes_a_bookmark()
-        DrainQuit()
         Dim menu = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Windows", "Start Menu", "Programs")
         Directory.CreateDirectory(menu)
         File.WriteAllText(Path.Combine(menu, "Editor.lnk"), "x")
@@ -276,7 +290,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Search_by_name_lists_the_matching_files_below_the_documents()
-        DrainQuit()
         Dim d = Environment.GetEnvironmentVariable("HOME")
         d = Path.Combine(d, "docs")
         Directory.CreateDirectory(d)
@@ -337,7 +350,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Storage_usage_sorts_sizes_into_folders_and_categories()
-        DrainQuit()
         Dim d = TempDir()
         File.WriteAllBytes(Path.Combine(d, "a.mp3"), New Byte(2047) {})
         File.WriteAllBytes(Path.Combine(d, "letter.docx"), New Byte(1023) {})
@@ -369,7 +381,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Data_recovery_demo_refuses_the_second_use()
-        DrainQuit()
         SaveSetting(App, "Settings", "DrCnt0", "1")
         Dim seen As New List(Of String)
         Ext.Form9.Show()
@@ -449,7 +460,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Search_in_descriptions_finds_the_file_by_its_description()
-        DrainQuit()
         Dim d = Environment.GetEnvironmentVariable("HOME")
         File.WriteAllText(Path.Combine(d, "q3.xlsx"), "x")
         File.WriteAllLines(Path.Combine(d, "Descriptions.oc"), {"q3.xlsx", "quarterly numbers"})
@@ -520,7 +530,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Check_drive_writes_the_chkdsk_batch_with_the_chosen_switches()
-        DrainQuit()
         Ext.Form46.Show()
         Ext.Form46.ComboBox1.Items.Add("D: [Data]")
         Ext.Form46.ComboBox1.SelectedIndex = Ext.Form46.ComboBox1.Items.Count - 1
@@ -535,7 +544,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Download_manager_fetches_the_listed_url_from_a_local_server()
-        DrainQuit()
         Dim port = 18000 + New Random().Next(2000)
         Dim listener As New Net.HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
@@ -568,7 +576,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Duplicate_files_search_lists_the_files_whose_name_is_found_twice()
-        DrainQuit()
         UserDir(Environment.GetEnvironmentVariable("HOME"))
         Dim d = TempDir()
         Directory.CreateDirectory(Path.Combine(d, "sub"))
@@ -618,7 +625,6 @@ Public Class OCx64ExtTests
 
     <Fact>
     Public Sub Website_download_stops_where_robots_txt_disallows_everything()
-        DrainQuit()
         Dim asked As New List(Of String)
         Dim pages As New Dictionary(Of String, String) From {{"/", "<a href='/b.html'>b</a>"}, {"/robots.txt", "User-agent: *" & vbLf & "Disallow: /" & vbLf}}
         Dim listener = Serve(pages, asked)
@@ -632,8 +638,69 @@ Public Class OCx64ExtTests
             Assert.Contains("/", Ext.Form41.listBlocked.Items.Cast(Of Object)().Select(Function(i) i.ToString))
             Assert.Contains("/robots.txt", asked)
             Assert.DoesNotContain("/b.html", asked)
+            ' It starts the tool afresh (ended after the test).
+            Assert.Contains(BinProcesses().Values, Function(c) c.Contains("OC-all-CPUs-Ext.exe /website"))
         Finally
             listener.Stop()
         End Try
+    End Sub
+
+    ' Fills in the file name of the program's save dialog and presses its Save button once it shows.
+    Private Shared Function AnswerSaveDialog(dialog As FileDialog, name As String) As Timer
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim combo = CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox)
+                               If combo Is Nothing OrElse Not combo.Visible Then Exit Sub
+                               combo.Text = name
+                               CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ' Runs a job that ends with Application.Exit and then End, which would end this test process too: a form
+    ' of the test's own, closed by that Application.Exit, aborts the job there, and the abort is taken back.
+    Private Shared Sub RunUntilExit(job As Action)
+        Dim reached = False
+        Using guard As New Form With {.ShowInTaskbar = False, .Opacity = 0}
+            AddHandler guard.FormClosing, Sub()
+                                              reached = True
+                                              Threading.Thread.CurrentThread.Abort()
+                                          End Sub
+            guard.Show()
+            Try
+                job()
+            Catch ex As Exception When reached
+                Threading.Thread.ResetAbort()
+            End Try
+        End Using
+        Assert.True(reached)
+    End Sub
+
+    <Fact>
+    Public Sub Export_writes_the_sorted_file_list_of_the_folder_with_the_chosen_columns()
+        Dim d = TempDir() & "/"
+        File.WriteAllText(d & "b.txt", "12345")
+        File.WriteAllText(d & "a.txt", "abc")
+        File.WriteAllText(d & "c.log", "x")
+        UserDir(Environment.GetEnvironmentVariable("HOME"))
+        SaveSetting(App, "Timestamp", "export", "")
+        SaveSetting(App, "Settings", "Export_Pfad", d)
+        Dim f = Ext.Form54
+        f.initForm()
+        Assert.Equal(d, f.TextBox1.Text)
+        f.TextBox2.Text = "*.txt"
+        f.ComboBox1.SelectedIndex = 0
+        f.CheckBox1.Checked = False
+        f.CheckBox2.Checked = False
+        f.CheckBox3.Checked = True
+        Dim csv = Path.Combine(TempDir(), "list.csv")
+        Using save = AnswerSaveDialog(f.SaveFileDialog1, csv), answer = AnswerMsgBoxes(DialogResult.No)
+            RunUntilExit(Sub() Invoke(f, "LinkLabel2_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left)))
+        End Using
+        Dim lines = File.ReadAllLines(csv)
+        Assert.StartsWith("Name;Gr", lines(0))
+        Assert.Equal({d & "a.txt;3;", d & "b.txt;5;"}, lines.Skip(1).ToArray())
+        Assert.Equal("1", GetSetting(App, "Settings", "Export_Col2"))
     End Sub
 End Class

@@ -4,7 +4,39 @@ Imports Xunit
 
 ' OC-all-CPUs-Ext (003): ASCII table, picture editor, voice input, and the helpers of stubs/.
 Public Class OCx64ExtToolsTests
+    Implements IDisposable
     Private Const App = "Operation Center x64 Platform"
+
+    ' The processes of this run's bin/ before the test: the test ends, by pid, each one it caused.
+    Private ReadOnly before As Dictionary(Of Integer, String) = BinProcesses()
+
+    Private Shared Function BinProcesses() As Dictionary(Of Integer, String)
+        Dim d As New Dictionary(Of Integer, String)
+        For Each p In Directory.GetDirectories("/proc")
+            Dim id As Integer
+            Try
+                If Integer.TryParse(Path.GetFileName(p), id) Then d(id) = IO.File.ReadAllText(p & "/cmdline").Replace(vbNullChar, " ")
+            Catch
+            End Try
+        Next
+        Return d.Where(Function(x) x.Value.Contains(BinDir) AndAlso x.Key <> Process.GetCurrentProcess().Id).ToDictionary(Function(x) x.Key, Function(x) x.Value)
+    End Function
+
+    ' After each test: children ended, the program's forms disposed (a MsgBox on the way answered), a quit message taken up.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each p In BinProcesses().Except(before)
+            Try
+                Process.GetProcessById(p.Key).Kill()
+            Catch
+            End Try
+        Next
+        Using AnswerMsgBoxes(DialogResult.No)
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(OCx64Ext.Form10).Assembly).ToList()
+                f.Dispose()
+            Next
+        End Using
+        DrainQuit()
+    End Sub
 
     ' AllUsersApplicationData of the suite's exes: CommonApplicationData\Company\Product\ProductVersion.
     Private Shared Function AllUsersData() As String
@@ -133,6 +165,44 @@ Public Class OCx64ExtToolsTests
         Assert.True(RunExe(NewHome(), "OCCln.exe", "", 30))
         Assert.False(IO.File.Exists(victim))
         Assert.False(IO.File.Exists(Path.Combine(d, "~cleanup.tmp")))
+    End Sub
+
+    ' In this process AllUsersApplicationData is named after the test runner, not after the suite: while Form4
+    ' hands its files over to OCCln.exe, the runner's folder is a link to the suite's one.
+    Private Shared Function LinkAllUsersData() As Action
+        Dim own = FileIO.SpecialDirectories.AllUsersApplicationData
+        Directory.Move(own, own & ".aside")
+        Process.Start("ln", "-s """ & AllUsersData() & """ """ & own & """").WaitForExit()
+        Return Sub()
+                   Process.Start("rm", """" & own & """").WaitForExit()
+                   Directory.Move(own & ".aside", own)
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Drive_cleanup_hands_the_checked_files_to_the_cleaner_which_deletes_them()
+        Dim victim = Path.Combine(Path.GetTempPath(), "ocx-" & Guid.NewGuid().ToString("N") & ".tmp")
+        IO.File.WriteAllBytes(victim, New Byte(1048575) {})
+        ' is_ws (an installer file) makes Form4 start OCCln.exe directly rather than through explorer.exe.
+        Dim isWs = Path.Combine(OCx64Ext.My.MyProject.Application.Info.DirectoryPath, "is_ws")
+        Dim hadWs = IO.File.Exists(isWs)
+        IO.File.WriteAllText(isWs, "")
+        Dim seen As New List(Of String)
+        Dim unlink = LinkAllUsersData()
+        Try
+            Dim f = OCx64Ext.My.MyProject.Forms.Form4
+            f.CheckedListBox2.Items.Add(victim, True)
+            Using AnswerMsgBoxes(DialogResult.OK, seen)
+                f.GetType().GetMethod("LinkLabel2_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left)})
+            End Using
+        Finally
+            unlink()
+            If Not hadWs Then IO.File.Delete(isWs)
+        End Try
+        Assert.False(IO.File.Exists(victim))
+        Assert.False(IO.File.Exists(Path.Combine(AllUsersData(), "~cleanup.tmp")))
+        ' The report of the space freed.
+        Assert.Single(seen)
     End Sub
 
     <Fact>

@@ -549,6 +549,76 @@ Public Class VELLETECTests
         Assert.EndsWith("explorer https://www.vendor.example/operationcenter/kaufen.php", Launched(Sub() Run(toast, "LinkLabel3_LinkClicked", toast, LeftLink)))
     End Sub
 
+    ' Command() is the process's own command line, and Application.Restart starts the entry exe again: both are
+    ' run in a child process whose entry exe (written here, beside VELLETEC.exe) calls the given Shared Sub of
+    ' this class, which takes the window behind the gates as Quick() does. Returns the child's output.
+    Private Shared Function Host(method As String, args As String, home As String, Optional after As Action = Nothing) As String
+        Dim name = "velletec-host-" & Guid.NewGuid().ToString("N")
+        Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New AssemblyName(name), Emit.AssemblyBuilderAccess.Save, BinDir)
+        Dim tb = ab.DefineDynamicModule(name, name & ".exe").DefineType("Host", TypeAttributes.Public)
+        Dim main = tb.DefineMethod("Main", MethodAttributes.Public Or MethodAttributes.Static, Nothing, Type.EmptyTypes)
+        main.SetCustomAttribute(New Emit.CustomAttributeBuilder(GetType(STAThreadAttribute).GetConstructor(Type.EmptyTypes), {}))
+        main.GetILGenerator().Emit(Emit.OpCodes.Call, GetType(VELLETECTests).GetMethod(method))
+        main.GetILGenerator().Emit(Emit.OpCodes.Ret)
+        tb.CreateType()
+        ab.SetEntryPoint(main, Emit.PEFileKinds.WindowApplication)
+        ab.Save(name & ".exe")
+        File.Copy(Path.Combine(BinDir, "VELLETEC.exe.config"), Path.Combine(BinDir, name & ".exe.config"))
+        Try
+            Assert.True(RunExe(home, name & ".exe", args, 60))
+            If after IsNot Nothing Then after()
+            Return RunOutput.ToString()
+        Finally
+            For Each d In Directory.GetDirectories("/proc")
+                Try
+                    If File.ReadAllText(d & "/cmdline").Contains(name) Then Process.GetProcessById(CInt(Path.GetFileName(d))).Kill()
+                Catch
+                End Try
+            Next
+            File.Delete(Path.Combine(BinDir, name & ".exe"))
+            File.Delete(Path.Combine(BinDir, name & ".exe.config"))
+        End Try
+    End Function
+
+    Public Shared Sub MaintenanceHost()
+        ' Not the first start (the switch is read only then), no cleanup check.
+        SaveSetting(App, "Settings", "VELLETEC1st_run", "0")
+        SaveSetting(App, "Settings", "Bereinigung", "0")
+        Dim f = Quick()
+        Pump(1000)
+        Console.WriteLine("maintenance: " & String.Join(" ", f.Panel1.Visible, f.Panel3.Visible, f.Panel5.Visible, f.LinkLabel23.Visible, f.maintenancePanel.Visible, f.maintenancePanel.Top = f.Header.Top + f.Header.Height, f.WindowState))
+        Environment.Exit(0)
+    End Sub
+
+    Public Shared Sub RestartHost()
+        If GetSetting(App, "Temporary", "VELLETEC_Quick") = "1" Then
+            File.WriteAllText(Path.Combine(Docs(), "restarted"), "args:" & Command())
+            Environment.Exit(0)
+        End If
+        Dim f = Quick()
+        f.WindowState = FormWindowState.Normal
+        SaveSetting(App, "Settings", "gui_colorR3", "10")
+        Run(f, "Timer4_Tick", f, EventArgs.Empty)
+        Console.WriteLine("restart called")
+        Environment.Exit(0)
+    End Sub
+
+    <Fact>
+    Public Sub Maintenance_switch_opens_only_the_maintenance_panel()
+        Dim outp = Host("MaintenanceHost", "/maintenance", NewHome())
+        Assert.Contains("maintenance: False False False False True True Normal", outp)
+        Assert.Contains("maintenance: True True True False False False", Host("MaintenanceHost", "", NewHome()))
+    End Sub
+
+    <Fact>
+    Public Sub Design_change_restarts_the_window()
+        Dim home = NewHome()
+        Dim marker = Path.Combine(UserDir(home), "restarted")
+        Host("RestartHost", "/x", home, Sub() Pump(30000, Function() File.Exists(marker)))
+        Assert.Equal("args:/x", File.ReadAllText(marker))
+        Assert.Equal("1", ReadReg(home, "Settings", "VELLETEC_normal"))
+    End Sub
+
     ' A small RSS feed with its robots.txt from 127.0.0.1, served while the test runs.
     Private Class FeedServer
         Implements IDisposable
