@@ -17,10 +17,10 @@ Public Class Form15
         If Form64.isOn.Text = "1" Then
             Me.BackColor = Form64.BackColor
         End If
-        ' The popup opens at the mouse, inside the main window.
+        ' The popup opens in the middle of the main window.
         Me.StartPosition = FormStartPosition.Manual
-        Me.Left = Math.Max(Form1.Left, Cursor.Position.X - Me.Width \ 2)
-        Me.Top = Math.Max(Form1.Top, Cursor.Position.Y - 20)
+        Me.Left = Form1.Left + (Form1.Width - Me.Width) \ 2
+        Me.Top = Form1.Top + (Form1.Height - Me.Height) \ 2
         Me.TopMost = True
     End Sub
 
