@@ -6,9 +6,6 @@
 Module Main
 
     Sub Main()
-        ' Mono writes a program's settings to disk up to 3 s after SaveSetting, and the caller saves EAA just before
-        ' it starts this program: wait until they can be read here.
-        Threading.Thread.Sleep(3500)
         Dim f As String = FileIO.SpecialDirectories.AllUsersApplicationData & "\~exec_as_admin.tmp"
         Try
             Dim lines() As String = IO.File.ReadAllLines(f)
