@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Xml.Linq
 
 
@@ -6,6 +7,27 @@ Imports System.Xml.Linq
 ' and answering a MsgBox that the code under test shows.
 Public Module Helpers
     Public ReadOnly BinDir As String = Path.GetDirectoryName(GetType(Helpers).Assembly.Location)
+
+    ' AllUsersApplicationData of the suite's exes: CommonApplicationData\Company\Product\ProductVersion.
+    Public Function AllUsersData() As String
+        Dim asm = GetType(OCx64Ext.Form10).Assembly
+        Dim d = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Operation Center", "Operation Center x64 Platform",
+                             asm.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion)
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ' In this process AllUsersApplicationData is named after the test runner, not after the suite: while a program
+    ' hands its files over to a helper exe, the runner's folder is a link to the suite's one.
+    Public Function LinkAllUsersData() As Action
+        Dim own = FileIO.SpecialDirectories.AllUsersApplicationData
+        Directory.Move(own, own & ".aside")
+        Process.Start("ln", "-s """ & AllUsersData() & """ """ & own & """").WaitForExit()
+        Return Sub()
+                   Process.Start("rm", """" & own & """").WaitForExit()
+                   Directory.Move(own & ".aside", own)
+               End Sub
+    End Function
 
     ' A new empty folder to serve as HOME (registry, MyDocuments) of a started program.
     Public Function NewHome() As String

@@ -38,15 +38,6 @@ Public Class OCx64ExtToolsTests
         DrainQuit()
     End Sub
 
-    ' AllUsersApplicationData of the suite's exes: CommonApplicationData\Company\Product\ProductVersion.
-    Private Shared Function AllUsersData() As String
-        Dim asm = GetType(OCx64Ext.Form10).Assembly
-        Dim d = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Operation Center", App,
-                             asm.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion)
-        Directory.CreateDirectory(d)
-        Return d
-    End Function
-
     Private Shared Function Seconds(Optional back As Integer = 0) As String
         Return CStr(Fix((DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalSeconds) - back)
     End Function
@@ -166,18 +157,6 @@ Public Class OCx64ExtToolsTests
         Assert.False(IO.File.Exists(victim))
         Assert.False(IO.File.Exists(Path.Combine(d, "~cleanup.tmp")))
     End Sub
-
-    ' In this process AllUsersApplicationData is named after the test runner, not after the suite: while Form4
-    ' hands its files over to OCCln.exe, the runner's folder is a link to the suite's one.
-    Private Shared Function LinkAllUsersData() As Action
-        Dim own = FileIO.SpecialDirectories.AllUsersApplicationData
-        Directory.Move(own, own & ".aside")
-        Process.Start("ln", "-s """ & AllUsersData() & """ """ & own & """").WaitForExit()
-        Return Sub()
-                   Process.Start("rm", """" & own & """").WaitForExit()
-                   Directory.Move(own & ".aside", own)
-               End Sub
-    End Function
 
     <Fact>
     Public Sub Drive_cleanup_hands_the_checked_files_to_the_cleaner_which_deletes_them()

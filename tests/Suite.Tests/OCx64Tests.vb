@@ -286,15 +286,30 @@ Public Class OCx64Tests
     ' --- X-05 open / run, X-06 view / edit ---
 
     <Fact>
-    Public Sub Run_as_administrator_writes_the_hand_over_file_for_the_admin_helper()
-        Dim dir = Folder("tool.exe")
+    Public Sub Run_as_administrator_runs_the_file_through_the_admin_helper()
+        Dim dir = Folder()
+        Dim marker = Path.Combine(Root, Guid.NewGuid().ToString("N"))
+        File.WriteAllText(dir & "tool.bat", "#!/bin/sh" & vbLf & "touch '" & marker & "'" & vbLf)
+        Process.Start("chmod", "+x """ & dir.Replace("\", "/") & "tool.bat""").WaitForExit()
         Dim f = MainForm()
-        Pane(1, dir, "tool.exe")
-        f.AlsAdministratorAusführenToolStripMenuItem.PerformClick()
-        Dim hand = FileIO.SpecialDirectories.AllUsersApplicationData & "/~exec_as_admin.tmp"
-        Assert.Equal(dir & "tool.exe", File.ReadAllLines(hand)(0))
-        Assert.Equal(New FileInfo(hand).Length.ToString(), GetSetting(App, "Temporary", "EAA", ""))
-        Assert.NotNull(Started("explorer.exe", "OC-all-CPUs-A.exe"))
+        ' The entry is shown for .exe and .bat files; the .bat here is a shell script.
+        Pane(1, dir, "tool.bat")
+        ' explorer.exe opens the helper exe it is given, as Windows does; the helper is the real one in bin/.
+        Dim explorer = Path.Combine(FakeDir, "explorer.exe")
+        File.WriteAllText(explorer, "#!/bin/sh" & vbLf & "exec mono ""$1""" & vbLf)
+        Dim unlink = LinkAllUsersData()
+        Try
+            f.AlsAdministratorAusführenToolStripMenuItem.PerformClick()
+            Dim until = DateTime.Now.AddSeconds(20)
+            Do Until File.Exists(marker) OrElse DateTime.Now > until
+                Pump(100)
+            Loop
+        Finally
+            unlink()
+            Recorder(explorer)
+        End Try
+        Assert.True(File.Exists(marker))
+        Assert.False(File.Exists(Path.Combine(AllUsersData(), "~exec_as_admin.tmp")))
     End Sub
 
     <Fact>
