@@ -405,7 +405,7 @@ FolderSelection:
                 Dim y As Integer
                 z = ""
                 For y = Len(OpenFileDialog1.FileNames(i).ToString) To 1 Step -1
-                    If Strings.Right(Strings.Left(OpenFileDialog1.FileNames(i).ToString, y), 1) = "\" Then
+                    If Strings.Right(Strings.Left(OpenFileDialog1.FileNames(i).ToString, y), 1) = "\" Or Strings.Right(Strings.Left(OpenFileDialog1.FileNames(i).ToString, y), 1) = "/" Then
                         z = Strings.Right(OpenFileDialog1.FileNames(i).ToString, Len(OpenFileDialog1.FileNames(i).ToString) - y)
                         Exit For
                     End If

@@ -268,7 +268,10 @@ Public Class Form12
                     ' Err is cleared before each save so that only an error from this save sets
                     ' CopyFailed.
                     Err.Clear()
-                    newImageF.Save(Form14.TextBox1.Text + pfadKurz + "_conv.bmp", Imaging.ImageFormat.Bmp)
+                    ' Saved through a stream: under Mono GDI+ opens a path by itself, past MONO_IOMAP.
+                    Using cfs As IO.FileStream = IO.File.Create(Form14.TextBox1.Text + pfadKurz + "_conv.bmp")
+                        newImageF.Save(cfs, Imaging.ImageFormat.Bmp)
+                    End Using
                     If Err.Number > 0 Then
                         CopyFailed = 1
                     End If
@@ -307,7 +310,9 @@ Public Class Form12
                         myEncoderParameter = New EncoderParameter(myEncoder, 70)
                     End If
                     myEncoderParameters.Param(0) = myEncoderParameter
-                    newImageF.Save(Form14.TextBox1.Text + pfadKurz + "_conv.jpg", jpgEncoder, myEncoderParameters)
+                    Using cfs As IO.FileStream = IO.File.Create(Form14.TextBox1.Text + pfadKurz + "_conv.jpg")
+                        newImageF.Save(cfs, jpgEncoder, myEncoderParameters)
+                    End Using
                     If Err.Number > 0 Then
                         CopyFailed = 1
                     End If
@@ -318,7 +323,9 @@ Public Class Form12
                 '
                 If Form14.ComboBox1.Text = "PNG (*.png)" Then
                     Err.Clear()
-                    newImageF.Save(Form14.TextBox1.Text + pfadKurz + "_conv.png", Imaging.ImageFormat.Png)
+                    Using cfs As IO.FileStream = IO.File.Create(Form14.TextBox1.Text + pfadKurz + "_conv.png")
+                        newImageF.Save(cfs, Imaging.ImageFormat.Png)
+                    End Using
                     If Err.Number > 0 Then
                         CopyFailed = 1
                     End If

@@ -433,11 +433,9 @@ beginndateicheck:
         End If
 
 
-        ' The stream stays open until all property items have been read; it is closed only after
-        ' the loop.
-        Dim fs As New FileStream(ItemSelected, FileMode.Open, FileAccess.Read)
-
-        Form4.tempField.Image = Image.FromStream(fs, False, False)
+        ' Read from the file, since under Mono an image read from a stream carries no property
+        ' items. The file stays open until all of them have been read; it is released after the loop.
+        Form4.tempField.Image = Image.FromFile(ItemSelected.Replace("\", IO.Path.DirectorySeparatorChar))
 
         createAbbrechen = 1
 
@@ -514,7 +512,7 @@ beginndateicheck:
                 End If
             End If
         Next
-        fs.Close()
+        Form4.tempField.Image.Dispose()
 
         ' Only slots 1 to 7 are listed, so a tag missing from the file still shows its label with
         ' no value.

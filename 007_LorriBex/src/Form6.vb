@@ -152,7 +152,7 @@ Public Class Form6
                 End If
             Else
                 ' Disabled while the blocking request runs; every early Exit Sub below enables it
-                ' again, and the success path closes the form.
+                ' again, and so does the success path before it closes the form.
                 Me.Enabled = False
 
                 If (LCase(Microsoft.VisualBasic.Strings.Left(TextBox1.Text, 7)) = "http://") Or (LCase(Microsoft.VisualBasic.Strings.Left(TextBox1.Text, 8)) = "https://") Then
@@ -269,6 +269,8 @@ Public Class Form6
                     Form3.EinlesenLokal()
 
                 End If
+                ' Mono ignores Close on a disabled modal form.
+                Me.Enabled = True
                 Me.Close()
             End If
         End If

@@ -76,7 +76,8 @@ Public Class Form8
         Dim aryDi As IO.DirectoryInfo() = di.GetDirectories("*", SearchOption.TopDirectoryOnly)
         For Each fi In aryDi
 
-            newp = fi.FullName
+            ' Built from p, so that it starts as dirPath does (FullName gives "/" under Mono).
+            newp = p & fi.Name
 
             If Strings.Right(newp, 1) = "\" Then
             Else

@@ -371,13 +371,24 @@ Public Class LorriBexTests
     <Fact>
     Public Sub Single_URL_import_downloads_the_image_and_shows_its_folder()
         Dim dest = Pics()
-        Using site As New WebSite
-            Dim f6 = LorriBex.My.MyProject.Forms.Form6
-            f6.TextBox1.Text = site.Url & "img/b.png"
-            f6.TextBox2.Text = dest
-            Run(f6, "Button1_Click", f6, EventArgs.Empty)
+        Dim f6 = LorriBex.My.MyProject.Forms.Form6
+        Dim closing = False, closedByJob = False
+        Dim h As FormClosingEventHandler = Sub() closing = True
+        AddHandler f6.FormClosing, h
+        Using site As New WebSite, t = WhenShown(Function() f6, Sub()
+                                                               f6.TextBox1.Text = site.Url & "img/b.png"
+                                                               f6.TextBox2.Text = dest
+                                                               f6.Button1.PerformClick()
+                                                               closedByJob = closing
+                                                               f6.Enabled = True
+                                                               f6.Close()
+                                                           End Sub)
+            f6.initForm()
+            f6.ShowDialog()
         End Using
+        RemoveHandler f6.FormClosing, h
         Assert.Equal({"b.png"}, Names())
+        Assert.True(closedByJob)
     End Sub
 
     <Fact>
@@ -389,7 +400,8 @@ Public Class LorriBexTests
         F3.AlleAuswählen()
         Dim f14 = LorriBex.My.MyProject.Forms.Form14
         Using WhenShown(Function() f14, Sub()
-                                            f14.TextBox1.Text = out
+                                            ' As the folder dialog gives it; the form adds "\".
+                                            f14.TextBox1.Text = d & "../out"
                                             f14.ComboBox1.Text = "PNG (*.png)"
                                             f14.RadioButton2.Checked = True
                                             f14.ComboBox2.Text = "50 %"
@@ -405,9 +417,17 @@ Public Class LorriBexTests
 
     <Fact>
     Public Sub EXIF_dialog_gets_the_seven_EXIF_lines_of_the_photo()
-        ' Mono's GDI+ gives no EXIF items for images read from a stream, as the code reads them, so
-        ' only the lines' labels can be checked here.
-        Dim d = Pics("e.png")
+        ' A JPEG whose EXIF block holds the camera maker "Cam" and orientation 6.
+        Dim d = Pics()
+        Dim ms As New MemoryStream()
+        Using b As New Bitmap(8, 8)
+            b.Save(ms, Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim jpg = ms.ToArray()
+        Dim tiff As Byte() = {&H49, &H49, &H2A, 0, 8, 0, 0, 0, 2, 0, &HF, 1, 2, 0, 4, 0, 0, 0, &H43, &H61, &H6D, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+        Dim app1 = Text.Encoding.ASCII.GetBytes("Exif" & vbNullChar & vbNullChar).Concat(tiff).ToArray()
+        Dim seg = New Byte() {&HFF, &HE1, CByte((app1.Length + 2) >> 8), CByte((app1.Length + 2) And 255)}.Concat(app1)
+        File.WriteAllBytes(d & "e.jpg", jpg.Take(2).Concat(seg).Concat(jpg.Skip(2)).ToArray())
         Show(d)
         SelectOne(0)
         Dim f13 = LorriBex.My.MyProject.Forms.Form13
@@ -418,7 +438,7 @@ Public Class LorriBexTests
                                         End Sub)
             Run(F3, "ToolStripButton14_Click", F3, EventArgs.Empty)
         End Using
-        Assert.Equal({"Kamerahersteller: ", "Kameramodell: ", "Softwareversion: ", "Aufnahmedatum: ", "Objektivhersteller: ", "Objektivmodell: ", "Blitz: "}, lines)
+        Assert.Equal({"Kamerahersteller: Cam", "Kameramodell: ", "Softwareversion: ", "Aufnahmedatum: ", "Objektivhersteller: ", "Objektivmodell: ", "Blitz: "}, lines)
     End Sub
 
     <Fact>
@@ -479,6 +499,8 @@ Public Class LorriBexTests
     <Fact>
     Public Sub Search_shortcut_lists_the_photos_found_as_search_result()
         Dim d = Pics("a.png", "b.bmp")
+        Directory.CreateDirectory(d & "sub")
+        File.Copy(d & "a.png", d & "sub/c.png")
         Show(Pics())
         Dim f9 = LorriBex.My.MyProject.Forms.Form9
         Using WhenShown(Function() f9, Sub()
@@ -488,7 +510,7 @@ Public Class LorriBexTests
             F3.SearchToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal("Suchergebnis", F4.Location.Text)
-        Assert.Equal({"a.png", "b.bmp"}, Names().OrderBy(Function(n) n).ToArray())
+        Assert.Equal({"a.png", "b.bmp", "c.png"}, Names().OrderBy(Function(n) n).ToArray())
     End Sub
 
     <Fact>
@@ -704,6 +726,7 @@ Public Class LorriBexTests
             Run(f11, "Button1_Click", f11, EventArgs.Empty)
         End Using
         Assert.True(File.Exists(dest & "Karte_00001.png"), String.Join("|", seen) & f11.ListBox1.Text)
+        Assert.Empty(seen)
     End Sub
 
     <Fact>
