@@ -204,7 +204,7 @@ exitnow:
 
     Private Sub DieseKlammernToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DieseKlammernToolStripMenuItem.Click
 
-        ' On Error Resume Next
+        On Error Resume Next
 
         If isCSV = 1 Then Exit Sub 'do not perform in pure CSV text
         Dim savestart, savelen

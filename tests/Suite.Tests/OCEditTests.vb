@@ -374,6 +374,16 @@ Public Class OCEditTests
         Assert.Equal(7, f2.RichTextBox1.SelectionStart)
     End Sub
 
+    <Fact>
+    Public Sub BracketJump_WithNoBracketAtTheStart_KeepsTheCaret()
+        Dim f2 = Load("b0.txt", "abc")
+        f2.RichTextBox1.Select(0, 0)
+        Run(f2, "DieseKlammernToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Run(f2, "DieseKlammernselToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(0, f2.RichTextBox1.SelectionStart)
+        Assert.Equal(0, f2.RichTextBox1.SelectionLength)
+    End Sub
+
     ' --- View, highlighting, Extras ---
 
     <Fact>
