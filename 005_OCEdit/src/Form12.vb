@@ -39,6 +39,8 @@ Public Class Form12
 
         End If
 
+        ' -1, so that the first search starts at the text's first character.
+        tempfind1 = -1
         Do
             ' InStr is 1-based and SelectionStart 0-based, so a break found at p is selected from
             ' p - 1.

@@ -384,6 +384,26 @@ Public Class OCEditTests
         Assert.Equal(0, f2.RichTextBox1.SelectionLength)
     End Sub
 
+    ' Form12 from its two buttons; the first break of each text is at position 2. (Under Mono the
+    ' RTF round trip adds an empty last line, which gets the text too.)
+    <Fact>
+    Public Sub TextAtStartAndEndOfEveryLine_ReachesEveryLine()
+        Dim f2 = Load("p.txt", "x" & vbLf & "y" & vbLf & "z")
+        Dim add = Sub(button As String)
+                      Using WhenShown(Of OCEdit.Form12)(Sub(d)
+                                                            d.TextBox1.Text = "#"
+                                                            d.Button1.PerformClick()
+                                                        End Sub)
+                          Run(f2, button, Nothing, EventArgs.Empty)
+                      End Using
+                  End Sub
+        add("ToolStripButton9_Click")
+        Assert.StartsWith("#x" & vbLf & "#y" & vbLf & "#z", Txt(f2))
+        f2.RichTextBox1.Text = "a" & vbLf & "bb" & vbLf & "cc"
+        add("ToolStripButton19_Click")
+        Assert.StartsWith("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
+    End Sub
+
     ' --- View, highlighting, Extras ---
 
     <Fact>
