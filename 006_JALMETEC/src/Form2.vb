@@ -54,7 +54,7 @@ Public Class Form2
     Private Sub Form2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
         If wentThruOK = 1 Then Exit Sub
-        Application.Exit()
+        End
     End Sub
 
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load

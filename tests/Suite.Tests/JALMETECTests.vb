@@ -250,6 +250,26 @@ Public Class JALMETECTests
         Assert.Equal("1", ReadReg(home, "Settings", "Passive_FTP"))
     End Sub
 
+    <Fact>
+    Public Sub Cancel_in_the_login_dialog_ends_the_program_at_once()
+        Dim home = NewHome()
+        SeedReg(home, "Settings", "Day", "1")
+        SeedReg(home, "Settings", "LastDirectory_FTP", local & "/")
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(BinDir, "JALMETEC.exe") & """") With {.UseShellExecute = False, .RedirectStandardError = True, .WorkingDirectory = BinDir}
+        psi.EnvironmentVariables("HOME") = home
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p = Process.Start(psi)
+            ' Read, so that a long trace on stderr cannot stall the program.
+            p.BeginErrorReadLine()
+            ' The user's part: a click on Abbrechen once the dialog is shown.
+            Process.Start(New ProcessStartInfo("/bin/sh", "-c ""for i in $(seq 60); do B=$(xdotool search --onlyvisible --name '^Abbrechen$' | head -1); [ $B ] && break; sleep 0.5; done; sleep 1; xdotool mousemove --window $B 10 10 click 1""") With {.UseShellExecute = False}).WaitForExit(40000)
+            Dim ended = p.WaitForExit(10000)
+            If Not ended Then p.Kill()
+            Assert.True(ended)
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
     ' The program's own start in this process (licence state of a trial user): Form1's Load and
     ' Timer1 open the login dialog, which is filled in and confirmed.
     Private Function StartAndLogIn() As JALMETEC.Form1
