@@ -75,12 +75,12 @@ Partial Public Class Form1
         If ListView1.SelectedItems.Count = 1 Then
             selectedClick = ListView1.SelectedItems(0).Text
             If selectedClick = ".." Then
-                ' The path always ends in "\". Scanning back from its second-to-last character
-                ' finds the parent. For example, "C:\a\b\" has length 7; i=6 gives "C:\a\b", and
-                ' i=5 gives "C:\a\", which ends in "\". At "C:\" no earlier "\" exists, so nothing
-                ' changes.
+                ' The path always ends in "\" (or "/" in Linux form). Scanning back from its
+                ' second-to-last character finds the parent. For example, "C:\a\b\" has length 7;
+                ' i=6 gives "C:\a\b", and i=5 gives "C:\a\", which ends in "\". At "C:\" no
+                ' earlier "\" exists, so nothing changes.
                 For i As Object = Len(Form3.locationLocal.Text) - 1 To 1 Step -1
-                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Then
+                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "/" Then
                         Form3.locationLocal.Text = Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i)
                         EinlesenLokal()
                         Exit For
@@ -210,7 +210,7 @@ Partial Public Class Form1
                 ' Backspace does not climb above OneDrive or the three stored cloud folders.
                 If HeaderTitle1.Text = "OneDrive\" Or HeaderTitle1.Text = result0(1) & "\" Or HeaderTitle1.Text = result1(1) & "\" Or HeaderTitle1.Text = result2(1) & "\" Then Exit Sub
                 For i = Len(Form3.locationLocal.Text) - 1 To 1 Step -1
-                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Then
+                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "/" Then
                         Form3.locationLocal.Text = Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i)
                         EinlesenLokal()
                         Exit For

@@ -231,7 +231,7 @@ Partial Public Class Form1
             Next i
         Else
             For i As Integer = Microsoft.VisualBasic.Len(Form3.locationLocal.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "/" Then
                     Form3.locationLocal.Text = Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i)
                     EinlesenLokal()
                     Exit For

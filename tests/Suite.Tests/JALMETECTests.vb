@@ -404,6 +404,24 @@ Public Class JALMETECTests
         Assert.Contains("inner.txt", Names(F.Form1.ListView1))
     End Sub
 
+    ' "..", Backspace and the up button on a local folder in Linux form ("/" separators).
+    <Fact>
+    Public Sub Going_up_from_a_local_folder_given_with_slashes()
+        Directory.CreateDirectory(Path.Combine(local, "a", "b"))
+        Login()
+        F.Form3.locationLocal.Text = local & "/a/b/"
+        F.Form1.EinlesenLokal()
+        SelectOnly(F.Form1.ListView1, "..")
+        Run(F.Form1, "ListView1_DoubleClick", F.Form1, EventArgs.Empty)
+        Assert.Equal(local & "/a/", F.Form3.locationLocal.Text)
+        Run(F.Form1, "ListView1_KeyDown", F.Form1.ListView1, New KeyEventArgs(Keys.Back))
+        Assert.Equal(local & "/", F.Form3.locationLocal.Text)
+        SelectOnly(F.Form1.ListView1, "a")
+        Run(F.Form1, "ListView1_DoubleClick", F.Form1, EventArgs.Empty)
+        F.Form1.Übergeordnet()
+        Assert.Equal(local & "/", F.Form3.locationLocal.Text)
+    End Sub
+
     <Fact>
     Public Sub Upload_copies_the_selected_local_file_to_the_server()
         File.WriteAllText(Path.Combine(local, "up.txt"), "upload")
