@@ -299,8 +299,10 @@ Partial Public Class Form1
             mp3.Play()
         End If
         Form3.Timer3.Enabled = True
-        ' ShowDialog blocks, so this method returns only after Form3 is closed.
+        ' ShowDialog blocks, so this method returns only after Form3 is closed. Mono then destroys
+        ' its handle, which the watcher needs; initForm makes it again.
         Form3.ShowDialog()
+        Form3.initForm()
     End Sub
 
     Private Sub Sym3_MouseDown(sender As Object, e As MouseEventArgs) Handles Sym3.MouseDown
@@ -337,6 +339,7 @@ Partial Public Class Form1
         End If
         Form3.Timer3.Enabled = True
         Form3.ShowDialog()
+        Form3.initForm()
     End Sub
 
     Private Sub LinkLabel34_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel34.LinkClicked

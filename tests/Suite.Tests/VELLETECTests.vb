@@ -362,6 +362,12 @@ Public Class VELLETECTests
         Dim cmd = InForm3(Sub() f.Sym2_Cl(1), items)
         Assert.Equal({doc}, items)
         Assert.EndsWith("explorer.exe " & doc, cmd)
+        ' A file changed after the first opening is listed at the second.
+        Dim doc2 = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "later.csv")
+        File.WriteAllText(doc2, "x")
+        Pump(5000, Function() t3.ListView2.Items.Count > 1)
+        InForm3(Sub() f.Sym2_Cl(1), items)
+        Assert.Contains(doc2, items)
     End Sub
 
     Private Shared Sub Bookmark(name As String, target As String, Optional sum As String = Nothing)
