@@ -246,6 +246,7 @@ Partial Public Class Form1
         ' Shell returns without waiting for the started program, so the wait cursor shows only
         ' briefly.
         Me.Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /pc", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -388,6 +389,7 @@ Partial Public Class Form1
         If Me.WindowState = FormWindowState.Minimized Then Exit Sub
         Me.WindowState = FormWindowState.Minimized
         Me.Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /checkdrive", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub

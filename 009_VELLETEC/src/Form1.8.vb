@@ -203,6 +203,7 @@ Partial Public Class Form1
     Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe /help83", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub

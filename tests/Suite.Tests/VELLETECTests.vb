@@ -318,6 +318,18 @@ Public Class VELLETECTests
         Assert.EndsWith("OC-all-CPUs-Ext.exe /help83", Launched(Sub() Run(f, "HelpToolStripMenuItem_Click", f, EventArgs.Empty)))
     End Sub
 
+    ' "Close all" leaves Quit_all at 1; the tool started by these links would quit at once.
+    <Fact>
+    Public Sub PC_info_drive_check_and_help_clear_Quit_all()
+        Dim f = Quick()
+        For Each act In New Action() {Sub() Click(f, "LinkLabel16_LinkClicked"), Sub() Click(f, "LinkLabel18_LinkClicked"),
+                                      Sub() Launched(Sub() Run(f, "HelpToolStripMenuItem_Click", f, EventArgs.Empty))}
+            SaveSetting(App, "Temporary", "Quit_all", "1")
+            act()
+            Assert.Equal("", GetSetting(App, "Temporary", "Quit_all"))
+        Next
+    End Sub
+
     <Fact>
     Public Sub Change_date_and_time_calls_the_control_panel()
         Dim f = Quick()
