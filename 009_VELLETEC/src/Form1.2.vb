@@ -54,13 +54,13 @@ Partial Public Class Form1
         End If
 
         Dim rssCatchUrl As String
-        ' This stops a second run from starting while one is in progress. The flag is cleared only
-        ' on the normal finish.
+        ' This stops a second run from starting while one is in progress. The flag is cleared on the
+        ' normal finish and on the operator's refusal.
         If insideReadingFeed = 1 Then Exit Sub
         insideReadingFeed = 1
-        ' This flag stays set while the feed is being fetched and parsed, and it is cleared only
-        ' on the normal finish. If a run stops partway, the next call finds it set and disables
-        ' the feed.
+        ' This flag stays set while the feed is being fetched and parsed, and it is cleared on the
+        ' normal finish and on the operator's refusal. If a run stops partway, the next call finds
+        ' it set and disables the feed.
         SaveSetting("Operation Center x64 Platform", "Temporary", "RSS_failed", CStr(1))
 
         Dim slashCnt As Integer = 0
@@ -96,6 +96,8 @@ Partial Public Class Form1
             Else
                 MsgBox("Der ausgewählte RSS-Feed kann seitens des Betreibers nicht in Operation Center angezeigt werden.", MsgBoxStyle.Critical, Me.Text)
             End If
+            DeleteSetting("Operation Center x64 Platform", "Temporary", "RSS_failed")
+            insideReadingFeed = 0
             Exit Sub
         End If
 
@@ -492,7 +494,8 @@ REM Signalton ausgeben.
                 End If
             End If
 
-            ' This is the only place that clears both the failure flag and the reentry flag.
+            ' This and the operator's refusal above are the places that clear both the failure flag
+            ' and the reentry flag.
             DeleteSetting("Operation Center x64 Platform", "Temporary", "RSS_failed")
             insideReadingFeed = 0
             Exit Sub

@@ -273,6 +273,11 @@ Partial Public Class Form1
                 readRSSFeed(thisURL)
                 refreshCnt = 0
             End If
+            If GetSetting("Operation Center x64 Platform", "Settings", "RSS_refresh", "60") = "60" And refreshCnt >= 60 Then
+                Dim thisURL = GetSetting("Operation Center x64 Platform", "Settings", "RSS_URL", "")
+                readRSSFeed(thisURL)
+                refreshCnt = 0
+            End If
             Exit Sub
         End If
         ' Wraps to the first headline. With no items, setting index 0 raises and the error is

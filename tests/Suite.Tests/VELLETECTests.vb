@@ -208,6 +208,42 @@ Public Class VELLETECTests
     End Sub
 
     <Fact>
+    Public Sub RSS_feed_refused_by_its_robots_txt_is_read_again_later()
+        Dim f = Quick()
+        ' The window's own first read (Timer1) is over before this one.
+        Pump(3000, Function() Not f.Timer1.Enabled)
+        Using server As New FeedServer()
+            server.Robots = "#disallow_oc_rss_agent"
+            Dim seen As New List(Of String)
+            Using AnswerMsgBoxes(DialogResult.OK, seen)
+                f.readRSSFeed(server.Url & "feed.xml")
+            End Using
+            Assert.NotEmpty(seen)
+            Assert.Equal("", GetSetting(App, "Temporary", "RSS_failed"))
+            server.Robots = "User-agent: *"
+            f.Meldungen.Items.Clear()
+            f.readRSSFeed(server.Url & "feed.xml")
+            Assert.Equal(2, f.Meldungen.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RSS_feed_set_to_60_minutes_is_refreshed_in_the_60th()
+        Dim f = Quick()
+        Using server As New FeedServer()
+            SaveSetting(App, "Settings", "RSS_URL", server.Url & "feed.xml")
+            SaveSetting(App, "Settings", "RSS_refresh", "60")
+            f.Meldungen.Items.Clear()
+            GetType(Form1).GetField("refreshCnt", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 59)
+            GetType(Form1).GetField("refreshLastMin", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, "")
+            Run(f, "Timer2_Tick", f, EventArgs.Empty)
+            Forget("Settings", "RSS_refresh")
+            Forget("Settings", "RSS_URL")
+            Assert.Equal(2, f.Meldungen.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Settings_dialog_saves_and_applies()
         Dim f = Quick()
         Dim s = Global.VELLETEC.My.MyProject.Forms.Form2
@@ -642,6 +678,7 @@ Public Class VELLETECTests
         Implements IDisposable
         Private ReadOnly listener As New HttpListener()
         Public ReadOnly Url As String
+        Public Robots As String = "User-agent: *"
 
         Public Sub New()
             Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -662,7 +699,7 @@ Public Class VELLETECTests
                         "<?xml version=""1.0""?><rss><channel><title>T</title><copyright>Test Feed</copyright>" &
                         "<item><title>First news</title><link>" & Url & "one</link></item>" &
                         "<item><title>Second news</title><link>" & Url & "two</link></item></channel></rss>",
-                        "User-agent: *")
+                        Robots)
                     Dim b = Encoding.UTF8.GetBytes(body)
                     c.Response.OutputStream.Write(b, 0, b.Length)
                     c.Response.Close()
