@@ -300,9 +300,11 @@ Partial Public Class Form1
             mp3.Play()
         End If
         Form3.Timer3.Enabled = True
-        ' ShowDialog blocks, so this method returns only after Form3 is closed. Mono then destroys
-        ' its handle, which the watcher needs; initForm makes it again.
+        ' ShowDialog blocks, so this method returns only after Form3 is closed. Form3 hides itself;
+        ' Mono then leaves this form disabled and destroys Form3's handle, which the watcher needs:
+        ' initForm makes it again.
         Form3.ShowDialog()
+        Me.Enabled = True
         Form3.initForm()
     End Sub
 
@@ -340,6 +342,7 @@ Partial Public Class Form1
         End If
         Form3.Timer3.Enabled = True
         Form3.ShowDialog()
+        Me.Enabled = True
         Form3.initForm()
     End Sub
 

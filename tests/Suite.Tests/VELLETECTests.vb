@@ -410,6 +410,7 @@ Public Class VELLETECTests
         Dim cmd = InForm3(Sub() f.Sym2_Cl(1), items)
         Assert.Equal({doc}, items)
         Assert.EndsWith("explorer.exe " & doc, cmd)
+        Assert.True(f.Enabled)
         ' A file changed after the first opening is listed at the second.
         Dim doc2 = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "later.csv")
         File.WriteAllText(doc2, "x")
