@@ -203,6 +203,7 @@ Partial Public Class Form1
     Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe /help83", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -299,8 +300,12 @@ Partial Public Class Form1
             mp3.Play()
         End If
         Form3.Timer3.Enabled = True
-        ' ShowDialog blocks, so this method returns only after Form3 is closed.
+        ' ShowDialog blocks, so this method returns only after Form3 is closed. Form3 hides itself;
+        ' Mono then leaves this form disabled and destroys Form3's handle, which the watcher needs:
+        ' initForm makes it again.
         Form3.ShowDialog()
+        Me.Enabled = True
+        Form3.initForm()
     End Sub
 
     Private Sub Sym3_MouseDown(sender As Object, e As MouseEventArgs) Handles Sym3.MouseDown
@@ -337,6 +342,8 @@ Partial Public Class Form1
         End If
         Form3.Timer3.Enabled = True
         Form3.ShowDialog()
+        Me.Enabled = True
+        Form3.initForm()
     End Sub
 
     Private Sub LinkLabel34_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel34.LinkClicked
