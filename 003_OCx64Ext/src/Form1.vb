@@ -174,7 +174,7 @@ Public Class Form1
         On Error Resume Next
         Dim res As Integer = 0
         ' FromFile: under Mono an image read from a stream carries no EXIF properties.
-        Dim img As Image = Image.FromFile(GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", ""))
+        Dim img As Image = Image.FromFile(GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", "").Replace("\", IO.Path.DirectorySeparatorChar))
         For Each pi As Imaging.PropertyItem In img.PropertyItems
             If pi.Id = &H112 Then res = BitConverter.ToUInt16(pi.Value, 0)
         Next

@@ -43,26 +43,34 @@ Partial Class Form15
         Me.TabControl1.Controls.Add(Me.TabPage3)
         Me.TabControl1.Controls.Add(Me.TabPage4)
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.Location = New System.Drawing.Point(0, 0)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(372, 312)
         Me.TabControl1.TabIndex = 0
         '
         'TabPage1
         '
         Me.TabPage1.Controls.Add(Me.TextBox1)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Size = New System.Drawing.Size(364, 286)
         Me.TabPage1.Text = "Notiz 1"
         '
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.TextBox2)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Size = New System.Drawing.Size(364, 286)
         Me.TabPage2.Text = "Notiz 2"
         '
         'TabPage3
         '
         Me.TabPage3.Controls.Add(Me.TextBox3)
+        Me.TabPage3.Location = New System.Drawing.Point(4, 22)
         Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.Size = New System.Drawing.Size(364, 286)
         Me.TabPage3.Text = "Notiz 3"
         '
         'TabPage4
@@ -71,7 +79,9 @@ Partial Class Form15
         Me.TabPage4.Controls.Add(Me.TextBox4)
         Me.TabPage4.Controls.Add(Me.Button1)
         Me.TabPage4.Controls.Add(Me.Button2)
+        Me.TabPage4.Location = New System.Drawing.Point(4, 22)
         Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Size = New System.Drawing.Size(364, 286)
         Me.TabPage4.Text = "To-Do"
         '
         'TextBox1

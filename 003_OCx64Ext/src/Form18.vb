@@ -413,7 +413,7 @@ Public Class Form18
         'No error handling, no error message in case of an error.       
         On Error Resume Next
 
-        Dim FilePath As String = GetSetting("Operation Center x64 Platform", "boot", "dir", "")
+        Dim FilePath As String = GetSetting("Operation Center x64 Platform", "Boot", "Dir", "")
         ' Ensures the boot folder ends in a backslash before the exe name is appended.
         If Strings.Right(FilePath, 1) = "\" Then
         Else
@@ -423,7 +423,9 @@ Public Class Form18
         Me.Cursor = Cursors.WaitCursor
         ' The editor is handed the capture as ~scedit.png in the user folder under My Documents,
         ' written just before it is started with /peditorsc.
-        PictureBox2.Image.Save(FilePath2 + "~scedit.png", ImageFormat.Png)
+        Dim fs As New IO.FileStream(FilePath2 + "~scedit.png", IO.FileMode.Create)
+        PictureBox2.Image.Save(fs, ImageFormat.Png)
+        fs.Close()
         Shell("""" & FilePath & "OC-all-CPUs-Ext.exe"" /peditorsc", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
 

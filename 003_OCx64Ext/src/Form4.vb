@@ -195,7 +195,7 @@ Public Class Form4
         Next
         ' The boot disk is the temp folder's drive, replaced by HOMEDRIVE if it is among the first
         ' 255 environment entries. Environ returns "" past the last entry.
-        Dim BootDisk = LCase(Strings.Left(My.Computer.FileSystem.SpecialDirectories.Temp, 2))
+        Dim BootDisk = LCase(Strings.Left(IO.Path.GetPathRoot(My.Computer.FileSystem.SpecialDirectories.Temp), 2))
         For i = 1 To 255
             If LCase(Strings.Left(Environ(i), 10)) = "homedrive=" Then
                 BootDisk = Strings.Right(Environ(i), 2)
@@ -203,7 +203,7 @@ Public Class Form4
         Next
         ' The folder categories appear only for the boot disk, so Bereinigen_List0 is written only
         ' then. A ChkDsk choice made on another drive is not stored there.
-        If LCase(Strings.Left(ComboBox1.Text, 2)) = LCase(BootDisk) Then
+        If LCase(Trim(Strings.Left(ComboBox1.Text, 2))) = LCase(BootDisk) Then
             SaveSetting("Operation Center x64 Platform", "Settings", "Bereinigen_List0", BCList)
         End If
         SaveSetting("Operation Center x64 Platform", "Settings", "Bereinigen_List", DLList)
@@ -254,14 +254,14 @@ Public Class Form4
             Timer1.Enabled = True
         End If
         If LCase(Command()) = "/sysclean" Then
-            Dim BootDisk = LCase(Strings.Left(My.Computer.FileSystem.SpecialDirectories.Temp, 2))
+            Dim BootDisk = LCase(Strings.Left(IO.Path.GetPathRoot(My.Computer.FileSystem.SpecialDirectories.Temp), 2))
             For i = 1 To 255
                 If LCase(Strings.Left(Environ(i), 10)) = "homedrive=" Then
                     BootDisk = Strings.Right(Environ(i), 2)
                 End If
             Next
             For x = 0 To ComboBox1.Items.Count - 1
-                If LCase(Strings.Left(ComboBox1.Items(x).ToString, 2)) = LCase(Strings.Left(BootDisk, 2)) Then
+                If LCase(Trim(Strings.Left(ComboBox1.Items(x).ToString, 2))) = LCase(Strings.Left(BootDisk, 2)) Then
                     ComboBox1.SelectedIndex = x
                 End If
             Next
@@ -351,7 +351,7 @@ Public Class Form4
 
         ComboBox1.Items.Clear()
         Dim BootDisk As String
-        BootDisk = LCase(Strings.Left(My.Computer.FileSystem.SpecialDirectories.Temp, 2))
+        BootDisk = LCase(Strings.Left(IO.Path.GetPathRoot(My.Computer.FileSystem.SpecialDirectories.Temp), 2))
         For i = 1 To 255
             If LCase(Strings.Left(Environ(i), 10)) = "homedrive=" Then
                 BootDisk = Strings.Right(Environ(i), 2)
@@ -541,7 +541,7 @@ Public Class Form4
                     Form3.CancelSearch.Text = "0"
                     Form3.Action.Text = "2"
                     Form3.txtSearchSpec.Text = tmpStr
-                    Form3.dirPath.Text = Strings.Left(ComboBox1.Text, 2) + "\"
+                    Form3.dirPath.Text = Trim(Replace(Strings.Left(ComboBox1.Text, 2), "/", "")) + "\"
                     Call Form3.cmdSearch_Click(Me, e)
                     Do
                         My.Application.DoEvents()
@@ -826,7 +826,7 @@ Public Class Form4
             ' becomes "FOUND.007". Only existing folders are searched, and only for file*.chk.
             Dim CHKcounter = 0
             Do
-                checkvar1 = Strings.Left(ComboBox1.Text, 2) & "\FOUND." & CHKcounter.ToString("D3")
+                checkvar1 = Trim(Replace(Strings.Left(ComboBox1.Text, 2), "/", "")) & "\FOUND." & CHKcounter.ToString("D3")
                 If Strings.Right(checkvar1, 1) = "\" Then
                 Else
                     checkvar1 = checkvar1 & "\"
@@ -875,7 +875,7 @@ Public Class Form4
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         On Error Resume Next
 
-        Dim BootDisk = LCase(Strings.Left(My.Computer.FileSystem.SpecialDirectories.Temp, 2))
+        Dim BootDisk = LCase(Strings.Left(IO.Path.GetPathRoot(My.Computer.FileSystem.SpecialDirectories.Temp), 2))
         For i = 1 To 255
             If LCase(Strings.Left(Environ(i), 10)) = "homedrive=" Then
                 BootDisk = Strings.Right(Environ(i), 2)
@@ -885,7 +885,7 @@ Public Class Form4
         Dim clList0 As String
         clList0 = GetSetting("Operation Center x64 Platform", "Settings", "Bereinigen_List0", "02") & GetSetting("Operation Center x64 Platform", "Settings", "Bereinigen_List", "")
 
-        If LCase(Strings.Left(ComboBox1.Text, 2)) = LCase(BootDisk) Then
+        If LCase(Trim(Strings.Left(ComboBox1.Text, 2))) = LCase(BootDisk) Then
             CheckedListBox1.Items.Clear()
             If Form1.lang.Text = "1" Then
                 If InStr(clList0, "0") > 0 Then

@@ -766,7 +766,10 @@ Public Class Form40
 
         RobotsDisallow = 0
         checkForRobotsDisallow(adr)
-        If RobotsDisallow = 1 Then Exit Sub
+        If RobotsDisallow = 1 Then
+            Form41.listDone.Items.Add(adr)
+            Exit Sub
+        End If
 
         ' The old file is removed first so a failed download cannot leave a previous page behind
         ' under the same name.
@@ -974,7 +977,7 @@ Public Class Form40
                             End If
 
                             For k = 0 To Form41.listBlocked.Items.Count - 1
-                                If LCase(Strings.Left(x5, Len(Form41.listBlocked.Items(k).ToString))) = LCase(Form41.listBlocked.Items(k).ToString) Then
+                                If LCase(Strings.Mid(x5, Len(thisDomain), Len(Form41.listBlocked.Items(k).ToString))) = LCase(Form41.listBlocked.Items(k).ToString) Then
                                     GoTo 2
                                 End If
                             Next

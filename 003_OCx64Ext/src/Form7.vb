@@ -20,7 +20,7 @@ Public Class Form7
 
         If e.KeyCode = Keys.F1 Then
             'trigger function F1
-            Dim BootDrive As String = GetSetting("Operation Center x64 Platform", "boot", "dir", "")  'Holen des Schlüssels „boot\dir“ aus den Registrierungsinformationen
+            Dim BootDrive As String = GetSetting("Operation Center x64 Platform", "Boot", "Dir", "")  'Holen des Schlüssels „boot\dir“ aus den Registrierungsinformationen
             If Strings.Right(BootDrive, 1) = "\" Then
 
             Else
@@ -37,7 +37,7 @@ Public Class Form7
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
 
-        Application.Exit()
+        Me.Close()
 
     End Sub
 
@@ -267,7 +267,7 @@ Public Class Form7
 
         If e.KeyCode = Keys.F1 Then
             'trigger function F1
-            Dim BootDrive As String = GetSetting("Operation Center x64 Platform", "boot", "dir", "")  'Holen des Schlüssels „boot\dir“ aus den Registrierungsinformationen
+            Dim BootDrive As String = GetSetting("Operation Center x64 Platform", "Boot", "Dir", "")  'Holen des Schlüssels „boot\dir“ aus den Registrierungsinformationen
             If Strings.Right(BootDrive, 1) = "\" Then
 
             Else

@@ -242,7 +242,7 @@ Public Class Form9
 
             ' DirLocation always holds a path ending in "\", starting at the drive root, for
             ' example "D:\".
-            DirLocation = Strings.Left(ComboBox1.Text, 2) & "\"
+            DirLocation = IO.Path.GetPathRoot(Trim(Strings.Left(ComboBox1.Text, 2)) & "\")
 
             EinlesenLokal()
             ListView1.Focus()

@@ -94,7 +94,9 @@ Public Class OCx64ExtTests
     <Fact>
     Public Sub Chkorientation_writes_the_exif_orientation_and_exits()
         Dim home = NewHome()
-        SeedReg(home, "Temporary", "Check_Orientation_of", JpegWithOrientation6())
+        ' As LorriBex hands it: the folder with its "/", then "\" and the name.
+        Dim f = JpegWithOrientation6()
+        SeedReg(home, "Temporary", "Check_Orientation_of", Path.GetDirectoryName(f) & "/\" & Path.GetFileName(f))
         SeedReg(home, "Temporary", "Check_Orientation_res", "99999")
         Assert.True(RunExe(home, Exe, "/chkorientation", 30))
         Assert.Equal("6", ReadReg(home, "Temporary", "Check_Orientation_res"))
@@ -158,6 +160,10 @@ Public Class OCx64ExtTests
             Assert.Equal("open", f.CheckedListBox1.Items(1).ToString)
             f.TextBox3.Text = "three"
             f.TabControl1.SelectedIndex = 3
+            Application.DoEvents()
+            ' The entry field and its buttons lie inside the To-Do page.
+            Assert.True(f.TabPage4.ClientRectangle.Contains(f.TextBox4.Bounds))
+            Assert.True(f.TabPage4.ClientRectangle.Contains(f.Button2.Bounds))
             f.TextBox4.Text = "new task"
             f.Button1.PerformClick()
             f.saveNotes()
@@ -199,15 +205,20 @@ Public Class OCx64ExtTests
     End Sub
 
     <Fact>
-    Public Sub Services_verify_copied_files_reaches_the_sha256_window()
+    Public Sub Services_verify_copied_files_reaches_the_sha256_window_and_its_close_button_ends_the_process()
         Dim home = NewHome()
         Dim a = Path.Combine(TempDir(), "a.txt")
         File.WriteAllText(a, "abc")
-        File.WriteAllLines(Path.Combine(UserDir(home), "~sha256_verify_t1.tmp"), {a, a})
+        Dim list = Path.Combine(UserDir(home), "~sha256_verify_t1.tmp")
+        File.WriteAllLines(list, {a, a})
         SeedReg(home, "Temporary", "services_param", "2")
         SeedReg(home, "Temporary", "services_param2", "t1")
-        ' The MD5 branch would end the process at once and empty Temporary\services.
-        Assert.False(RunExe(home, Exe, "/services", 15))
+        ' Escape, after a click into the window, is its "Schließen" button; closing the window deletes the list and ends the process.
+        Dim xdo = Process.Start(New ProcessStartInfo("/bin/sh", "-c ""for i in $(seq 60); do W=$(xdotool search --name 'Kopierte Dateien' | head -1); [ -n \""$W\"" ] && break; sleep 0.5; done; sleep 1; xdotool mousemove --window $W 300 150 click 1; sleep 0.5; xdotool key Escape""") With {.UseShellExecute = False})
+        Assert.True(RunExe(home, Exe, "/services", 20))
+        xdo.WaitForExit()
+        Assert.False(File.Exists(list))
+        ' The MD5 branch would write Temporary\services.
         Assert.Null(ReadReg(home, "Temporary", "services"))
     End Sub
 
@@ -306,6 +317,19 @@ Public Class OCx64ExtTests
     End Sub
 
     <Fact>
+    Public Sub Capture_edit_hands_the_picture_to_the_editor_in_the_user_folder()
+        ' The main program writes Boot\Dir with these capitals.
+        SaveSetting(App, "Boot", "Dir", BinDir & "\")
+        Dim user = UserDir(Environment.GetEnvironmentVariable("HOME"))
+        Ext.Form18.PictureBox2.Image = New Bitmap(30, 20)
+        Invoke(Ext.Form18, "LinkLabel5_LinkClicked", Ext.Form18, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Using fs = File.OpenRead(Path.Combine(user, "~scedit.png")), b As New Bitmap(fs)
+            Assert.Equal(New Size(30, 20), b.Size)
+        End Using
+        Assert.Contains(BinProcesses().Values, Function(c) c.Contains(Exe & " /peditorsc"))
+    End Sub
+
+    <Fact>
     Public Sub Mass_capture_saves_numbered_files_in_the_chosen_format()
         Dim d = TempDir()
         SaveSetting(App, "Settings", "Screen_Capture_Dir", d & "/")
@@ -391,6 +415,38 @@ Public Class OCx64ExtTests
         Assert.Single(seen)
         Assert.Contains("Demoversion", seen(0))
         Ext.Form9.Hide()
+    End Sub
+
+    ' The entry of the drive list that stands for the root "/" ("/ [/]").
+    Private Shared Function RootEntry(c As ComboBox) As Integer
+        Return c.Items.Cast(Of Object)().ToList().FindIndex(Function(i) Strings.Left(i.ToString(), 2).Trim() = "/")
+    End Function
+
+    <Fact>
+    Public Sub Data_recovery_lists_the_folders_of_the_drive_root()
+        Ext.Form9.Show()
+        Ext.Form9.CheckBox3.Checked = True
+        Ext.Form9.ComboBox1.SelectedIndex = RootEntry(Ext.Form9.ComboBox1)
+        Invoke(Ext.Form9, "LinkLabel1_LinkClicked", Ext.Form9, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Dim tmp = Ext.Form9.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "tmp")
+        Assert.Equal("Ordner", tmp.SubItems(1).Text)
+        Assert.True(Ext.Form9.Button1.Enabled)
+        Ext.Form9.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Drive_cleanup_offers_the_folders_of_the_boot_disk_and_scans_from_the_drive_root()
+        ' Only the .tmp ending checked and only certain areas: the ending scan stays in the root folder.
+        SaveSetting(App, "Settings", "Bereinigen_List0", "-")
+        SaveSetting(App, "Settings", "Bereinigen_List", "9")
+        SaveSetting(App, "Settings", "Bereinigen_Op3", "1")
+        Ext.Form4.Show()
+        Ext.Form4.ComboBox1.SelectedIndex = RootEntry(Ext.Form4.ComboBox1)
+        Dim offered = Ext.Form4.CheckedListBox1.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
+        Assert.Contains("Temp-Ordner", offered)
+        Assert.Contains("Downloads", offered)
+        Invoke(Ext.Form4, "LinkLabel1_LinkClicked", Ext.Form4, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Assert.True(Directory.Exists(Ext.Form3.dirPath.Text), Ext.Form3.dirPath.Text)
     End Sub
 
     <Fact>
@@ -622,6 +678,30 @@ Public Class OCx64ExtTests
                  End Sub)
         Return listener
     End Function
+
+    <Fact>
+    Public Sub Website_download_leaves_out_disallowed_pages_and_reads_on_past_them()
+        Dim asked As New List(Of String)
+        Dim pages As New Dictionary(Of String, String) From {
+            {"/", "<a href='x/secret.html'>s</a><a href='private/a.html'>p</a><a href='sub/page.html'>b</a>"},
+            {"/sub/page.html", "<a href='deep.html'>d</a>"}, {"/sub/deep.html", "deep"}, {"/x/secret.html", ""}, {"/private/a.html", ""},
+            {"/robots.txt", "User-agent: *" & vbLf & "Disallow: /*secret" & vbLf & "Disallow: /private/" & vbLf}}
+        Dim listener = Serve(pages, asked)
+        Try
+            UserDir(Environment.GetEnvironmentVariable("HOME"))
+            Ext.Form40.Show()
+            Ext.Form40.TextBox1.Text = listener.Prefixes.First()
+            Using AnswerMsgBoxes(DialogResult.OK)
+                Invoke(Ext.Form40, "LinkLabel3_LinkClicked", Ext.Form40, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            End Using
+            ' The wildcard rule refuses x/secret.html only when it is read: the crawl goes on past it.
+            Assert.Contains("/sub/deep.html", asked)
+            Assert.DoesNotContain("/x/secret.html", asked)
+            Assert.DoesNotContain(listener.Prefixes.First() & "private/a.html", Ext.Form40.CheckedListBox1.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
 
     <Fact>
     Public Sub Website_download_stops_where_robots_txt_disallows_everything()
