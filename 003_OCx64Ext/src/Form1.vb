@@ -22,7 +22,7 @@ Public Class Form1
             Exit Sub
         End If
 
-        If GetSetting("Operation Center x64 Platform", "Temporary", "Quit_all", 0) = 1 Then
+        If GetSetting("Operation Center x64 Platform", "Temporary", "Quit_all", 0) = 1 And LCase(Command()) <> "/restart" Then
             Application.Exit()
             Exit Sub
         End If

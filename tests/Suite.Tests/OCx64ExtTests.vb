@@ -147,6 +147,21 @@ Public Class OCx64ExtTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub Restart_passes_Quit_all_and_starts_the_main_program_again()
+        ' The free mode and the options set Quit_all before they start /restart.
+        Dim home = NewHome()
+        SeedReg(home, "Settings", "Day", "1")
+        SeedReg(home, "Temporary", "Quit_all", "1")
+        Assert.True(RunExe(home, Exe, "/restart", 90))
+        Dim started = Function() BinProcesses().Values.Any(Function(c) c.Contains("OC-all-CPUs.exe"))
+        Dim until = DateTime.Now.AddSeconds(20)
+        While Not started() AndAlso DateTime.Now < until
+            Threading.Thread.Sleep(250)
+        End While
+        Assert.True(started())
+    End Sub
+
     ' ---- the tools (in-process) ----
 
     <Fact>
