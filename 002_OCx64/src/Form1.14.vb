@@ -377,8 +377,9 @@ Partial Public Class Form1
             Else
                 Form2.DateiOpsZielpfad.Text = Form2.Location.Text
             End If
-            ' Adds the missing backslash to the target path, e.g. "D:\Data" becomes "D:\Data\".
-            If Strings.Right(Form2.DateiOpsZielpfad.Text, 1) = "\" Then
+            ' Adds the missing backslash to the target path, e.g. "D:\Data" becomes "D:\Data\"; a
+            ' path that ends in "/" (Linux form, "/tmp/x/") already has its separator.
+            If Strings.Right(Form2.DateiOpsZielpfad.Text, 1) = "\" Or Strings.Right(Form2.DateiOpsZielpfad.Text, 1) = "/" Then
 
             Else
                 Form2.DateiOpsZielpfad.Text = Form2.DateiOpsZielpfad.Text & "\"

@@ -123,8 +123,8 @@ Partial Public Class Form1
                             My.Forms.Form2.DateiOpsZielpfad.Text = My.Forms.Form2.Location.Text
                         End If
                         ' Makes sure the path ends in a backslash, e.g. "C:\Temp" becomes
-                        ' "C:\Temp\". A path already ending in one stays unchanged.
-                        If Strings.Right(My.Forms.Form2.DateiOpsZielpfad.Text, 1) = "\" Then
+                        ' "C:\Temp\". A path already ending in one, or in "/", stays unchanged.
+                        If Strings.Right(My.Forms.Form2.DateiOpsZielpfad.Text, 1) = "\" Or Strings.Right(My.Forms.Form2.DateiOpsZielpfad.Text, 1) = "/" Then
                         Else
                             My.Forms.Form2.DateiOpsZielpfad.Text = My.Forms.Form2.DateiOpsZielpfad.Text & "\"
                         End If

@@ -124,8 +124,8 @@ Public Class Form6
             tmp = LineInput(9)
             ' Only paths that start with DateiOpsZielpfad (compared case-insensitively) are
             ' deleted. Other lines still move the progress bar. For example, prefix "C:\Data\"
-            ' matches "c:\data\a.txt".
-            If LCase(Microsoft.VisualBasic.Left(tmp, Len(Form2.DateiOpsZielpfad.Text))) = LCase(Form2.DateiOpsZielpfad.Text) Then
+            ' matches "c:\data\a.txt". "/" counts as "\", as in Form3 (Mono returns "/").
+            If LCase(Microsoft.VisualBasic.Left(tmp, Len(Form2.DateiOpsZielpfad.Text))).Replace("/", "\") = LCase(Form2.DateiOpsZielpfad.Text).Replace("/", "\") Then
 
                 If Form2.lang.Text = "1" Then
                     Label1.Text = "Deleting " + tmp + "..."

@@ -366,6 +366,36 @@ Public Class OCx64Tests
         Assert.False(File.Exists(dir & "s1.txt"))
     End Sub
 
+    <Fact>
+    Public Sub Delete_and_secure_delete_work_in_a_Linux_path_and_after_opening_a_folder()
+        ' "/.../" as the README gives it, then "/.../L\" as opening L makes it; each "sub" holds a deeper folder.
+        Dim dir = Folder("s3.txt").Replace("\", "/")
+        For Each d In {dir & "sub/deeper/", dir & "L/sub/deeper/"}
+            Directory.CreateDirectory(d)
+            File.WriteAllText(d & "x.txt", "x")
+        Next
+        Dim f = MainForm()
+        ' The code's "could not be deleted" message is answered, so that a fault fails the asserts.
+        Using answer = AnswerMsgBoxes(DialogResult.Yes)
+            Using OnForm(Of Form7)(Sub(d) d.Button1.PerformClick())
+                Pane(1, dir, "sub")
+                Raise(f.ToolStripButton3, "OnMouseDown", LeftDown)
+                Assert.False(Directory.Exists(dir & "sub"))
+                Pane(1, dir, "L")
+                Raise(f.ListView1, "OnDoubleClick", EventArgs.Empty)
+                Assert.Equal(dir & "L\", Res.Location.Text)
+                Pane(1, Res.Location.Text, "sub")
+                Raise(f.ToolStripButton3, "OnMouseDown", LeftDown)
+                Assert.False(Directory.Exists(dir & "L/sub"))
+            End Using
+            Pane(1, dir, "s3.txt")
+            Using OnForm(Of Form48)(Sub(d) d.Button1.PerformClick())
+                f.SicherLöschen()
+            End Using
+        End Using
+        Assert.False(File.Exists(dir & "s3.txt"))
+    End Sub
+
     ' --- X-10 rename, X-11 attributes, X-12 new ---
 
     <Fact>
