@@ -57,12 +57,12 @@ Partial Public Class Form1
 
             '-- Eintrag wurde zurück befohlen!--'
             If Datei = ".." Then
-                ' Location always ends with "\", so the search starts one character earlier to
+                ' Location always ends with "\" (or "/"), so the search starts one character earlier to
                 ' skip it. Example: "C:\Data\Sub\" has length 12; at II = 8 the text "C:\Data\"
                 ' ends with "\" and becomes the parent. At a root like "C:\" nothing matches and
                 ' the folder stays.
                 For II = Len(Form2.Location.Text) - 1 To 1 Step -1
-                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "\" Then
+                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "/" Then
                         Form2.Location.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, II)
                         Call EinlesenLokal()
                         Exit For
@@ -298,7 +298,7 @@ Partial Public Class Form1
             ' Backspace also stops at the top of OneDrive and the two stored cloud folders.
             If HeaderTitle1.Text = "OneDrive\" Or HeaderTitle1.Text = CBlist0(1) & "\" Or HeaderTitle1.Text = CBlist1(1) & "\" Then Exit Sub
             For II As Integer = Len(Form2.Location.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, II), 1) = "/" Then
                     Form2.Location.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, II)
                     Call EinlesenLokal() : Exit For
                 End If

@@ -16,11 +16,11 @@ Partial Public Class Form1
             f = ListView2.SelectedItems.Item(0).Text
 
             If f = ".." Then
-                ' The path always ends in "\", so the search starts one character early to skip
+                ' The path always ends in "\" (or "/"), so the search starts one character early to skip
                 ' that final backslash. For example, "C:\Data\Sub\" becomes "C:\Data\". At "C:\"
                 ' no earlier backslash exists, so the pane stays where it is.
                 For i = Len(Form2.Location_b.Text) - 1 To 1 Step -1
-                    If Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "\" Then
+                    If Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "\" Or Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "/" Then
                         Form2.Location_b.Text = Strings.Left(Form2.Location_b.Text, i)
                         EinlesenLokal()
                         Exit For
@@ -176,7 +176,7 @@ Partial Public Class Form1
             If HeaderTitle2.Text = "OneDrive\" Or HeaderTitle2.Text = CzPfade(1) & "\" Or HeaderTitle2.Text = DzPfade(1) & "\" Then Exit Sub 'am OneDrive-Root
 
             For i = Len(Form2.Location_b.Text) - 1 To 1 Step -1
-                If Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "\" Then
+                If Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "\" Or Strings.Right(Strings.Left(Form2.Location_b.Text, i), 1) = "/" Then
                     Form2.Location_b.Text = Strings.Left(Form2.Location_b.Text, i)
                     EinlesenLokal()
                     Exit For

@@ -112,9 +112,9 @@ Partial Public Class Form1
             ' The scan starts at Len - 1 so that the current folder's own trailing backslash is
             ' skipped. For "C:\a\b\" it stops at j = 5 and keeps "C:\a\". At "C:\" no earlier
             ' backslash exists, so the path stays and nothing is reloaded. The path must end in
-            ' "\" for this to step up one level.
+            ' "\" (or "/") for this to step up one level.
             For j As Integer = Len(Form2.Location_b.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location_b.Text, j), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location_b.Text, j), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location_b.Text, j), 1) = "/" Then
                     Form2.Location_b.Text = Microsoft.VisualBasic.Left(Form2.Location_b.Text, j)
                     EinlesenLokal()
                     Exit For
@@ -124,7 +124,7 @@ Partial Public Class Form1
         Else
 
             For j As Integer = Len(Form2.Location.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, j), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, j), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form2.Location.Text, j), 1) = "/" Then
                     Form2.Location.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, j)
                     EinlesenLokal()
                     Exit For

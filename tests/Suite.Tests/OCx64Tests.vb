@@ -184,6 +184,21 @@ Public Class OCx64Tests
     End Sub
 
     <Fact>
+    Public Sub Going_up_from_a_Linux_path_reaches_the_parent()
+        Dim dir = Folder().Replace("\", "/")
+        Dim f = MainForm()
+        Pane(1, dir & "sub/")
+        f.ÜbergeordneterOrdnerToolStripMenuItem.PerformClick()
+        Assert.Equal(dir, Res.Location.Text)
+        Pane(1, dir & "sub/")
+        Raise(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        Assert.Equal(dir, Res.Location.Text)
+        Pane(2, dir & "sub/", "..")
+        Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal(dir, Res.Location_b.Text)
+    End Sub
+
+    <Fact>
     Public Sub Selecting_in_the_left_pane_shows_the_quick_view()
         Dim dir = Folder("note.txt")
         Dim f = MainForm()
