@@ -319,13 +319,14 @@ PrintFormattings:
             End If
 
             ' The list gets focus before the toolstrip, so the toolstrip ends up holding the focus
-            ' while the menu is open.
-            MainMenu.Visible = True
+            ' while the menu is open. The panel is shown after the list's focus, whose GotFocus
+            ' hides the menus.
             If countC = "2" Then
                 ListView2.Focus()
             Else
                 ListView1.Focus()
             End If
+            MainMenu.Visible = True
             ToolStrip5.Focus()
             leaveQuickview = 0
         End If
@@ -407,12 +408,13 @@ PrintFormattings:
             ' gives 212.
             ViewMenu.Width = CInt(Fix(Form2.viewMenuMeasure.Width * 1.06))
 
-            ViewMenu.Visible = True
+            ' Shown after the list's focus, whose GotFocus hides the menus.
             If countC = "2" Then
                 ListView2.Focus()
             Else
                 ListView1.Focus()
             End If
+            ViewMenu.Visible = True
             ToolStrip9.Focus()
             leaveQuickview = 0
         End If

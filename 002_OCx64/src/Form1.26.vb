@@ -127,14 +127,14 @@ Partial Public Class Form1
                 FavMenu.Height = LesezeichenHinzufügenToolStripButton.Height + LesezeichenVerwaltenToolStripButton.Height + LesezeichenHinzufügenToolStripButton.Margin.Top + (LesezeichenHinzufügenToolStripButton.Margin.Bottom * 3) + LesezeichenVerwaltenToolStripButton.Margin.Top
             End If
 
-            FavMenu.Visible = True
             If a = "2" Then
                 ListView2.Focus()
             Else
                 ListView1.Focus()
             End If
             ' Focus goes to the active list first and then to ToolStrip12, so keyboard input ends
-            ' up in the menu.
+            ' up in the menu. The menu is shown after the list's focus, whose GotFocus hides it.
+            FavMenu.Visible = True
             ToolStrip12.Focus()
             leaveQuickview = 0
 

@@ -104,7 +104,6 @@ Partial Public Class Form1
                 SearchMenu.Top = SearchMenu.Top - Mover_T.Height
             End If
 
-            SearchMenu.Visible = True
             If tempstr = "2" Then
                 ListView2.Focus()
 
@@ -112,6 +111,8 @@ Partial Public Class Form1
                 ListView1.Focus()
 
             End If
+            ' Shown after the list's focus, whose GotFocus hides the menus.
+            SearchMenu.Visible = True
             Me.ToolStrip4.Focus()
         Else
             Dim tempstr As String = Form2.Fenster.Text

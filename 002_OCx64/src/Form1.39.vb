@@ -4,6 +4,9 @@ Partial Public Class Form1
 
     Private Sub ToolStrip1_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStrip1.MouseDown
         On Error Resume Next
+        ' Mono raises this after a button's own MouseDown (Windows only off the buttons), which
+        ' would hide the panel that the button has just shown.
+        If ToolStrip1.GetItemAt(e.X, e.Y) IsNot Nothing Then Exit Sub
         Call hideMenus()
         If e.Button = MouseButtons.Left Then
             mouseMoveUpY = e.Y

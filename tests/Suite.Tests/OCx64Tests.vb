@@ -469,6 +469,23 @@ Public Class OCx64Tests
         Assert.Equal("g1.txt", Assert.Single(lv.SelectedItems.Cast(Of ListViewItem)()).Text)
     End Sub
 
+    <Fact>
+    Public Sub Toolbar_buttons_show_their_panels()
+        Dim f = MainForm()
+        Pane(1, Folder())
+        Dim shown = {f.MainMenu, f.SearchMenu, f.FavMenu}
+        Dim buttons = {f.ToolStripButton14, f.ToolStripButton2, f.ToolStripButton21}
+        For i = 0 To 2
+            ' A click on the strip, with the focus away from the list, as a user's click after typing a command.
+            f.ToolStripTextBox1.Focus()
+            Dim at As New MouseEventArgs(MouseButtons.Left, 1, buttons(i).Bounds.X + 5, buttons(i).Bounds.Y + 5, 0)
+            Raise(f.ToolStrip1, "OnMouseMove", at)
+            Raise(f.ToolStrip1, "OnMouseDown", at)
+            Assert.True(shown(i).Visible, buttons(i).Text)
+        Next
+        f.hideMenus()
+    End Sub
+
     ' --- X-16 file info, X-17 tools in OC-all-CPUs-Ext ---
 
     <Fact>
