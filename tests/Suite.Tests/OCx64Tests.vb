@@ -184,6 +184,21 @@ Public Class OCx64Tests
     End Sub
 
     <Fact>
+    Public Sub Going_up_from_a_Linux_path_reaches_the_parent()
+        Dim dir = Folder().Replace("\", "/")
+        Dim f = MainForm()
+        Pane(1, dir & "sub/")
+        f.ÜbergeordneterOrdnerToolStripMenuItem.PerformClick()
+        Assert.Equal(dir, Res.Location.Text)
+        Pane(1, dir & "sub/")
+        Raise(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Back))
+        Assert.Equal(dir, Res.Location.Text)
+        Pane(2, dir & "sub/", "..")
+        Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal(dir, Res.Location_b.Text)
+    End Sub
+
+    <Fact>
     Public Sub Selecting_in_the_left_pane_shows_the_quick_view()
         Dim dir = Folder("note.txt")
         Dim f = MainForm()
@@ -366,6 +381,36 @@ Public Class OCx64Tests
         Assert.False(File.Exists(dir & "s1.txt"))
     End Sub
 
+    <Fact>
+    Public Sub Delete_and_secure_delete_work_in_a_Linux_path_and_after_opening_a_folder()
+        ' "/.../" as the README gives it, then "/.../L\" as opening L makes it; each "sub" holds a deeper folder.
+        Dim dir = Folder("s3.txt").Replace("\", "/")
+        For Each d In {dir & "sub/deeper/", dir & "L/sub/deeper/"}
+            Directory.CreateDirectory(d)
+            File.WriteAllText(d & "x.txt", "x")
+        Next
+        Dim f = MainForm()
+        ' The code's "could not be deleted" message is answered, so that a fault fails the asserts.
+        Using answer = AnswerMsgBoxes(DialogResult.Yes)
+            Using OnForm(Of Form7)(Sub(d) d.Button1.PerformClick())
+                Pane(1, dir, "sub")
+                Raise(f.ToolStripButton3, "OnMouseDown", LeftDown)
+                Assert.False(Directory.Exists(dir & "sub"))
+                Pane(1, dir, "L")
+                Raise(f.ListView1, "OnDoubleClick", EventArgs.Empty)
+                Assert.Equal(dir & "L\", Res.Location.Text)
+                Pane(1, Res.Location.Text, "sub")
+                Raise(f.ToolStripButton3, "OnMouseDown", LeftDown)
+                Assert.False(Directory.Exists(dir & "L/sub"))
+            End Using
+            Pane(1, dir, "s3.txt")
+            Using OnForm(Of Form48)(Sub(d) d.Button1.PerformClick())
+                f.SicherLöschen()
+            End Using
+        End Using
+        Assert.False(File.Exists(dir & "s3.txt"))
+    End Sub
+
     ' --- X-10 rename, X-11 attributes, X-12 new ---
 
     <Fact>
@@ -422,6 +467,23 @@ Public Class OCx64Tests
             f.ToolStripButton23.PerformClick()
         End Using
         Assert.Equal("g1.txt", Assert.Single(lv.SelectedItems.Cast(Of ListViewItem)()).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Toolbar_buttons_show_their_panels()
+        Dim f = MainForm()
+        Pane(1, Folder())
+        Dim shown = {f.MainMenu, f.SearchMenu, f.FavMenu}
+        Dim buttons = {f.ToolStripButton14, f.ToolStripButton2, f.ToolStripButton21}
+        For i = 0 To 2
+            ' A click on the strip, with the focus away from the list, as a user's click after typing a command.
+            f.ToolStripTextBox1.Focus()
+            Dim at As New MouseEventArgs(MouseButtons.Left, 1, buttons(i).Bounds.X + 5, buttons(i).Bounds.Y + 5, 0)
+            Raise(f.ToolStrip1, "OnMouseMove", at)
+            Raise(f.ToolStrip1, "OnMouseDown", at)
+            Assert.True(shown(i).Visible, buttons(i).Text)
+        Next
+        f.hideMenus()
     End Sub
 
     ' --- X-16 file info, X-17 tools in OC-all-CPUs-Ext ---
