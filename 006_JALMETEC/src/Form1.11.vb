@@ -323,6 +323,7 @@ Partial Public Class Form1
             ' The label starts with the drive letter and colon, so "D: [Data]" opens "D:\". Pane 1
             ' becomes active so the next operations act on the local side.
             Form3.locationLocal.Text = Strings.Left(nav1A.Text, 2) & "\"
+            If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
             EinlesenLokal()
         End If
     End Sub
@@ -332,6 +333,7 @@ Partial Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Form3.Fenster.Text = "1"
             Form3.locationLocal.Text = Strings.Left(nav1B.Text, 2) & "\"
+            If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
             EinlesenLokal()
         End If
     End Sub
@@ -341,6 +343,7 @@ Partial Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Form3.Fenster.Text = "1"
             Form3.locationLocal.Text = Strings.Left(nav1C.Text, 2) & "\"
+            If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
             EinlesenLokal()
         End If
     End Sub

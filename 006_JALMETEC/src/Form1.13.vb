@@ -87,6 +87,7 @@ Partial Public Class Form1
             ' No cloud prefix matched, so only the drive letter and colon are kept. Example:
             ' "D:\Data\x\" becomes "D:\".
             Form3.locationLocal.Text = Strings.Left(Form3.locationLocal.Text, 2) & "\"
+            If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
         End If
         EinlesenLokal()
     End Sub

@@ -586,6 +586,7 @@ next1:
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Form3.Fenster.Text = "1"
             Form3.locationLocal.Text = Microsoft.VisualBasic.Left(nav1D.Text, 2) & "\"
+            If Microsoft.VisualBasic.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
             EinlesenLokal()
         End If
     End Sub
@@ -605,6 +606,7 @@ next1:
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Form3.Fenster.Text = "1"
             Form3.locationLocal.Text = Microsoft.VisualBasic.Left(nav1E.Text, 2) & "\"
+            If Microsoft.VisualBasic.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
             EinlesenLokal()
         End If
     End Sub

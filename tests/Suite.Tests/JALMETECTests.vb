@@ -422,6 +422,30 @@ Public Class JALMETECTests
         Assert.Equal(local & "/", F.Form3.locationLocal.Text)
     End Sub
 
+    ' "Weitere > Stammordner" on a local folder in Linux form lists the file system root.
+    <Fact>
+    Public Sub Root_folder_of_a_local_folder_given_with_slashes_is_the_file_system_root()
+        Login()
+        F.Form1.showNavLeft()
+        Quietly(Sub() Run(F.Form1, "ToolStripButton11_MouseDown", F.Form1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.Equal("/", F.Form3.locationLocal.Text)
+        Assert.Contains("tmp", Names(F.Form1.ListView1))
+    End Sub
+
+    ' The drive tab "/ [/]" lists the root, from which a folder is opened and left with Backspace.
+    <Fact>
+    Public Sub Drive_tab_of_the_root_lists_it_and_Backspace_returns_to_it()
+        Login()
+        Quietly(Sub() Run(F.Form1, "nav1A_MouseDown", F.Form1.nav1A, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.Equal("/", F.Form3.locationLocal.Text)
+        SelectOnly(F.Form1.ListView1, "tmp")
+        Run(F.Form1, "ListView1_DoubleClick", F.Form1, EventArgs.Empty)
+        Assert.Equal("/tmp\", F.Form3.locationLocal.Text)
+        Run(F.Form1, "ListView1_KeyDown", F.Form1.ListView1, New KeyEventArgs(Keys.Back))
+        Assert.Equal("/", F.Form3.locationLocal.Text)
+        Assert.Contains("tmp", Names(F.Form1.ListView1))
+    End Sub
+
     <Fact>
     Public Sub Upload_copies_the_selected_local_file_to_the_server()
         File.WriteAllText(Path.Combine(local, "up.txt"), "upload")
