@@ -241,6 +241,7 @@ Partial Public Class Form1
         ' The button caption must begin with a drive letter and colon. Example: a caption starting
         ' "E:" gives "E:\".
         Form3.locationLocal.Text = Strings.Left(NavCDrv4.Text, 2) & "\"
+        If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
         EinlesenLokal()
         ' The menu is hidden only after the listing has been reloaded.
         NavContainer.Visible = False
@@ -735,6 +736,7 @@ Partial Public Class Form1
         'On Error Resume Next
         Form3.Fenster.Text = "1"
         Form3.locationLocal.Text = Strings.Left(NavCDrv4.Text, 2) & "\"
+        If Strings.Left(Form3.locationLocal.Text, 1) = "/" Then Form3.locationLocal.Text = "/"
         EinlesenLokal()
         NavContainer.Visible = False
     End Sub

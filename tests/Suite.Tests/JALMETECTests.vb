@@ -432,7 +432,8 @@ Public Class JALMETECTests
         Assert.Contains("tmp", Names(F.Form1.ListView1))
     End Sub
 
-    ' The drive tab "/ [/]" lists the root, from which a folder is opened and left with Backspace.
+    ' The drive tab "/ [/]" lists the root, from which a folder is opened and left with Backspace; so does the same
+    ' drive in the "Weitere" list.
     <Fact>
     Public Sub Drive_tab_of_the_root_lists_it_and_Backspace_returns_to_it()
         Login()
@@ -444,6 +445,10 @@ Public Class JALMETECTests
         Run(F.Form1, "ListView1_KeyDown", F.Form1.ListView1, New KeyEventArgs(Keys.Back))
         Assert.Equal("/", F.Form3.locationLocal.Text)
         Assert.Contains("tmp", Names(F.Form1.ListView1))
+        F.Form3.locationLocal.Text = local & "/"
+        F.Form1.showNavLeft()
+        Quietly(Sub() F.Form1.NavCDrv4cl())
+        Assert.Equal("/", F.Form3.locationLocal.Text)
     End Sub
 
     <Fact>
