@@ -557,10 +557,10 @@ Public Class Form9
             Dim Eintrag As String, Zeit
             Eintrag = ListView1.SelectedItems(0).Text
             If Eintrag = ".." Then
-                ' The search starts at Len-1 to step over the trailing "\". For "D:\a\b\" (length
+                ' The search starts at Len-1 to step over the trailing "\" (or "/"). For "D:\a\b\" (length
                 ' 7) it finds "\" at position 5 and goes up to "D:\a\".
                 For Zeit = Len(DirLocation) - 1 To 1 Step -1
-                    If Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "\" Then
+                    If Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "\" Or Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "/" Then
                         DirLocation = Strings.Left(DirLocation, Zeit)
                         EinlesenLokal()
                         Exit For
@@ -920,7 +920,7 @@ Public Class Form9
             If Len(DirLocation) > 3 Then
                 Dim Zeit
                 For Zeit = Len(DirLocation) - 1 To 1 Step -1
-                    If Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "\" Then
+                    If Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "\" Or Strings.Right(Strings.Left(DirLocation, Zeit), 1) = "/" Then
                         DirLocation = Strings.Left(DirLocation, Zeit)
                         EinlesenLokal()
                         Exit For

@@ -450,6 +450,32 @@ Public Class OCx64ExtTests
     End Sub
 
     <Fact>
+    Public Sub Data_recovery_goes_back_to_the_drive_root_from_a_first_level_folder_by_dotdot_and_backspace()
+        ' An earlier test's Form9 left its minute guard.
+        SaveSetting(App, "Timestamp", "dguard", "")
+        Ext.Form9.Show()
+        Ext.Form9.CheckBox3.Checked = True
+        Ext.Form9.ComboBox1.SelectedIndex = RootEntry(Ext.Form9.ComboBox1)
+        Invoke(Ext.Form9, "LinkLabel1_LinkClicked", Ext.Form9, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Dim lv = Ext.Form9.ListView1
+        For Each up In {"..", "Back"}
+            lv.SelectedItems.Clear()
+            lv.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "tmp").Selected = True
+            Invoke(Ext.Form9, "ListView1_DoubleClick", lv, EventArgs.Empty)
+            Assert.Equal("/tmp\", CStr(Field(Ext.Form9, "DirLocation")))
+            If up = ".." Then
+                lv.Items(0).Selected = True
+                Invoke(Ext.Form9, "ListView1_DoubleClick", lv, EventArgs.Empty)
+            Else
+                Invoke(Ext.Form9, "ListView1_KeyDown", lv, New KeyEventArgs(Keys.Back))
+            End If
+            Assert.Equal("/", CStr(Field(Ext.Form9, "DirLocation")))
+            Assert.Contains(lv.Items.Cast(Of ListViewItem)(), Function(i) i.Text = "tmp")
+        Next
+        Ext.Form9.Hide()
+    End Sub
+
+    <Fact>
     Public Sub Drive_cleanup_offers_the_folders_of_the_boot_disk_and_scans_from_the_drive_root()
         ' Only the .tmp ending checked and only certain areas: the ending scan stays in the root folder.
         SaveSetting(App, "Settings", "Bereinigen_List0", "-")
