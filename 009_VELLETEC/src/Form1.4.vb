@@ -512,6 +512,7 @@ very_short_timeout:
             If GetSetting("Operation Center x64 Platform", "Settings", "Bereinigung", 1) = 1 Then
                 DeleteSetting("Operation Center x64 Platform", "Temporary", "Can_Clean")
                 DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Clean")
+                DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
                 Shell(Chr(34) & My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe" & Chr(34) & " /sysclean0", vbHide, False)
                 Timer9.Enabled = True
             Else

@@ -68,6 +68,7 @@ Private fixedPos As String
 
                     If cnf = vbYes Then
                         Me.Cursor = Cursors.WaitCursor
+                        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
                         Shell(My.Application.Info.DirectoryPath & "\" & "OC-all-CPUs-Ext.exe /help85", AppWinStyle.NormalFocus)
                         Me.Cursor = Cursors.Arrow
                     End If

@@ -368,6 +368,7 @@ Public Class Form2
         On Error Resume Next
 
         Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help83", AppWinStyle.NormalFocus, False)
         Cursor = Cursors.Arrow
 

@@ -156,6 +156,7 @@ Public Class Form4
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         On Error Resume Next
         Timer3.Enabled = False
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell("""" + My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe"" /sysclean", 1)
         Cursor = Cursors.Arrow
         Me.Close()

@@ -415,6 +415,7 @@ Public Class Form6
     Private Sub HelpToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
+        DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help83", 1, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub

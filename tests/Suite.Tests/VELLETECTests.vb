@@ -366,6 +366,36 @@ Public Class VELLETECTests
         Next
     End Sub
 
+    ' F1 in Settings and in the stopwatch, the cleanup toast, the voice help offered after an unclear input and the
+    ' cleanup check at start (not the first) clear Quit_all too.
+    <Fact>
+    Public Sub Settings_stopwatch_cleanup_and_voice_help_clear_Quit_all()
+        Dim f = Quick()
+        Dim g As New Form1
+        Dim counts = {"speechFailCnt", "speechSilenceCnt"}.Select(Function(n) GetType(Form1).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance)).ToArray()
+        SaveSetting(App, "Settings", "VELLETEC1st_run", "0")
+        SaveSetting(App, "Settings", "Bereinigung", "1")
+        Forget("Settings", "Speech_success_2")
+        Dim table As (Action, String)() = {
+            (Sub() Run(Global.VELLETEC.My.MyProject.Forms.Form2, "HelpToolStripMenuItem_Click", f, EventArgs.Empty), "/help83"),
+            (Sub() Run(Global.VELLETEC.My.MyProject.Forms.Form6, "HelpToolStripMenuItem_Click", f, EventArgs.Empty), "/help83"),
+            (Sub() Run(Global.VELLETEC.My.MyProject.Forms.Form4, "Timer3_Tick", f, EventArgs.Empty), "/sysclean"),
+            (Sub() Run(f, "Timer18_Tick", f, EventArgs.Empty), "/help85"), (Sub() Init(g), "/sysclean0")}
+        counts(0).SetValue(f, 2)
+        counts(1).SetValue(f, 0)
+        SaveSetting(App, "Temporary", "Speech_done", "2")
+        Using AnswerMsgBoxes(DialogResult.Yes)
+            For Each row In table
+                SaveSetting(App, "Temporary", "Quit_all", "1")
+                Assert.EndsWith("OC-all-CPUs-Ext.exe " & row.Item2, Launched(row.Item1))
+                Assert.Equal("", GetSetting(App, "Temporary", "Quit_all"))
+            Next
+        End Using
+        counts(0).SetValue(f, 0)
+        g.Hide()
+        g.Dispose()
+    End Sub
+
     <Fact>
     Public Sub Change_date_and_time_calls_the_control_panel()
         Dim f = Quick()
