@@ -15,12 +15,22 @@ Public Class Form12
         Dim tempfind2 As Integer = Form2.RichTextBox1.SelectionLength
         ' With no selection, the whole document is processed.
         If Form2.RichTextBox1.SelectionLength = 0 Then
+            ' From the start, as Mono's SelectAll selects nothing with the caret on an empty last
+            ' line.
+            Form2.RichTextBox1.Select(0, 0)
             Form2.RichTextBox1.SelectAll()
         End If
         Form3.editField.Clear()
         ' All edits go to this scratch copy, so an abort on protected text leaves the document
         ' itself unchanged.
         Form3.editField.Rtf = Form2.RichTextBox1.SelectedRtf
+        ' Mono's RTF ends the last paragraph with a line break that the selection does not have,
+        ' as one character more or hidden in the last line, which the copy back below would add.
+        ' The last character is set anew from the selection, which drops such a break either way.
+        Form3.editField.SelectionLength = 0
+        Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
+        Form3.editField.SelectionLength = 1
+        Form3.editField.SelectedText = Mid(Replace(Form2.RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
         Dim tempfind1 As Integer = 1
 
         ' The mode is chosen by the exact window title in either language, so the caller must set
@@ -46,6 +56,9 @@ Public Class Form12
             ' p - 1.
             tempfind1 = InStr(tempfind1 + 2, Form3.editField.Text, ChrW(10), vbTextCompare)
             If tempfind1 > 0 Then
+                ' Mono's SelectionStart keeps the last length, with which the break of an empty
+                ' line would not be selected and the search would not end; it is cleared first.
+                Form3.editField.SelectionLength = 0
                 Form3.editField.SelectionStart = tempfind1 - 1
                 Form3.editField.SelectionLength = 1
                 If Form3.editField.SelectionProtected = True Then GoTo AbbruchNoChanges

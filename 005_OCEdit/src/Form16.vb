@@ -11,11 +11,16 @@ Public Class Form16
         Me.Cursor = Cursors.WaitCursor
         Dim tempfind As Integer = Form2.RichTextBox1.SelectionStart
         Dim tempfind2 As Integer = Form2.RichTextBox1.SelectionLength
-        If Form2.RichTextBox1.SelectionLength = 0 Then Form2.RichTextBox1.SelectAll()
+        ' Select(0, 0) here and the last character set anew below as in Form12, for Mono.
+        If Form2.RichTextBox1.SelectionLength = 0 Then Form2.RichTextBox1.Select(0, 0) : Form2.RichTextBox1.SelectAll()
         Form3.editField.Clear()
         ' As in Form12, the edits go to the scratch copy, so protected text aborts with the
         ' document unchanged.
         Form3.editField.Rtf = Form2.RichTextBox1.SelectedRtf
+        Form3.editField.SelectionLength = 0
+        Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
+        Form3.editField.SelectionLength = 1
+        Form3.editField.SelectedText = Mid(Replace(Form2.RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
         Dim compare As CompareMethod = CompareMethod.Text
         If CheckBox1.Checked = True Then compare = CompareMethod.Binary
         Dim lineStart As Integer = 1

@@ -22,6 +22,9 @@ Partial Public Class Form2
             If answer = MsgBoxResult.No Then
                 Exit Sub
             Else
+                ' From the start, as Mono's SelectAll selects nothing with the caret on an empty
+                ' last line.
+                RichTextBox1.Select(0, 0)
                 RichTextBox1.SelectAll()
             End If
         End If
@@ -78,6 +81,7 @@ Partial Public Class Form2
             If answer = MsgBoxResult.No Then
                 Exit Sub
             Else
+                RichTextBox1.Select(0, 0)
                 RichTextBox1.SelectAll()
             End If
         End If
@@ -128,6 +132,7 @@ Partial Public Class Form2
             If answer = MsgBoxResult.No Then
                 Exit Sub
             Else
+                RichTextBox1.Select(0, 0)
                 RichTextBox1.SelectAll()
             End If
         End If

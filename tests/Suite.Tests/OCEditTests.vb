@@ -384,24 +384,46 @@ Public Class OCEditTests
         Assert.Equal(0, f2.RichTextBox1.SelectionLength)
     End Sub
 
-    ' Form12 from its two buttons; the first break of each text is at position 2. (Under Mono the
-    ' RTF round trip adds an empty last line, which gets the text too.)
+    ' Runs Form12 from a button of the professional bar and confirms the text, as OK does.
+    Private Shared Sub AddToLines(f2 As OCEdit.Form2, button As String, text As String)
+        Using WhenShown(Of OCEdit.Form12)(Sub(d)
+                                              d.TextBox1.Text = text
+                                              d.Button1.PerformClick()
+                                          End Sub)
+            Run(f2, button, Nothing, EventArgs.Empty)
+        End Using
+    End Sub
+
+    ' Form12 from its three buttons; the first break of each text is at position 2. Each line gets
+    ' the text once, and no line more.
     <Fact>
     Public Sub TextAtStartAndEndOfEveryLine_ReachesEveryLine()
         Dim f2 = Load("p.txt", "x" & vbLf & "y" & vbLf & "z")
-        Dim add = Sub(button As String)
-                      Using WhenShown(Of OCEdit.Form12)(Sub(d)
-                                                            d.TextBox1.Text = "#"
-                                                            d.Button1.PerformClick()
-                                                        End Sub)
-                          Run(f2, button, Nothing, EventArgs.Empty)
-                      End Using
-                  End Sub
-        add("ToolStripButton9_Click")
-        Assert.StartsWith("#x" & vbLf & "#y" & vbLf & "#z", Txt(f2))
+        AddToLines(f2, "ToolStripButton9_Click", "#")
+        Assert.Equal("#x" & vbLf & "#y" & vbLf & "#z", Txt(f2))
         f2.RichTextBox1.Text = "a" & vbLf & "bb" & vbLf & "cc"
-        add("ToolStripButton19_Click")
-        Assert.StartsWith("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
+        AddToLines(f2, "ToolStripButton19_Click", "#")
+        Assert.Equal("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
+        AddToLines(f2, "ToolStripButton16_Click", ", ")
+        Assert.Equal("a#, bb#, cc#", Txt(f2))
+    End Sub
+
+    ' A text with an empty line and a final line break, with the caret on the empty last line and
+    ' elsewhere: each line gets the text once. Should the loop not end again, the run stops here
+    ' instead of hanging.
+    <Fact>
+    Public Sub TextAtEveryLine_WithAFinalBreak_WhereverTheCaretIs()
+        Dim f2 = Load("n.txt", "")
+        f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf
+        f2.RichTextBox1.Select(f2.RichTextBox1.TextLength, 0)
+        AddToLines(f2, "ToolStripButton9_Click", "#")
+        Assert.Equal("#a" & vbLf & "#" & vbLf & "#b" & vbLf & "#", Txt(f2))
+        f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf
+        f2.RichTextBox1.Select(1, 0)
+        Using New Threading.Timer(Sub(x) Environment.FailFast("Form12 did not finish"), Nothing, 60000, Threading.Timeout.Infinite)
+            AddToLines(f2, "ToolStripButton19_Click", "#")
+        End Using
+        Assert.Equal("a#" & vbLf & "#" & vbLf & "b#" & vbLf & "#", Txt(f2))
     End Sub
 
     ' --- View, highlighting, Extras ---
@@ -549,6 +571,13 @@ Public Class OCEditTests
         f2.RichTextBox1.SelectAll()
         Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("ABSATZ", Txt(f2).TrimEnd())
+        ' With no selection and the caret on the empty last line, "Yes" takes the whole text.
+        f2.RichTextBox1.Text = "ab" & vbLf & "cd" & vbLf
+        f2.RichTextBox1.Select(f2.RichTextBox1.TextLength, 0)
+        Using AnswerMsgBoxes(DialogResult.Yes)
+            Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal("AB" & vbLf & "CD", Txt(f2).TrimEnd())
     End Sub
 
     <Fact>
@@ -563,6 +592,7 @@ Public Class OCEditTests
         Run(f2, "ToolStripButton12_Click", Nothing, EventArgs.Empty)
         Assert.Equal("x: rest" & vbLf & "a b", Txt(f2).TrimEnd())
         f2.RichTextBox1.Select(0, 0)
+        Dim before = Txt(f2)
         Using WhenShown(Of OCEdit.Form16)(Sub(d)
                                               d.TextBox1.Text = ":"
                                               d.RadioButton2.Checked = True
@@ -570,7 +600,8 @@ Public Class OCEditTests
                                           End Sub)
             Run(f2, "ToolStripButton21_Click", Nothing, EventArgs.Empty)
         End Using
-        Assert.Equal("x:" & vbLf & "a b", Txt(f2).TrimEnd())
+        ' Only the cut changes the text; no line is added.
+        Assert.Equal(before.Replace(": rest", ":"), Txt(f2))
         f2.RichTextBox1.Text = " a " & vbLf & "b"
         Run(f2, "ToolStripButton22_Click", Nothing, EventArgs.Empty)
         Assert.Equal("a" & vbLf & "b", Txt(f2).TrimEnd())
