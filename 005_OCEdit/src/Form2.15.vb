@@ -8,7 +8,7 @@ Partial Public Class Form2
     Private Sub InKleinbuchstabenUmwandelnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InKleinbuchstabenUmwandelnToolStripMenuItem.Click
         On Error Resume Next
         checkHideMenu()
-        Dim markstart, marklen As Integer
+        Dim markstart, marklen, textlen As Integer
         'mindestens einen Buchstaben (Kleinodreinschreibung)
         If RichTextBox1.SelectionLength = 0 Then
             Dim answer As Object
@@ -33,9 +33,16 @@ Partial Public Class Form2
         ' Read after a possible SelectAll, so an empty selection becomes the whole text here.
         markstart = RichTextBox1.SelectionStart
         marklen = RichTextBox1.SelectionLength
+        textlen = Len(RichTextBox1.Text)
 
         Form3.editField.Clear()
         Form3.editField.Rtf = RichTextBox1.SelectedRtf
+        ' As in Form12, the last character is set anew from the selection, which drops the line
+        ' break that Mono's RTF adds after the last paragraph.
+        Form3.editField.SelectionLength = 0
+        Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
+        Form3.editField.SelectionLength = 1
+        Form3.editField.SelectedText = Mid(Replace(RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
         For i As Integer = 0 To Len(Form3.editField.Text) - 1
             Form3.editField.SelectionStart = i
             Form3.editField.SelectionLength = 1
@@ -45,16 +52,15 @@ Partial Public Class Form2
             End If
             Form3.editField.SelectedText = Form3.editField.SelectedText.ToLower
         Next
-        ' The pasted RTF ends in a paragraph break. When the selection did not end in a line feed,
-        ' the extra character after it is deleted. Example: start 10 and length 5 check position
-        ' 14, and if that is not a line feed, position 15 is removed.
+        ' The pasted RTF ends in a paragraph break, which can make the text one character longer: on
+        ' Windows right after the pasted text unless the selection ended in a line feed, under Mono
+        ' at the end of its line when that line had none. The first line feed from the end of the
+        ' pasted text on is then deleted. Example: start 10 and 5 characters search from 15.
         RichTextBox1.SelectedRtf = Form3.editField.Rtf
-        RichTextBox1.SelectionStart = markstart + marklen - 1
-        RichTextBox1.SelectionLength = 1
-        If Asc(RichTextBox1.SelectedText) = &HA Then
+        If Len(RichTextBox1.Text) = textlen Then
             'do nothing
         Else
-            RichTextBox1.SelectionStart = markstart + marklen
+            RichTextBox1.SelectionStart = InStr(markstart + Len(Form3.editField.Text) + 1, RichTextBox1.Text, vbLf) - 1
             RichTextBox1.SelectionLength = 1
             RichTextBox1.SelectedText = ""
         End If
@@ -69,7 +75,7 @@ Partial Public Class Form2
     Private Sub InGroßbuchstabenUmwandelnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InGroßbuchstabenUmwandelnToolStripMenuItem.Click
         On Error Resume Next
         checkHideMenu()
-        Dim markstart, marklen As Integer
+        Dim markstart, marklen, textlen As Integer
         'mindestens einen Buchstaben (Kleinodreinschreibung)
         If RichTextBox1.SelectionLength = 0 Then
             Dim answer As Object
@@ -89,9 +95,14 @@ Partial Public Class Form2
 
         markstart = RichTextBox1.SelectionStart
         marklen = RichTextBox1.SelectionLength
+        textlen = Len(RichTextBox1.Text)
 
         Form3.editField.Clear()
         Form3.editField.Rtf = RichTextBox1.SelectedRtf
+        Form3.editField.SelectionLength = 0
+        Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
+        Form3.editField.SelectionLength = 1
+        Form3.editField.SelectedText = Mid(Replace(RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
         For i As Integer = 0 To Len(Form3.editField.Text) - 1
             Form3.editField.SelectionStart = i
             Form3.editField.SelectionLength = 1
@@ -101,12 +112,10 @@ Partial Public Class Form2
             Form3.editField.SelectedText = Form3.editField.SelectedText.ToUpper
         Next
         RichTextBox1.SelectedRtf = Form3.editField.Rtf
-        RichTextBox1.SelectionStart = markstart + marklen - 1
-        RichTextBox1.SelectionLength = 1
-        If Asc(RichTextBox1.SelectedText) = &HA Then
+        If Len(RichTextBox1.Text) = textlen Then
             'do nothing
         Else
-            RichTextBox1.SelectionStart = markstart + marklen
+            RichTextBox1.SelectionStart = InStr(markstart + Len(Form3.editField.Text) + 1, RichTextBox1.Text, vbLf) - 1
             RichTextBox1.SelectionLength = 1
             RichTextBox1.SelectedText = ""
         End If
@@ -120,7 +129,7 @@ Partial Public Class Form2
     Private Sub DenErstenBuchstabenGroßschreibenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DenErstenBuchstabenGroßschreibenToolStripMenuItem.Click
         On Error Resume Next
         checkHideMenu()
-        Dim markstart, marklen, antistart As Integer
+        Dim markstart, marklen, antistart, textlen As Integer
         'mindestens einen Buchstaben
         If RichTextBox1.SelectionLength = 0 Then
             Dim answer As Object
@@ -141,8 +150,13 @@ Partial Public Class Form2
         antistart = 1
         markstart = RichTextBox1.SelectionStart
         marklen = RichTextBox1.SelectionLength
+        textlen = Len(RichTextBox1.Text)
         Form3.editField.Clear()
         Form3.editField.Rtf = RichTextBox1.SelectedRtf
+        Form3.editField.SelectionLength = 0
+        Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
+        Form3.editField.SelectionLength = 1
+        Form3.editField.SelectedText = Mid(Replace(RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
         For i As Integer = 0 To Len(Form3.editField.Text) - 1
             Form3.editField.SelectionStart = i
             Form3.editField.SelectionLength = 1
@@ -196,12 +210,10 @@ Partial Public Class Form2
         Next
         Form3.editField.SelectAll()
         RichTextBox1.SelectedRtf = Form3.editField.Rtf
-        RichTextBox1.SelectionStart = markstart + marklen - 1
-        RichTextBox1.SelectionLength = 1
-        If Asc(RichTextBox1.SelectedText) = &HA Then
+        If Len(RichTextBox1.Text) = textlen Then
             'do nothing
         Else
-            RichTextBox1.SelectionStart = markstart + marklen
+            RichTextBox1.SelectionStart = InStr(markstart + Len(Form3.editField.Text) + 1, RichTextBox1.Text, vbLf) - 1
             RichTextBox1.SelectionLength = 1
             RichTextBox1.SelectedText = ""
         End If

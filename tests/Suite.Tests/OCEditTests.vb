@@ -570,14 +570,27 @@ Public Class OCEditTests
         Assert.Equal(HorizontalAlignment.Center, f2.RichTextBox1.SelectionAlignment)
         f2.RichTextBox1.SelectAll()
         Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-        Assert.Equal("ABSATZ", Txt(f2).TrimEnd())
-        ' With no selection and the caret on the empty last line, "Yes" takes the whole text.
+        Assert.Equal("ABSATZ", Txt(f2))
+        ' With no selection and the caret on the empty last line, "Yes" takes the whole text, and
+        ' no line is added.
         f2.RichTextBox1.Text = "ab" & vbLf & "cd" & vbLf
         f2.RichTextBox1.Select(f2.RichTextBox1.TextLength, 0)
         Using AnswerMsgBoxes(DialogResult.Yes)
             Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         End Using
-        Assert.Equal("AB" & vbLf & "CD", Txt(f2).TrimEnd())
+        Assert.Equal("AB" & vbLf & "CD" & vbLf, Txt(f2))
+        ' A word inside a line, at a line end and inside the last line: no character is lost or
+        ' added.
+        f2.RichTextBox1.Text = "hello world" & vbLf & "one two"
+        f2.RichTextBox1.Select(3, 5)
+        Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO WOrld" & vbLf & "one two", Txt(f2))
+        f2.RichTextBox1.Select(6, 5)
+        Run(f2, "InKleinbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO world" & vbLf & "one two", Txt(f2))
+        f2.RichTextBox1.Select(13, 3)
+        Run(f2, "DenErstenBuchstabenGroßschreibenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO world" & vbLf & "oNe two", Txt(f2))
     End Sub
 
     <Fact>
