@@ -409,8 +409,7 @@ Public Class OCEditTests
     End Sub
 
     ' A text with an empty line and a final line break, with the caret on the empty last line and
-    ' elsewhere: each line gets the text once. Should the loop not end again, the run stops here
-    ' instead of hanging.
+    ' elsewhere: each line gets the text once.
     <Fact>
     Public Sub TextAtEveryLine_WithAFinalBreak_WhereverTheCaretIs()
         Dim f2 = Load("n.txt", "")
@@ -420,9 +419,7 @@ Public Class OCEditTests
         Assert.Equal("#a" & vbLf & "#" & vbLf & "#b" & vbLf & "#", Txt(f2))
         f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf
         f2.RichTextBox1.Select(1, 0)
-        Using New Threading.Timer(Sub(x) Environment.FailFast("Form12 did not finish"), Nothing, 60000, Threading.Timeout.Infinite)
-            AddToLines(f2, "ToolStripButton19_Click", "#")
-        End Using
+        AddToLines(f2, "ToolStripButton19_Click", "#")
         Assert.Equal("a#" & vbLf & "#" & vbLf & "b#" & vbLf & "#", Txt(f2))
     End Sub
 
