@@ -384,24 +384,43 @@ Public Class OCEditTests
         Assert.Equal(0, f2.RichTextBox1.SelectionLength)
     End Sub
 
-    ' Form12 from its two buttons; the first break of each text is at position 2. (Under Mono the
-    ' RTF round trip adds an empty last line, which gets the text too.)
+    ' Runs Form12 from a button of the professional bar and confirms the text, as OK does.
+    Private Shared Sub AddToLines(f2 As OCEdit.Form2, button As String, text As String)
+        Using WhenShown(Of OCEdit.Form12)(Sub(d)
+                                              d.TextBox1.Text = text
+                                              d.Button1.PerformClick()
+                                          End Sub)
+            Run(f2, button, Nothing, EventArgs.Empty)
+        End Using
+    End Sub
+
+    ' Form12 from its three buttons; the first break of each text is at position 2. Each line gets
+    ' the text once, and no line more.
     <Fact>
     Public Sub TextAtStartAndEndOfEveryLine_ReachesEveryLine()
         Dim f2 = Load("p.txt", "x" & vbLf & "y" & vbLf & "z")
-        Dim add = Sub(button As String)
-                      Using WhenShown(Of OCEdit.Form12)(Sub(d)
-                                                            d.TextBox1.Text = "#"
-                                                            d.Button1.PerformClick()
-                                                        End Sub)
-                          Run(f2, button, Nothing, EventArgs.Empty)
-                      End Using
-                  End Sub
-        add("ToolStripButton9_Click")
-        Assert.StartsWith("#x" & vbLf & "#y" & vbLf & "#z", Txt(f2))
+        AddToLines(f2, "ToolStripButton9_Click", "#")
+        Assert.Equal("#x" & vbLf & "#y" & vbLf & "#z", Txt(f2))
         f2.RichTextBox1.Text = "a" & vbLf & "bb" & vbLf & "cc"
-        add("ToolStripButton19_Click")
-        Assert.StartsWith("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
+        AddToLines(f2, "ToolStripButton19_Click", "#")
+        Assert.Equal("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
+        AddToLines(f2, "ToolStripButton16_Click", ", ")
+        Assert.Equal("a#, bb#, cc#", Txt(f2))
+    End Sub
+
+    ' A text with an empty line and a final line break, with the caret on the empty last line and
+    ' elsewhere: each line gets the text once.
+    <Fact>
+    Public Sub TextAtEveryLine_WithAFinalBreak_WhereverTheCaretIs()
+        Dim f2 = Load("n.txt", "")
+        f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf
+        f2.RichTextBox1.Select(f2.RichTextBox1.TextLength, 0)
+        AddToLines(f2, "ToolStripButton9_Click", "#")
+        Assert.Equal("#a" & vbLf & "#" & vbLf & "#b" & vbLf & "#", Txt(f2))
+        f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf
+        f2.RichTextBox1.Select(1, 0)
+        AddToLines(f2, "ToolStripButton19_Click", "#")
+        Assert.Equal("a#" & vbLf & "#" & vbLf & "b#" & vbLf & "#", Txt(f2))
     End Sub
 
     ' --- View, highlighting, Extras ---
@@ -548,7 +567,27 @@ Public Class OCEditTests
         Assert.Equal(HorizontalAlignment.Center, f2.RichTextBox1.SelectionAlignment)
         f2.RichTextBox1.SelectAll()
         Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-        Assert.Equal("ABSATZ", Txt(f2).TrimEnd())
+        Assert.Equal("ABSATZ", Txt(f2))
+        ' With no selection and the caret on the empty last line, "Yes" takes the whole text, and
+        ' no line is added.
+        f2.RichTextBox1.Text = "ab" & vbLf & "cd" & vbLf
+        f2.RichTextBox1.Select(f2.RichTextBox1.TextLength, 0)
+        Using AnswerMsgBoxes(DialogResult.Yes)
+            Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal("AB" & vbLf & "CD" & vbLf, Txt(f2))
+        ' A word inside a line, at a line end and inside the last line: no character is lost or
+        ' added.
+        f2.RichTextBox1.Text = "hello world" & vbLf & "one two"
+        f2.RichTextBox1.Select(3, 5)
+        Run(f2, "InGroßbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO WOrld" & vbLf & "one two", Txt(f2))
+        f2.RichTextBox1.Select(6, 5)
+        Run(f2, "InKleinbuchstabenUmwandelnToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO world" & vbLf & "one two", Txt(f2))
+        f2.RichTextBox1.Select(13, 3)
+        Run(f2, "DenErstenBuchstabenGroßschreibenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("helLO world" & vbLf & "oNe two", Txt(f2))
     End Sub
 
     <Fact>
@@ -563,6 +602,7 @@ Public Class OCEditTests
         Run(f2, "ToolStripButton12_Click", Nothing, EventArgs.Empty)
         Assert.Equal("x: rest" & vbLf & "a b", Txt(f2).TrimEnd())
         f2.RichTextBox1.Select(0, 0)
+        Dim before = Txt(f2)
         Using WhenShown(Of OCEdit.Form16)(Sub(d)
                                               d.TextBox1.Text = ":"
                                               d.RadioButton2.Checked = True
@@ -570,7 +610,8 @@ Public Class OCEditTests
                                           End Sub)
             Run(f2, "ToolStripButton21_Click", Nothing, EventArgs.Empty)
         End Using
-        Assert.Equal("x:" & vbLf & "a b", Txt(f2).TrimEnd())
+        ' Only the cut changes the text; no line is added.
+        Assert.Equal(before.Replace(": rest", ":"), Txt(f2))
         f2.RichTextBox1.Text = " a " & vbLf & "b"
         Run(f2, "ToolStripButton22_Click", Nothing, EventArgs.Empty)
         Assert.Equal("a" & vbLf & "b", Txt(f2).TrimEnd())
