@@ -207,9 +207,10 @@ Partial Public Class Form1
                 End If
 
                 ' Otherwise the pane goes to the drive root: the first two characters plus "\",
-                ' e.g. "D:\work\" becomes "D:\". The shared reload at the end of the method runs
-                ' only for this case, because every cloud branch reloads and exits itself.
-                Form2.Location_b.Text = Microsoft.VisualBasic.Left(Form2.Location_b.Text, 2) & "\"
+                ' e.g. "D:\work\" becomes "D:\", or "/" for a folder in Linux form. The shared
+                ' reload at the end of the method runs only for this case, because every cloud
+                ' branch reloads and exits itself.
+                If Microsoft.VisualBasic.Left(Form2.Location_b.Text, 1) = "/" Then Form2.Location_b.Text = "/" Else Form2.Location_b.Text = Microsoft.VisualBasic.Left(Form2.Location_b.Text, 2) & "\"
             End If
 
         Else
@@ -264,7 +265,7 @@ Partial Public Class Form1
                 End If
 
 
-                Form2.Location.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, 2) & "\"
+                If Microsoft.VisualBasic.Left(Form2.Location.Text, 1) = "/" Then Form2.Location.Text = "/" Else Form2.Location.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, 2) & "\"
             End If
 
         End If

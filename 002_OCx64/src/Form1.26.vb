@@ -516,7 +516,7 @@ Partial Public Class Form1
                 Shell(My.Application.Info.DirectoryPath & "\JALMETEC.exe " & linkDescription, AppWinStyle.NormalFocus, False)
             End If
         ElseIf My.Computer.FileSystem.DirectoryExists(linkDescription) Then
-            If Strings.Right(linkDescription, 1) <> "\" Then linkDescription = linkDescription & "\"
+            If Strings.Right(linkDescription, 1) <> "\" And Strings.Right(linkDescription, 1) <> "/" Then linkDescription = linkDescription & "\"
             openVerlauf(linkDescription)
         ElseIf My.Computer.FileSystem.FileExists(linkDescription) Or LCase(Strings.Left(linkDescription, 4)) = "http" Then
             Shell("explorer """ & linkDescription & """", AppWinStyle.NormalFocus, False)

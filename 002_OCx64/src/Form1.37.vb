@@ -274,11 +274,11 @@ Partial Public Class Form1
             End If
 
 
-            ' Counts backslashes in the title. i = 0 gives an empty string and counts nothing.
-            ' "OneDrive\Docs\" counts 2. A count of exactly 1 disables both items.
+            ' Counts backslashes (and "/") in the title. i = 0 gives an empty string and counts
+            ' nothing. "OneDrive\Docs\" counts 2. A count of exactly 1 disables both items.
             Dim counter As Integer = 0
             For i As Integer = 0 To Len(HeaderTitle2.Text)
-                If Strings.Right(Strings.Left(HeaderTitle2.Text, i), 1) = "\" Then
+                If Strings.Right(Strings.Left(HeaderTitle2.Text, i), 1) = "\" Or Strings.Right(Strings.Left(HeaderTitle2.Text, i), 1) = "/" Then
                     counter = counter + 1
                 End If
             Next
@@ -304,7 +304,7 @@ Partial Public Class Form1
             Dim counter As Integer = 0
             For i As Integer = 0 To Len(HeaderTitle1.Text)
 
-                If Strings.Right(Strings.Left(HeaderTitle1.Text, i), 1) = "\" Then
+                If Strings.Right(Strings.Left(HeaderTitle1.Text, i), 1) = "\" Or Strings.Right(Strings.Left(HeaderTitle1.Text, i), 1) = "/" Then
                     counter = counter + 1
                 End If
             Next

@@ -7,6 +7,7 @@ Partial Public Class Form1
         ' value leaves that control as designed instead of stopping start-up.
         On Error Resume Next
         Form2.initRes()
+        loadDesign()
 
         ' The two defaults differ ("-" and ""), so if neither key exists the self-test values are
         ' refreshed. They are skipped only when both stored strings are equal.

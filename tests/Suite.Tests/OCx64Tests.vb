@@ -154,6 +154,17 @@ Public Class OCx64Tests
         Assert.True(Directory.Exists(Path.Combine(UserDir(home), "ZIP")))
     End Sub
 
+    ' loadDesign saves the colours it applied: Sandstein's window colour is (252, 251, 250).
+    <Fact>
+    Public Sub The_stored_design_is_applied_at_start()
+        Dim home = NewHome()
+        SeedReg(home, "Settings", "Welcome_Window", "1")
+        SeedReg(home, "Settings", "Day", "1")
+        SeedReg(home, "Settings", "Design", "Sandstein")
+        RunExe(home, "OC-all-CPUs.exe", "", 60, Function() Reg(home, "Settings", "gui_colorR") = "252")
+        Assert.Equal("252", Reg(home, "Settings", "gui_colorR"))
+    End Sub
+
     <Fact>
     Public Sub Quit_runs_Ende_once_and_saves_the_window_state()
         Dim f = MainForm()
@@ -196,6 +207,23 @@ Public Class OCx64Tests
         Pane(2, dir & "sub/", "..")
         Raise(f.ListView2, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(dir, Res.Location_b.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Go_to_offers_up_and_root_in_a_subfolder_of_a_Linux_path_and_not_at_its_root()
+        Dim dir = Folder().Replace("\", "/")
+        Dim f = MainForm()
+        Pane(1, "/")
+        f.WechselnZuToolStripMenuItem.ShowDropDown()
+        Assert.False(f.StammordnerToolStripMenuItem.Enabled)
+        f.WechselnZuToolStripMenuItem.HideDropDown()
+        Pane(1, dir & "sub\")
+        f.WechselnZuToolStripMenuItem.ShowDropDown()
+        Assert.True(f.ÜbergeordneterOrdnerToolStripMenuItem.Enabled)
+        f.ÜbergeordneterOrdnerToolStripMenuItem.PerformClick()
+        Assert.Equal(dir, Res.Location.Text)
+        f.StammordnerToolStripMenuItem.PerformClick()
+        Assert.Equal("/", Res.Location.Text)
     End Sub
 
     <Fact>
@@ -247,6 +275,18 @@ Public Class OCx64Tests
         f.Fav1.PerformClick()
         Assert.Equal(dir, Res.Location.Text)
         Assert.Contains("x.txt", Names(f.ListView1))
+    End Sub
+
+    <Fact>
+    Public Sub A_bookmark_of_a_Linux_path_opens_it_as_it_stands_so_going_up_leaves_it()
+        Dim dir = Folder().Replace("\", "/")
+        Dim f = MainForm()
+        WriteBookmark("MeinL", dir)
+        Pane(1, Root & "/")
+        f.openFav("MeinL")
+        Assert.Equal(dir, Res.Location.Text)
+        f.ÜbergeordneterOrdnerToolStripMenuItem.PerformClick()
+        Assert.Equal(Root & "/", Res.Location.Text)
     End Sub
 
     <Fact>
