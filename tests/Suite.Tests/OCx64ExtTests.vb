@@ -720,6 +720,16 @@ Public Class OCx64ExtTests
         Return listener
     End Function
 
+    ' Starts the website download (Form40) on the given server, as its link does.
+    Private Shared Sub DownloadWebsite(listener As Net.HttpListener)
+        UserDir(Environment.GetEnvironmentVariable("HOME"))
+        Ext.Form40.Show()
+        Ext.Form40.TextBox1.Text = listener.Prefixes.First()
+        Using AnswerMsgBoxes(DialogResult.OK)
+            Invoke(Ext.Form40, "LinkLabel3_LinkClicked", Ext.Form40, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Website_download_leaves_out_disallowed_pages_and_reads_on_past_them()
         Dim asked As New List(Of String)
@@ -729,12 +739,7 @@ Public Class OCx64ExtTests
             {"/robots.txt", "User-agent: *" & vbLf & "Disallow: /*secret" & vbLf & "Disallow: /private/" & vbLf}}
         Dim listener = Serve(pages, asked)
         Try
-            UserDir(Environment.GetEnvironmentVariable("HOME"))
-            Ext.Form40.Show()
-            Ext.Form40.TextBox1.Text = listener.Prefixes.First()
-            Using AnswerMsgBoxes(DialogResult.OK)
-                Invoke(Ext.Form40, "LinkLabel3_LinkClicked", Ext.Form40, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
-            End Using
+            DownloadWebsite(listener)
             ' The wildcard rule refuses x/secret.html only when it is read: the crawl goes on past it.
             Assert.Contains("/sub/deep.html", asked)
             Assert.DoesNotContain("/x/secret.html", asked)
@@ -750,12 +755,7 @@ Public Class OCx64ExtTests
         Dim pages As New Dictionary(Of String, String) From {{"/", "<a href='/b.html'>b</a>"}, {"/robots.txt", "User-agent: *" & vbLf & "Disallow: /" & vbLf}}
         Dim listener = Serve(pages, asked)
         Try
-            UserDir(Environment.GetEnvironmentVariable("HOME"))
-            Ext.Form40.Show()
-            Ext.Form40.TextBox1.Text = listener.Prefixes.First()
-            Using AnswerMsgBoxes(DialogResult.OK)
-                Invoke(Ext.Form40, "LinkLabel3_LinkClicked", Ext.Form40, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
-            End Using
+            DownloadWebsite(listener)
             Assert.Contains("/", Ext.Form41.listBlocked.Items.Cast(Of Object)().Select(Function(i) i.ToString))
             Assert.Contains("/robots.txt", asked)
             Assert.DoesNotContain("/b.html", asked)
