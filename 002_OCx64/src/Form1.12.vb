@@ -23,9 +23,9 @@ Partial Public Class Form1
         ' startup reach the settings.
         If startUpCompleted = 0 Then Exit Sub
 
-        ' A change to any of columns 0 to 3 saves all four together. Column 4 is saved only while
+        ' A change to any of columns 0 to 4 saves columns 0 to 3 together. Column 4 is saved only while
         ' it is visible, so hiding it keeps the last stored width.
-        If e.ColumnIndex < 4 Then
+        If e.ColumnIndex < 5 Then
             SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col0", ListView1.Columns(0).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col1", ListView1.Columns(1).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col2", ListView1.Columns(2).Width)
