@@ -127,6 +127,7 @@ Partial Public Class Form1
         Do Until plFile = ""
             ' A plug-in header is seven lines: signature, name, menu text, one unused line and
             ' three menu flags. The flags are matched case-insensitively with all spaces removed.
+            h1 = "" : h2 = "" : h3 = "" : h4 = "" : h5 = "" : h6 = "" : h7 = ""
             FileOpen(1, pathPl + plFile, OpenMode.Input)
             h1 = LineInput(1)
             h2 = LineInput(1) ' name
