@@ -125,8 +125,12 @@ Partial Public Class Form1
                         Loop
                         rot = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
                     End If
+                    Err.Clear()
                     Dim fs As New System.IO.FileStream(dtei, IO.FileMode.Open, IO.FileAccess.Read)
-                    Dim bm = New Bitmap(Image.FromStream(fs).Width, Image.FromStream(fs).Height)
+                    Dim bm As Bitmap
+                    Using sizeImg As Image = Image.FromStream(fs)
+                        bm = New Bitmap(sizeImg.Width, sizeImg.Height)
+                    End Using
                     ' A GIF is drawn into a new bitmap of the same size, and a clone of that
                     ' bitmap is kept.
                     If LCase(Strings.Right(dtei, 4)) = ".gif" Then
@@ -136,10 +140,12 @@ Partial Public Class Form1
                         Form2.TempField.Image = CType(bm.Clone, Image)
                     Else
                         Dim orginal As Image = Image.FromStream(fs)
-                        Form2.TempField.Image = orginal
+                        Form2.TempField.Image = New Bitmap(orginal)
+                        orginal.Dispose()
                     End If
 
                     fs.Close()
+                    If Err.Number <> 0 Then Me.Cursor = Cursors.Arrow : Exit Sub
                     Dim AddvFormatPicture1 As Integer = 1
                     ' The three points are the targets of the upper-left, upper-right and
                     ' lower-left corners. (W,H), (0,H) and (W,0) turn the image by 180 degrees
@@ -339,7 +345,7 @@ Partial Public Class Form1
         ' Widths are saved only after startup, so that widths applied while loading do not
         ' overwrite the stored ones.
         If startUpCompleted = 0 Then Exit Sub
-        If e.ColumnIndex < 4 Then
+        If e.ColumnIndex <= 4 Then
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col0", ListView2.Columns(0).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col1", ListView2.Columns(1).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col2", ListView2.Columns(2).Width)
