@@ -104,6 +104,7 @@ Partial Public Class Form1
         If playDragLeaveSound = 1 Then
             If Form2.Fenster.Text = "1" Then
                 dragLeavingSound()
+                playDragLeaveSound = 0
             Else
                 playDragLeaveSound = 0
             End If
