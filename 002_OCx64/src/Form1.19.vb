@@ -351,24 +351,27 @@ Partial Public Class Form1
         dekorPanelTop.Width = Fix(Header.Width * 0.6)
         dekorPanelTop.Left = Fix(Header.Width * 0.2)
         srcBmp = New Bitmap(dekorPanelTop.Width, dekorPanelTop.Height)
-        Using g = Graphics.FromImage(srcBmp)
+        Using g = Graphics.FromImage(srcBmp), p As New Pen(Header.BackColor, 1)
             g.Clear(dptc2)
 
             ' Row i is painted over in the header color for 3 * i px from each edge, so dptc2
             ' remains as a shape narrowing downward. Example: row 10 loses 30 px on each side, and
             ' row 0 keeps its full width.
             For i As Integer = 1 To srcBmp.Height - 1
-                g.DrawLine(New Pen(Header.BackColor, 1), 0,
+                g.DrawLine(p, 0,
                             i, i * 3, i)
 
 
-                g.DrawLine(New Pen(Header.BackColor, 1), srcBmp.Width -
+                g.DrawLine(p, srcBmp.Width -
                     (i * 3), i, srcBmp.Width, i)
 
             Next
         End Using
         ' The image gets a copy of the bitmap.
+        Dim oldImg As Image = dekorPanelTop.Image
         dekorPanelTop.Image = srcBmp.Clone
+        If oldImg IsNot Nothing Then oldImg.Dispose()
+        srcBmp.Dispose()
 
 
         'VORSCHAU ----------------------------------------------------------------------------------
