@@ -65,7 +65,7 @@ Partial Public Class Form1
                     Vorschau.Height = (rightContainer.Height - Panel11.Height)
                 End If
             Else
-                If (rightContainer.Width / 0.8) < Form2.previewMinHeight.Height Then
+                If (rightContainer.Width / 0.72) < Form2.previewMinHeight.Height Then
                     Vorschau.Height = Form2.previewMinHeight.Height
                 Else
                     Vorschau.Height = (rightContainer.Width / 0.72)
