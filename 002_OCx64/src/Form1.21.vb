@@ -103,7 +103,7 @@ Restart:
             ' The first two characters give the letter and colon, such as "C:". A label is
             ' appended as "C: [System]".
             Dim drv As String = Strings.Left(My.Computer.FileSystem.Drives.Item(k).ToString, 2)
-            If My.Computer.FileSystem.Drives.Item(k).VolumeLabel = "" Then
+            If Not My.Computer.FileSystem.Drives.Item(k).IsReady OrElse My.Computer.FileSystem.Drives.Item(k).VolumeLabel = "" Then
             Else
                 drv = drv & " [" & My.Computer.FileSystem.Drives.Item(k).VolumeLabel & "]"
             End If
