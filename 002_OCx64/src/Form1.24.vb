@@ -166,8 +166,8 @@ Partial Public Class Form1
 
             Shell(My.Application.Info.DirectoryPath & "\OCPreviewExt.exe " & "/xmldoc_preview", AppWinStyle.Hide, False)
             ' The loop runs on the calling thread and polls without pausing. It ends when the
-            ' helper empties xmldoc_preview or after 60000 ms. In both cases it continues to the
-            ' rename, so a timeout is not reported here.
+            ' helper empties xmldoc_preview or after 60000 ms. After a timeout the user is told
+            ' and the method stops before the rename.
             Dim StartTime = DateTime.UtcNow - New DateTime(2016, 1, 1)
             Dim StartTimeMS As Double = StartTime.TotalMilliseconds
             Do
@@ -176,11 +176,21 @@ Partial Public Class Form1
                     GoTo 8
                 End If
             Loop Until (DateTime.UtcNow - New DateTime(2016, 1, 1)).TotalMilliseconds >= (StartTimeMS + 60000)
+            If GetSetting("Operation Center x64 Platform", "Temporary", "xmldoc_preview", "") <> "" Then
+                ShowPrintError("")
+                Exit Sub
+            End If
 8:
             ' The converted output is moved to ~print.rtf, the same fixed name the RTF branch
             ' copies into. The print helper then finds every formatted document in one place.
+            Err.Clear()
+            If My.Computer.FileSystem.FileExists(Form2.WorkDir.Text & "~print.rtf") Then Kill(Form2.WorkDir.Text & "~print.rtf")
             Rename(Form2.WorkDir.Text & "~preview.tmp", Form2.WorkDir.Text & "~print.rtf")
             Form2.printFileList.LoadFile(Form2.WorkDir.Text & "~print.rtf", RichTextBoxStreamType.RichText)
+            If Err.Number <> 0 Then
+                ShowPrintError(Err.Description)
+                Exit Sub
+            End If
         Else
             Form2.printFileList.LoadFile(PrintFileName, RichTextBoxStreamType.RichText)
         End If
@@ -204,6 +214,7 @@ PrintFormatigns:
         End If
 
         Dim PrintPath As String
+        Err.Clear()
         If CheckFormat = 1 Then
             PrintPath = Form2.WorkDir.Text & "~print.txt"
             FileCopy(PrintFileName, PrintPath)
@@ -218,9 +229,21 @@ PrintFormatigns:
         End If
 
 PrintFormattings:
+        If Err.Number <> 0 Then
+            ShowPrintError(Err.Description)
+            Exit Sub
+        End If
         SaveSetting("Operation Center x64 Platform", "Temporary", "services_param", 3)
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe" & " /services", AppWinStyle.NormalFocus, False)
 
+    End Sub
+
+    Private Sub ShowPrintError(detail As String)
+        If Form2.lang.Text = "1" Then
+            MsgBox("The file could not be prepared for printing. " & detail, 16, "Print")
+        Else
+            MsgBox("Die Datei konnte nicht für den Druck vorbereitet werden. " & detail, 16, "Drucken")
+        End If
     End Sub
 
     Private Sub StatusleisteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StatusleisteToolStripMenuItem.Click
