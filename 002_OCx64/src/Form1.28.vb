@@ -121,7 +121,7 @@ Partial Public Class Form1
             End If
             Dim _a As New FileStream(f, FileMode.Open, FileAccess.Read)
             Form2.TempField.Image = Nothing
-            Form2.TempField.Image = Bitmap.FromStream(_a)
+            Form2.TempField.Image = New Bitmap(Bitmap.FromStream(_a))
             _a.Close()
             Dim _b As Object, c As Integer
             c = 1
@@ -159,6 +159,11 @@ Partial Public Class Form1
             End If
             ' c is still 1 only when no rotation branch ran, so the image is copied unchanged.
             If c = 1 Then _b = New Bitmap(Form2.TempField.Image, Form2.TempField.Image.Width, Form2.TempField.Image.Height)
+            If _b Is Nothing Then
+                Form2.TempField.Image = Form2.Clear.Image.Clone()
+                Me.Cursor = Cursors.Arrow
+                Exit Sub
+            End If
             ' Attributes are reset so that read-only copies can still be deleted. Both extensions
             ' are removed, so only the new PNG is left for the helper.
             System.IO.File.SetAttributes(Form2.WorkDir.Text & "Operation Center Wallpaper.jpg", FileAttribute.Normal)
