@@ -355,169 +355,169 @@ Partial Public Class Form1
         ' transparent, so only the band lineMeasure.Height thick is painted, and the rest shows
         ' the control's BackColor. A control wider than 20000 px gets no border beyond that
         ' length.
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             'oberen border zeichnen(T)
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, 20000, Form2.lineMeasure.Height)
+            g.FillRectangle(br, 0, 0, 20000, Form2.lineMeasure.Height)
 
         End Using
-        Mover_Tb.BackgroundImage = bmp
+        replaceBackImage(Mover_Tb, bmp)
 
 
         bmp = New Bitmap(20000, Mover_Bb.Height)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             'unteren border zeichnen(B)
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, bmp.Height - Form2.lineMeasure.Height, 20000, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, bmp.Height - Form2.lineMeasure.Height, 20000, Form2.lineMeasure.Height + 1)
 
         End Using
-        Mover_Bb.BackgroundImage = bmp
+        replaceBackImage(Mover_Bb, bmp)
 
 
         'linken border zeichnen(L)
         bmp = New Bitmap(Mover_Lb.Width, 20000)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, Form2.lineMeasure.Height, 20000)
+            g.FillRectangle(br, 0, 0, Form2.lineMeasure.Height, 20000)
 
         End Using
-        Mover_Lb.BackgroundImage = bmp
+        replaceBackImage(Mover_Lb, bmp)
 
 
         'rechten border zeichnen(R)
         bmp = New Bitmap(Mover_Rb.Width, 20000)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), bmp.Width - Form2.lineMeasure.Height, 0, Form2.lineMeasure.Height + 1, 20000)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
+            g.FillRectangle(br, bmp.Width - Form2.lineMeasure.Height, 0, Form2.lineMeasure.Height + 1, 20000)
         End Using
-        Mover_Rb.BackgroundImage = bmp
+        replaceBackImage(Mover_Rb, bmp)
 
 
         'obere linke Ecke (oberer aspekt)
         bmp = New Bitmap(Mover_TL2b.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, Form2.lineMeasure.Height, 500)
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, 500, Form2.lineMeasure.Height)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
+            g.FillRectangle(br, 0, 0, Form2.lineMeasure.Height, 500)
+            g.FillRectangle(br, 0, 0, 500, Form2.lineMeasure.Height)
         End Using
-        Mover_TL2b.BackgroundImage = bmp
+        replaceBackImage(Mover_TL2b, bmp)
 
 
         'untere linke Ecke (linker Aspekt)
         bmp = New Bitmap(Mover_BLb.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             ' The band starts lineMeasure.Height rows above the bottom edge and is one row taller
             ' than that. The extra row lies outside the bitmap and is clipped.
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
         End Using
-        Mover_BLb.BackgroundImage = bmp
+        replaceBackImage(Mover_BLb, bmp)
 
 
         'obere rechte Ecke
         bmp = New Bitmap(Mover_TR2b.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), pn As New Pen(Form2.backCol7.BackColor, Form2.lineMeasure.Height)
 
             ' A pen stroke is centred on its line, unlike the FillRectangle bands. This vertical
             ' stroke of width lineMeasure.Height therefore straddles x = Width −
             ' lineMeasure.Height, and it drifts one pixel to the right over the 500 rows.
-            g.DrawLine(New Pen(Form2.backCol7.BackColor, Form2.lineMeasure.Height), bmp.Width - Form2.lineMeasure.Height, 0, bmp.Width - Form2.lineMeasure.Height + 1, 500)
+            g.DrawLine(pn, bmp.Width - Form2.lineMeasure.Height, 0, bmp.Width - Form2.lineMeasure.Height + 1, 500)
 
             'oberer Aspekt
-            g.DrawLine(New Pen(Form2.backCol7.BackColor, Form2.lineMeasure.Height), 0, Form2.lineMeasure.Height - 1, 500, Form2.lineMeasure.Height - 1)
+            g.DrawLine(pn, 0, Form2.lineMeasure.Height - 1, 500, Form2.lineMeasure.Height - 1)
 
         End Using
-        Mover_TR2b.BackgroundImage = bmp
+        replaceBackImage(Mover_TR2b, bmp)
 
 
         'untere rechte Ecke
         bmp = New Bitmap(Mover_BRb.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
 
         End Using
-        Mover_BRb.BackgroundImage = bmp
+        replaceBackImage(Mover_BRb, bmp)
 
 
         'obere linke Ecke
         bmp = New Bitmap(500, Mover_TLb.Height)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, 500, Form2.lineMeasure.Height)
+            g.FillRectangle(br, 0, 0, 500, Form2.lineMeasure.Height)
 
         End Using
-        Mover_TLb.BackgroundImage = bmp
+        replaceBackImage(Mover_TLb, bmp)
 
 
         'obere rechte Ecke
         bmp = New Bitmap(500, Mover_TRb.Height)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, 500, Form2.lineMeasure.Height)
+            g.FillRectangle(br, 0, 0, 500, Form2.lineMeasure.Height)
 
         End Using
-        Mover_TRb.BackgroundImage = bmp
+        replaceBackImage(Mover_TRb, bmp)
 
 
         'untere linke Ecke
         bmp = New Bitmap(500, Mover_BLb.Height)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             ' The fill starts 6 px left of the bitmap, and that part is clipped. With width 500,
             ' the band ends at x = 494, so the rightmost 6 columns stay transparent.
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0 - 6, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0 - 6, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
 
         End Using
-        Mover_BLb.BackgroundImage = bmp
+        replaceBackImage(Mover_BLb, bmp)
 
 
         'untere rechte Ecke
         bmp = New Bitmap(500, Mover_BRb.Height)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, bmp.Height - Form2.lineMeasure.Height, 500, Form2.lineMeasure.Height + 1)
 
         End Using
-        Mover_BRb.BackgroundImage = bmp
+        replaceBackImage(Mover_BRb, bmp)
 
 
         'untere linke Ecke (unterer Aspekt)
         bmp = New Bitmap(Mover_BL2b.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             'linker Aspekt
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, 0, Form2.lineMeasure.Height, 500)
+            g.FillRectangle(br, 0, 0, Form2.lineMeasure.Height, 500)
 
             'Unterer Aspekt
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, Mover_BL2.Height - Form2.lineMeasure.Height, bmp.Width + 5, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, Mover_BL2.Height - Form2.lineMeasure.Height, bmp.Width + 5, Form2.lineMeasure.Height + 1)
 
         End Using
-        Mover_BL2b.BackgroundImage = bmp
+        replaceBackImage(Mover_BL2b, bmp)
 
 
         'untere rechte Ecke (rechter Aspekt)
         bmp = New Bitmap(Mover_BR2b.Width, 500)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
+        Using g As Graphics = Graphics.FromImage(bmp), br As New SolidBrush(Form2.backCol7.BackColor)
 
             'rechter Aspekt
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), bmp.Width - Form2.lineMeasure.Height, 0, Form2.lineMeasure.Height + 1, 500)
+            g.FillRectangle(br, bmp.Width - Form2.lineMeasure.Height, 0, Form2.lineMeasure.Height + 1, 500)
 
             'Unterer Aspekt
-            g.FillRectangle(New SolidBrush(Form2.backCol7.BackColor), 0, Mover_BR2.Height - Form2.lineMeasure.Height, bmp.Width - 1, Form2.lineMeasure.Height + 1)
+            g.FillRectangle(br, 0, Mover_BR2.Height - Form2.lineMeasure.Height, bmp.Width - 1, Form2.lineMeasure.Height + 1)
         End Using
-        Mover_BR2b.BackgroundImage = bmp
+        replaceBackImage(Mover_BR2b, bmp)
 
         ' The border images are drawn against the right or bottom edge of their bitmaps. These
         ' lines move the image panels flush with the right or bottom edge of their parent strips,
@@ -1006,8 +1006,11 @@ Partial Public Class Form1
         ' Both corner images are built at menuLeft's current size, including the right one. The
         ' height change to MenuStrip1's height follows afterwards, so the images match the new
         ' height only when this method runs again.
-        menuLeft.BackgroundImage = New Bitmap(Img, menuLeft.Width, menuLeft.Height)
-        menuRight.BackgroundImage = New Bitmap(imgC, menuLeft.Width, menuLeft.Height)
+        replaceBackImage(menuLeft, New Bitmap(Img, menuLeft.Width, menuLeft.Height))
+        replaceBackImage(menuRight, New Bitmap(imgC, menuLeft.Width, menuLeft.Height))
+        Img.Dispose()
+        imgC.Dispose()
+        theBG2.Dispose()
 
         menuLeft.Left = MenuStrip1.Left
         menuLeft.Top = MenuStrip1.Top
@@ -1221,6 +1224,12 @@ Partial Public Class Form1
 
 
 
+    End Sub
+
+    Private Sub replaceBackImage(ByVal ctl As Control, ByVal newImg As Image)
+        Dim oldImg As Image = ctl.BackgroundImage
+        ctl.BackgroundImage = newImg
+        If oldImg IsNot Nothing AndAlso oldImg IsNot newImg Then oldImg.Dispose()
     End Sub
 
 End Class
