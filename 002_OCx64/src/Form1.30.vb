@@ -93,6 +93,7 @@ Partial Public Class Form1
                 Ziel = Form2.Location.Text & Ziel_Short
             End If
 
+            Err.Clear()
             Dim ZIP_Datei As New System.IO.FileStream(My.Application.Info.DirectoryPath & "\zip", System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Dim ZIP_Ziel As New System.IO.FileStream(Ziel, System.IO.FileMode.Create)
             ' The array bound is an upper bound, so data has Length + 1 elements. Reading and
@@ -102,6 +103,9 @@ Partial Public Class Form1
             ZIP_Ziel.Write(data, 1, FileLen(My.Application.Info.DirectoryPath & "\zip"))
             ZIP_Datei.Close()
             ZIP_Ziel.Close()
+            If Err.Number <> 0 Then
+                My.Computer.FileSystem.DeleteFile(Ziel)
+            End If
         Else
             Me.Cursor = Cursors.Arrow
             If Form2.lang.Text = "1" Then
@@ -112,8 +116,8 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        ' Errors are not raised here, so the only proof that the copy worked is the file being
-        ' present afterwards.
+        ' Errors are not raised here. A copy that failed has been deleted above, so the file
+        ' being present afterwards proves that the copy worked.
         Dim Ziel_Kopie_Short_2 As Integer = 0
 
         If Form2.Fenster.Text = "2" Then
@@ -262,11 +266,10 @@ Partial Public Class Form1
 
             ' GetAttr returns a sum of flag values: 1 sets s, 2 sets h, 4 sets v and 32 sets n.
             ' Sixteen is ignored, so folders map the same as files. For example, 35 = 32 + 2 + 1
-            ' sets s, h and n. Any value not listed below, such as one with other flags added,
-            ' leaves every box unchecked.
+            ' sets s, h and n. All other flags are masked off before the value is compared below.
             Dim Attr As Integer = 0
             If anzahl = 1 Then
-                Attr = GetAttr(datei)
+                Attr = GetAttr(datei) And 39
                 Dim n As Integer = 0
                 Dim h As Integer = 0
                 Dim s As Integer = 0
