@@ -43,12 +43,12 @@ Partial Public Class Form1
                 Dim xMax As Integer = My.Computer.Screen.WorkingArea.Left + My.Computer.Screen.WorkingArea.Width
                 Dim yMax As Integer = My.Computer.Screen.WorkingArea.Top + My.Computer.Screen.WorkingArea.Height
 
-                ' The stored offset is added to the working-area left and top. The defaults are
-                ' 0.5% of the far edge, and width and height are reduced by 1%. Example: a
+                ' The stored left and top are absolute positions. The defaults add 0.5% of the far
+                ' edge to the working-area left and top, and width and height are reduced by 1%. Example: a
                 ' 1920x1040 working area at 0,0 gives left 9.6, top 5.2 and width 1900.8.
                 ' Assigning these to the Integer bounds rounds them, so 1900.8 becomes 1901.
-                Dim setL As Double = My.Computer.Screen.WorkingArea.Left + GetSetting("Operation Center x64 Platform", "Settings", "Window_left", (My.Computer.Screen.WorkingArea.Left + (xMax * 0.005)))
-                Dim setT As Double = My.Computer.Screen.WorkingArea.Top + GetSetting("Operation Center x64 Platform", "Settings", "Window_top", (My.Computer.Screen.WorkingArea.Top + (yMax * 0.005)))
+                Dim setL As Double = GetSetting("Operation Center x64 Platform", "Settings", "Window_left", (My.Computer.Screen.WorkingArea.Left + (xMax * 0.005)))
+                Dim setT As Double = GetSetting("Operation Center x64 Platform", "Settings", "Window_top", (My.Computer.Screen.WorkingArea.Top + (yMax * 0.005)))
 
                 Dim setW = GetSetting("Operation Center x64 Platform", "Settings", "Window_width", (My.Computer.Screen.WorkingArea.Width - (xMax * 0.01)))
                 Dim setH = GetSetting("Operation Center x64 Platform", "Settings", "Window_height", (My.Computer.Screen.WorkingArea.Height - (yMax * 0.01)))
