@@ -266,9 +266,9 @@ Partial Public Class Form1: Inherits System.Windows.Forms.Form
             SaveSetting("Operation Center x64 Platform", "Settings", "Month_Update", Now.Month.ToString)
             Dim bb1
             If Form2.lang.Text = "1" Then
-                bb1 = MsgBox("An important update is available for this version. You will be redirected to the update page now. Please save your work before proceeding.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Check for Updates")
+                bb1 = MsgBox("An important update is available for this version. You will be redirected to the update page now. Please save your work before proceeding.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Check for Updates")
             Else
-                bb1 = MsgBox("Für diese Version ist ein wichtiges Update erhältlich. Sie werden jetzt zur Update-Seite weitergeleitet. Bitte speichern Sie Ihre Arbeit bevor Sie fortfahren.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Auf Aktualisierungen prüfen")
+                bb1 = MsgBox("Für diese Version ist ein wichtiges Update erhältlich. Sie werden jetzt zur Update-Seite weitergeleitet. Bitte speichern Sie Ihre Arbeit bevor Sie fortfahren.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Auf Aktualisierungen prüfen")
             End If
             If bb1 = vbOK Then
                 If Form2.lang.Text = "1" Then
