@@ -432,11 +432,11 @@ Partial Public Class Form1
         If Form2.Fenster.Text = "2" Then
             ' The list file is hidden, so its attributes are cleared before the copy overwrites it
             ' and set to Hidden again afterwards.
-            File.SetAttributes(Form2.Location_b.Text & "Categorization.oc", 0)
+            If katExists = 1 Then File.SetAttributes(Form2.Location_b.Text & "Categorization.oc", 0)
             FileCopy(Form2.WorkDir.Text & "categorization.tmp", Form2.Location_b.Text & "Categorization.oc")
             File.SetAttributes(Form2.Location_b.Text & "Categorization.oc", FileAttributes.Hidden)
         Else
-            File.SetAttributes(Form2.Location.Text & "Categorization.oc", 0)
+            If katExists = 1 Then File.SetAttributes(Form2.Location.Text & "Categorization.oc", 0)
             FileCopy(Form2.WorkDir.Text & "categorization.tmp", Form2.Location.Text & "Categorization.oc")
             File.SetAttributes(Form2.Location.Text & "Categorization.oc", FileAttributes.Hidden)
         End If
