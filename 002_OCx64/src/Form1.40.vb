@@ -34,11 +34,14 @@ Partial Public Class Form1
         Dim existDir As Integer
 
         If useSec = 1 Then
+            Err.Clear()
             If Form2.Fenster.Text = "2" Then
                 FileOpen(1, Form2.Location_b.Text & "Categorization.oc", OpenMode.Input)
             Else
                 FileOpen(1, Form2.Location.Text & "Categorization.oc", OpenMode.Input)
             End If
+            ' A list that cannot be read is left as it is, so no category is lost.
+            If Err.Number <> 0 Then Exit Sub
             Do Until EOF(1)
                 Dim lineX As String = LineInput(1)
 
