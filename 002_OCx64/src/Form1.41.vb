@@ -21,8 +21,8 @@ Partial Public Class Form1
             ' The fallbacks leave a margin of 0.5% of the working area's right and bottom edges on
             ' each side. Example for 1920x1040 at 0,0: left 9.6, top 5.2, width 1900.8, height
             ' 1029.6.
-            Dim al As Double = My.Computer.Screen.WorkingArea.Left + GetSetting("Operation Center x64 Platform", "Settings", "Window_left", My.Computer.Screen.WorkingArea.Left + am * 0.005)
-            Dim au As Double = My.Computer.Screen.WorkingArea.Top + GetSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + ah * 0.005)
+            Dim al As Double = GetSetting("Operation Center x64 Platform", "Settings", "Window_left", My.Computer.Screen.WorkingArea.Left + am * 0.005)
+            Dim au As Double = GetSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + ah * 0.005)
             Dim aw As String = GetSetting("Operation Center x64 Platform", "Settings", "Window_width", My.Computer.Screen.WorkingArea.Width - am * 0.01)
             Dim av As String = GetSetting("Operation Center x64 Platform", "Settings", "Window_height", My.Computer.Screen.WorkingArea.Height - ah * 0.01)
             Me.Left = al
@@ -163,10 +163,10 @@ Partial Public Class Form1
                     Exit Sub
                 ElseIf e.Y - oldY > Label2.Height / 2 Then
                     insideMaximizeGestureArea = 1
-                    ' Dragging down stores half the label height as the top offset, so the
+                    ' Dragging down stores the working-area top plus half the label height, so the
                     ' restored window opens that far below the working-area top; for a 30 px label
                     ' the threshold and offset are both 15 px.
-                    SaveSetting("Operation Center x64 Platform", "Settings", "Window_top", (Fix(Label2.Height / 2)))
+                    SaveSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + (Fix(Label2.Height / 2)))
                     Timer41.Enabled = False
                     Timer41.Enabled = True
                     maximizeWindow()
