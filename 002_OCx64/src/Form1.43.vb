@@ -262,17 +262,17 @@ Partial Public Class Form1
             If change < -2 Or change > 2 Then
                 ' The width is kept between 4 button widths and half the form width. Example: a 25
                 ' px button gives a 100 px minimum, and a 1200 px form gives a 600 px maximum.
-                If rightContainer.Width - change < Fix(ToolStripButton1.Width * 4) Then
+                If rightContainer.Width + change < Fix(ToolStripButton1.Width * 4) Then
                     If rightContainer.Width <> Fix(ToolStripButton1.Width * 4) Then
                         rightContainer.Width = Fix(ToolStripButton1.Width * 4)
                         resizingQuickview()
                     End If
-                ElseIf rightContainer.Width - change > Fix(Me.Width / 2) Then
+                ElseIf rightContainer.Width + change > Fix(Me.Width / 2) Then
                     ' Hitting the maximum does not call resizingQuickview, unlike the other two
                     ' branches.
                     rightContainer.Width = CInt(Fix(Me.Width / 2))
                 Else
-                    rightContainer.Width = rightContainer.Width - change
+                    rightContainer.Width = rightContainer.Width + change
                     resizingQuickview()
                 End If
             End If
