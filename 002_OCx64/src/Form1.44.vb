@@ -460,7 +460,7 @@ Partial Public Class Form1
             ' The name is scanned from the end, so the last dot is used: "report.tar.GZ" gives
             ' ".GZ".
             For d2 = Len(ListView2.SelectedItems(0).Text) To 1 Step -1
-                If Strings.Right(Strings.Left(ListView2.SelectedItems(0).Text, d2), 1) = "." Then endung = "." & Strings.Right(ListView2.SelectedItems(0).Text, Len(ListView2.SelectedItems(0).Text) - d2) : GoTo 10
+                If Strings.Right(Strings.Left(ListView2.SelectedItems(0).Text, d2), 1) = "." Then endung = "." & Strings.Right(ListView2.SelectedItems(0).Text, Len(ListView2.SelectedItems(0).Text) - d2) : Exit For
             Next d2
             ' A name with no dot gives "", and one ending in a dot gives ".". Both stop here with
             ' the cursor restored.
@@ -482,7 +482,7 @@ Partial Public Class Form1
             Me.Cursor = Cursors.WaitCursor
             Dim d1 As Integer
             For d1 = Len(ListView1.SelectedItems(0).Text) To 1 Step -1
-                If Strings.Right(Strings.Left(ListView1.SelectedItems(0).Text, d1), 1) = "." Then endung = "." & Strings.Right(ListView1.SelectedItems(0).Text, Len(ListView1.SelectedItems(0).Text) - d1) : GoTo 20
+                If Strings.Right(Strings.Left(ListView1.SelectedItems(0).Text, d1), 1) = "." Then endung = "." & Strings.Right(ListView1.SelectedItems(0).Text, Len(ListView1.SelectedItems(0).Text) - d1) : Exit For
             Next d1
             If endung = "" Or endung = "." Then Me.Cursor = Cursors.Arrow : Exit Sub
 20:
