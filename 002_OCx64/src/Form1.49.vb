@@ -529,7 +529,7 @@ Partial Public Class Form1
             End If
         End If
 
-        If oldX = -99 And oldY = -99 Then Exit Sub
+        If oldX2 = -99 And oldY2 = -99 Then Exit Sub
 
         ' A maximized window is never dragged.
         If isMaximized = 1 Then
