@@ -534,28 +534,40 @@ Partial Public Class Form1
         Dim r As System.Drawing.Rectangle = CType(sender, ToolStripSeparator).Bounds
         ' A 30-pixel stroke in the toolbar colour paints over the default separator look before
         ' the accent line is drawn.
-        g.DrawLine(New Pen(ToolStrip1.BackColor, 30), r.Width \ 2, 0, r.Width \ 2, r.Bottom)
+        Dim p1 As New Pen(ToolStrip1.BackColor, 30)
+        g.DrawLine(p1, r.Width \ 2, 0, r.Width \ 2, r.Bottom)
+        p1.Dispose()
         ' The accent line runs from 12% to 76% of the separator height. Its width is 1% of
         ' dpiMeasure.Width, truncated: a width of 200 gives a 2-pixel line, and with a bottom of
         ' 25 it spans y 3 to 19. sepIntense is the alpha and must be 0–255, otherwise FromArgb
         ' throws and the line is skipped.
-        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01)), CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        Dim p2 As New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01))
+        g.DrawLine(p2, CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        p2.Dispose()
     End Sub
 
     Private Sub ToolStripSeparator1_Paint(sender As Object, e As PaintEventArgs) Handles ToolStripSeparator1.Paint
         On Error Resume Next
         Dim g As Graphics = e.Graphics
         Dim r As System.Drawing.Rectangle = CType(sender, ToolStripSeparator).Bounds
-        g.DrawLine(New Pen(ToolStrip1.BackColor, 30), r.Width \ 2, 0, r.Width \ 2, r.Bottom)
-        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01)), CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        Dim p1 As New Pen(ToolStrip1.BackColor, 30)
+        g.DrawLine(p1, r.Width \ 2, 0, r.Width \ 2, r.Bottom)
+        p1.Dispose()
+        Dim p2 As New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01))
+        g.DrawLine(p2, CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        p2.Dispose()
     End Sub
 
     Private Sub ToolStripSeparator3_Paint(sender As Object, e As PaintEventArgs) Handles ToolStripSeparator3.Paint
         On Error Resume Next
         Dim g As Graphics = e.Graphics
         Dim r As System.Drawing.Rectangle = CType(sender, ToolStripSeparator).Bounds
-        g.DrawLine(New Pen(ToolStrip1.BackColor, 30), r.Width \ 2, 0, r.Width \ 2, r.Bottom)
-        g.DrawLine(New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01)), CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        Dim p1 As New Pen(ToolStrip1.BackColor, 30)
+        g.DrawLine(p1, r.Width \ 2, 0, r.Width \ 2, r.Bottom)
+        p1.Dispose()
+        Dim p2 As New Pen(Color.FromArgb(sepIntense, Form2.lineCol.BackColor), Fix(Form2.dpiMeasure.Width * 0.01))
+        g.DrawLine(p2, CSng(r.Width \ 2), CSng(r.Bottom * 0.12), CSng(r.Width \ 2), CSng(r.Bottom * 0.76))
+        p2.Dispose()
     End Sub
 
     Private Sub PictureBox11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox11.Click
