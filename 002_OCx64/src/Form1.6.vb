@@ -51,6 +51,7 @@ Partial Public Class Form1
             File.SetAttributes(Form2.WorkDir.Text & "~checksysfiles.bat", vbNormal)
             My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text & "~extract.bat")
             My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text & "~checkdrive.bat")
+            My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text & "~checksysfiles.bat")
         End If
         ' The attribute mask makes Dir also list hidden, read-only and system files. Each Dir()
         ' call without arguments returns the next match for the same pattern.
