@@ -260,11 +260,16 @@ Partial Public Class Form1
         Dim imageListL As New ImageList
         imageListS.ColorDepth = ColorDepth.Depth32Bit
         imageListL.ColorDepth = ColorDepth.Depth32Bit
+        Dim altesImageList As ImageList = Nothing
         If Form2.Fenster.Text = "2" Then
+            altesImageList = Me.ListView2.SmallImageList
             Me.ListView2.SmallImageList = imageListL
+            If altesImageList IsNot Nothing AndAlso altesImageList IsNot Me.ListView1.SmallImageList Then altesImageList.Dispose()
             imageListL.ImageSize = New Size(CInt(Fix(Form2.iconSizeMeasure.Height / 1.2)), CInt(Fix(Form2.iconSizeMeasure.Height / 1.2)))
         Else
+            altesImageList = Me.ListView1.SmallImageList
             Me.ListView1.SmallImageList = imageListS
+            If altesImageList IsNot Nothing AndAlso altesImageList IsNot Me.ListView2.SmallImageList Then altesImageList.Dispose()
             imageListS.ImageSize = New Size(CInt(Fix(Form2.iconSizeMeasure.Height / 1.2)), CInt(Fix(Form2.iconSizeMeasure.Height / 1.2)))
         End If
 
@@ -275,6 +280,7 @@ Partial Public Class Form1
         Else
             imageListS.Images.Add("Ordner", ImGi)
         End If
+        ImGi.Dispose()
 
         If schnelleLaufwerke = 0 Then
             ' "Datei" is the image for files without an extension and, in fast mode, for every
@@ -287,6 +293,7 @@ Partial Public Class Form1
                 imageListS.Images.Add("Datei", ImGi)
                 imageListS.Images.Add(".ico", ImGi)
             End If
+            ImGi.Dispose()
             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(My.Application.Info.DirectoryPath & "\File_ext.bmp")
             If Form2.Fenster.Text = "2" Then
                 imageListL.Images.Add(".bmp", ImGi)
@@ -295,6 +302,7 @@ Partial Public Class Form1
                 imageListS.Images.Add(".bmp", ImGi)
                 imageListS.Images.Add(".dib", ImGi)
             End If
+            ImGi.Dispose()
         Else
             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(My.Application.Info.DirectoryPath & "\File_ext")
             If Form2.Fenster.Text = "2" Then
@@ -302,6 +310,7 @@ Partial Public Class Form1
             Else
                 imageListS.Images.Add("Datei", ImGi)
             End If
+            ImGi.Dispose()
         End If
 
         Dim Verzeichnispfad As String = Form2.Location.Text
@@ -447,8 +456,9 @@ Partial Public Class Form1
 
         For j As Integer = 0 To Form2.ListBox2.Items.Count() - 1
             Dim dk23 As String = Verzeichnispfad & Form2.ListBox2.Items(j).ToString
-            Dim FiIn2 As System.IO.FileInfo
+            Dim FiIn2 As System.IO.FileInfo = Nothing
             FiIn2 = My.Computer.FileSystem.GetFileInfo(dk23)
+            If FiIn2 Is Nothing OrElse Not FiIn2.Exists Then Continue For
             ' DateienGröße totals the file lengths as a Long for the status line.
             Dim fileSize As Long = FiIn2.Length
             Verzeichnisgröße = fileSize.ToString("n0")
@@ -508,11 +518,13 @@ Partial Public Class Form1
                         If Not imageListL.Images.ContainsKey(lafe & FiIn2.Name) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
                             imageListL.Images.Add(lafe & FiIn2.Name, ImGi)
+                            ImGi.Dispose()
                         End If
                     Else
                         If Not imageListL.Images.ContainsKey(FiIn2.Extension.ToLower) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
                             imageListL.Images.Add(FiIn2.Extension.ToLower, ImGi)
+                            ImGi.Dispose()
                         End If
                     End If
                 Else
@@ -521,11 +533,13 @@ Partial Public Class Form1
                         If Not imageListS.Images.ContainsKey(lafe & FiIn2.Name) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
                             imageListS.Images.Add(lafe & FiIn2.Name, ImGi)
+                            ImGi.Dispose()
                         End If
                     Else
                         If Not imageListS.Images.ContainsKey(FiIn2.Extension.ToLower) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
                             imageListS.Images.Add(FiIn2.Extension.ToLower, ImGi)
+                            ImGi.Dispose()
                         End If
                     End If
                 End If
