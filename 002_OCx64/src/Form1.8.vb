@@ -169,12 +169,16 @@ Partial Public Class Form1
         ' Finds the first "\" after the current location, so fenster is cut to the direct child
         ' folder. Example: location "C:\Data\" (8 chars) and remembered "C:\Data\Music\Rock\" give
         ' "C:\Data\Music\".
+        Dim r As Integer = q
         For p = q + 1 To Len(fenster)
             If Strings.Right(Strings.Left(fenster, p), 1) = "\" Then
                 q = p
                 Exit For
             End If
         Next
+
+        ' No child folder below the current location, so nothing to mark.
+        If q = r Then Exit Sub
 
         fenster = Strings.Left(fenster, q)
 
