@@ -47,9 +47,8 @@ Public Class Form13
         Else
             Timer2.Enabled = False
             For i = 0 To My.Computer.FileSystem.Drives.Count - 1
-                ' Any position whose letter differs from the snapshot sets Merk; the last such
-                ' position wins.
-                If d(i) <> UCase(Strings.Left(My.Computer.FileSystem.Drives.Item(i).Name, 2)) Then
+                ' The letter that appears nowhere in the snapshot sets Merk.
+                If Array.IndexOf(d, UCase(Strings.Left(My.Computer.FileSystem.Drives.Item(i).Name, 2))) < 0 Then
                     Merk = UCase(Strings.Left(My.Computer.FileSystem.Drives.Item(i).Name, 2))
                 End If
             Next
