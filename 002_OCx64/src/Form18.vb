@@ -79,8 +79,10 @@ Public Class Form18
                 ' 5,000,000 stops after 5,012,000.
                 Dim A As TimeSpan = Date.UtcNow - #1/1/2016#, B As Double, X1 As Integer = 0, X2 As Integer = 0, blockout As Integer = 1, sLine As String = "", dLine As String = ""
                 B = A.TotalMilliseconds
+                Err.Clear()
                 FileOpen(1, TextBox1.Text, OpenMode.Input)
                 FileOpen(2, TextBox2.Text, OpenMode.Input)
+                If Err.Number <> 0 Then FileClose(1) : FileClose(2) : ShowReadError() : Exit Sub
                 Dim B2 As Double
                 Dim A2 As TimeSpan
                 Do
@@ -120,6 +122,7 @@ Public Class Form18
                     ' read from that file.
                     If X1 = 0 Then sLine = LineInput(1)
                     If X2 = 0 Then dLine = LineInput(2)
+                    If Err.Number <> 0 Then FileClose(1) : FileClose(2) : ShowReadError() : Exit Sub
                     If X1 = 0 Then
                         ' After file 2 ends, dLine is set to this fixed string so the left line is
                         ' not compared with the last line read from file 2.
@@ -154,14 +157,18 @@ Public Class Form18
             If ok = 1 Then
                 TextBox3.Text = ""
                 Dim l_filesize As String, r_filesize As String, l_sha256 As String = "", r_sha256 As String = "", filesize_ok As Integer = 0
+                Err.Clear()
+                Form2.SHA256_MD5.Text = ""
                 Call Form2.CalculateSHA256(TextBox1.Text)
                 l_sha256 = Form2.SHA256_MD5.Text
+                Form2.SHA256_MD5.Text = ""
                 Call Form2.CalculateSHA256(TextBox2.Text)
                 r_sha256 = Form2.SHA256_MD5.Text
                 ' Both sizes are compared as "n0"-formatted strings, for example "1,234".
                 ' filesize_ok becomes 1 when they differ.
                 l_filesize = FileLen(TextBox1.Text).ToString("n0")
                 r_filesize = FileLen(TextBox2.Text).ToString("n0")
+                If Err.Number <> 0 Or l_sha256 = "" Or r_sha256 = "" Then ShowReadError() : Exit Sub
                 If l_filesize = r_filesize Then
                 Else
                     filesize_ok = 1
@@ -194,6 +201,16 @@ Public Class Form18
             TextBox3.Text = textL
             TextBox4.Text = textR
             Me.Cursor = Cursors.Arrow
+        End If
+    End Sub
+
+    Private Sub ShowReadError()
+        On Error Resume Next
+        Me.Cursor = Cursors.Arrow
+        If Form2.lang.Text = "1" Then
+            MsgBox("The files could not be read.", MsgBoxStyle.Critical, Me.Text)
+        Else
+            MsgBox("Die Dateien konnten nicht gelesen werden.", MsgBoxStyle.Critical, Me.Text)
         End If
     End Sub
 
