@@ -18,8 +18,8 @@ Public Class Form2
         End If
     End Sub
     Sub CalculateMD5(ByVal dn As String)
-        ' Errors are skipped, so no exception reaches the caller when the file cannot be read.
-        On Error Resume Next
+        ' Errors are not skipped, so an exception reaches the caller when the file cannot be read.
+        On Error GoTo 0
         Dim Crypto As MD5CryptoServiceProvider
         Dim Stream As FileStream
         Dim Hash() As Byte
@@ -41,7 +41,7 @@ Public Class Form2
         SHA256_MD5.Text = Output.ToString()
     End Sub
     Sub CalculateSHA256(ByVal dn As String)
-        On Error Resume Next
+        On Error GoTo 0
         Dim Crypto As SHA256CryptoServiceProvider
         Dim Stream As FileStream
         Dim Hash() As Byte
