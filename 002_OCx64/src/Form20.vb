@@ -123,6 +123,7 @@ Public Class Form20
                 lastDrives = lastDrives & laufwerk
                 ListBox1.Items.Add(laufwerk)
             Next
+            driveSelected = 0
         End If
 
     End Sub
@@ -176,7 +177,11 @@ Public Class Form20
         End If
 
         If My.Computer.FileSystem.DirectoryExists(TextBox1.Text) = False Then
-            Application.Exit()
+            If Form2.lang.Text = "1" Then
+                MsgBox("The destination folder does not exist.", MsgBoxStyle.Critical, Text)
+            Else
+                MsgBox("Der Zielordner existiert nicht.", MsgBoxStyle.Critical, Text)
+            End If
             Exit Sub
         End If
 
@@ -187,6 +192,14 @@ Public Class Form20
         Dim neededFreeSpace As Long
 
         d = My.Computer.FileSystem.GetDriveInfo(Microsoft.VisualBasic.Left(ListBox1.Text, 2))
+        If ListBox1.Text = "" OrElse d Is Nothing OrElse Not d.IsReady Then
+            If Form2.lang.Text = "1" Then
+                MsgBox("The selected drive is not ready.", MsgBoxStyle.Critical, Text)
+            Else
+                MsgBox("Das ausgewählte Laufwerk ist nicht bereit.", MsgBoxStyle.Critical, Text)
+            End If
+            Exit Sub
+        End If
         d2 = My.Computer.FileSystem.GetDriveInfo(Microsoft.VisualBasic.Left(TextBox1.Text, 2))
         AvailFreeSpace = 0
         neededFreeSpace = 0
@@ -239,9 +252,9 @@ Public Class Form20
         Dim dummy As String
         Dim i As Integer
 
-        ' Appends "*.*" directly, so it relies on TextBox1 ending with a backslash. Paths picked
-        ' via the link get one added.
-        dummy = Dir(TextBox1.Text & "*.*", FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System Or FileAttribute.Directory)
+        ' Appends "*.*" directly to the target path handed on, which always ends with a
+        ' backslash.
+        dummy = Dir(Form2.DateiOpsZielpfad.Text & "*.*", FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System Or FileAttribute.Directory)
         i = 0
         While dummy <> ""
             If dummy = "." Or dummy = ".." Then
