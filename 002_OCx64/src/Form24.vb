@@ -80,6 +80,7 @@ Public Class Form24
                     End If
 
                 End If
+                LongNameIsFolder = 1
             Loop
             FileClose(1)
 10:         If LongNameIsFolder = 1 Then
@@ -304,10 +305,10 @@ Public Class Form24
         For x = 0 To y
 
             If Form2.Fenster.Text = "2" Then
-                If File.Exists(Form2.Location_b.Text & "Descriptions.oc") = False Then GoTo 70
+                If File.Exists(Form2.Location_b.Text & "Descriptions.oc") = False Then GoTo 75
                 FileOpen(1, Form2.Location_b.Text & "Descriptions.oc", OpenMode.Input)
             Else
-                If File.Exists(Form2.Location.Text & "Descriptions.oc") = False Then GoTo 70
+                If File.Exists(Form2.Location.Text & "Descriptions.oc") = False Then GoTo 75
                 FileOpen(1, Form2.Location.Text & "Descriptions.oc", OpenMode.Input)
             End If
 
@@ -363,6 +364,7 @@ Public Class Form24
                 End If
             End If
 
+75:
             Me.Close()
         Next x
 
