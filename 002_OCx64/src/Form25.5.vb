@@ -451,7 +451,7 @@ Partial Public Class Form25
             ' The toolbar button is only toggled when it is not already checked, so an active
             ' state is not switched off.
             If Not Form1.ToolStripButton34.Checked Then Form1.ToolStripButton34_Click(Me, e)
-            SaveSetting("Operation Center x64 Platform", "Settings", "Font_Size", 12)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Font_Size", 14)
             Form1.setFontArt(14)
             ' The preview width is stored before resizing(2) runs.
             SaveSetting("Operation Center x64 Platform", "Settings", "Preview_Width", 0.2)
