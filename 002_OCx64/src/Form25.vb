@@ -215,7 +215,7 @@ Partial Public Class Form25
             closeButton.BackgroundImage = Form2.wpanelSym2.Image
         End If
 
-        Dim ToolTip1 As New System.Windows.Forms.ToolTip()
+        Static ToolTip1 As New System.Windows.Forms.ToolTip()
         ComboBox3.Items.Clear()
         If Form2.lang.Text = "1" Then
             ComboBox3.Items.Add("German")
