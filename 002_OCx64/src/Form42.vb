@@ -286,7 +286,7 @@ Finish:
             LinkLabel1.VisitedLinkColor = Color.FromArgb(224, 224, 255)
             LinkLabel1.LinkColor = Color.FromArgb(224, 224, 255)
         End If
-        ComboBox1.Text = GetSetting("Operation Center x64 Platform", "Settings", "Multi_Rename", "Dateinamen komplett großschreiben")
+        ComboBox1.Text = GetSetting("Operation Center x64 Platform", "Settings", "Multi_Rename", ComboBox1.Text)
         ' The radio buttons are set after ComboBox1.Text because setting the combo can raise
         ' SelectedIndexChanged, which checks RadioButton2. Done in this order, the stored option
         ' wins.
