@@ -137,6 +137,8 @@ Public Class Form45
             ' copies the contents, so this loop waits until it closes.
             If FileIO.FileSystem.DirectoryExists(sourceFileName) Then
                 FileIO.FileSystem.CreateDirectory(zielsuchtext)
+                Dim dirFailed As Boolean = (Err.Number > 0)
+                If dirFailed Then error1 = 1
                 Form2.DateiOpsZielpfad.Text = zielsuchtext
                 'save all files in dir
                 Dim dirEntry As String = Dir(sourceFileName & "\*.*", vbReadOnly Or vbHidden Or vbSystem Or vbDirectory)
@@ -168,10 +170,10 @@ Public Class Form45
                     Form5.Label1.Text = "Duplizieren wird vorbereitet..."
                 End If
                 Form5.PictureBox1.Image = PictureBox1.Image
-                Form5.initForm()
+                If Not dirFailed Then Form5.initForm()
                 Form5.Label2.Text = ""
                 Form5.CheckBox1.Visible = False
-                Form5.ShowDialog()
+                If Not dirFailed Then Form5.ShowDialog()
             End If
             copiedSize = copiedSize + FileLen(sourceFileName)
             ProgressBar1.Value = copiedSize \ 100000
