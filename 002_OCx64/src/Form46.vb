@@ -63,7 +63,7 @@ Public Class Form46
             ' For example, a 1000-byte file with b = 201 gives 1000 + 1407 = 2407. It is compared
             ' as text against Val_j.
             m = FileLen(My.Application.Info.DirectoryPath & "\" & nn(j)) + (b * 7)
-            If st = m.ToString Then GoTo 20          'Checksum
+            If st = m.ToString OrElse System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & nn(j)) = False Then GoTo 20          'Checksum
 21:
             a = 1
 20:
@@ -83,7 +83,7 @@ Public Class Form46
         ' User files below their size limits (24000, 280000 and 42000 bytes) are deleted and
         ' counted as a repair.
         If My.Computer.FileSystem.FileExists(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") = True Then
-            If FileLen(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") < 24000 Then My.Computer.FileSystem.DeleteFile(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") : fa = 1
+            If FileLen(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") < 24000 Then My.Computer.FileSystem.DeleteFile(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") : If My.Computer.FileSystem.FileExists(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package") = False Then fa = 1
         End If
         If My.Computer.FileSystem.FileExists(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\VELLETEC.data") = True Then
             If FileLen(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\VELLETEC.data") < 280000 Then My.Computer.FileSystem.DeleteFile(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\VELLETEC.data") : fa = 1
@@ -137,7 +137,9 @@ Public Class Form46
     Private Sub Form46_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
         ' If the file is missing or not an image, the designer image stays.
-        Boxshot.Image = Image.FromFile(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package")
+        Dim img As Image = Image.FromFile(FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package")
+        Boxshot.Image = New Bitmap(img)
+        img.Dispose()
         If Form2.lang.Text = "1" Then
             Me.Text = "Self-Diagnosis"
             Button1.Text = "Cancel"
