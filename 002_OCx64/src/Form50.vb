@@ -14,6 +14,9 @@ Public Class Form50
         Dim mPlayer As New SoundPlayer(Form2.openFileWav.Text)
         mPlayer.Load()
         mPlayer.Play()
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
     End Sub
     Public Sub fileStop()
         On Error Resume Next
