@@ -57,6 +57,7 @@ Public Class Form53
             If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(TextBox1.Text, i), 1) = "." Then fehler = 1
             If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(TextBox1.Text, i), 1) = "," Then fehler = 1
             If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(TextBox1.Text, i), 1) = "-" Then fehler = 2
+            If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(TextBox1.Text, i), 1) Like "[!0-9.,-]" Then fehler = 2
         Next i
         Wert5 = "B"
         If Form2.lang.Text = "1" Then
@@ -131,21 +132,21 @@ Public Class Form53
                 TextBox2.Text = TextBox2.Text & Format(Wert2, "##,##") & " " & Wert5 & "ytes" & vbNewLine
             End If
         End If
-        ' A unit is omitted when it rounds to zero. The "0,00" literal matches only where the
-        ' decimal separator is a comma.
-        If Format((Wert2 / 1024), "0.00") = "0,00" Then
+        ' A unit is omitted when it rounds to zero, compared against zero formatted with the
+        ' current decimal separator.
+        If Format((Wert2 / 1024), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / 1024), "##,##0.00") & " KB" & vbNewLine
         End If
-        If Format((Wert2 / (1024 * 1024)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1024 * 1024)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1024 * 1024)), "##,##0.00") & " MB" & vbNewLine
         End If
-        If Format((Wert2 / (1024 * 1024 * 1024)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1024 * 1024 * 1024)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1024 * 1024 * 1024)), "##,##0.00") & " GB" & vbNewLine
         End If
-        If Format((Wert2 / (1024 ^ 4)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1024 ^ 4)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1024 ^ 4)), "##,##0.00") & " TB" & vbNewLine
         End If
@@ -188,19 +189,19 @@ Public Class Form53
         Else
             TextBox2.Text = TextBox2.Text & Format(Wert2, "##,##") & " " & Wert5 & "ytes" & vbNewLine
         End If
-        If Format((Wert2 / 1000), "0.00") = "0,00" Then
+        If Format((Wert2 / 1000), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / 1000), "##,##0.00") & " KB" & vbNewLine
         End If
-        If Format((Wert2 / (1000 * 1000)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1000 * 1000)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1000 * 1000)), "##,##0.00") & " MB" & vbNewLine
         End If
-        If Format((Wert2 / (1000 * 1000 * 1000)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1000 * 1000 * 1000)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1000 * 1000 * 1000)), "##,##0.00") & " GB" & vbNewLine
         End If
-        If Format((Wert2 / (1000 ^ 4)), "0.00") = "0,00" Then
+        If Format((Wert2 / (1000 ^ 4)), "0.00") = Format(0, "0.00") Then
         Else
             TextBox2.Text = TextBox2.Text & Format((Wert2 / (1000 ^ 4)), "##,##0.00") & " TB" & vbNewLine
         End If
