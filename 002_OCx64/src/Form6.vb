@@ -17,15 +17,28 @@ Public Class Form6
 
         If Timer3.Enabled = True Then Exit Sub
         Dim core As String = ""
-        If dirCnt = 1 Then
-            core = dirCnt.ToString + " Ordner, "
+        If Form2.lang.Text = "1" Then
+            If dirCnt = 1 Then
+                core = dirCnt.ToString + " folder, "
+            Else
+                core = dirCnt.ToString + " folders, "
+            End If
+            If fileCnt = 1 Then
+                core = core + fileCnt.ToString + " file found (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
+            Else
+                core = core + fileCnt.ToString + " files found (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
+            End If
         Else
-            core = dirCnt.ToString + " Ordner, "
-        End If
-        If fileCnt = 1 Then
-            core = core + fileCnt.ToString + " Datei gefunden (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
-        Else
-            core = core + fileCnt.ToString + " Dateien gefunden (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
+            If dirCnt = 1 Then
+                core = dirCnt.ToString + " Ordner, "
+            Else
+                core = dirCnt.ToString + " Ordner, "
+            End If
+            If fileCnt = 1 Then
+                core = core + fileCnt.ToString + " Datei gefunden (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
+            Else
+                core = core + fileCnt.ToString + " Dateien gefunden (" + Fix(filesizeInsg / 1048576).ToString + " MB)..."
+            End If
         End If
         Label1.Text = core
         Timer3.Enabled = True
@@ -190,12 +203,13 @@ Public Class Form6
         ' therefore does not count as a user cancel.
         Dim tmpabbruch As Object = abbruch
         ' Retry level 0 to 5 for the current selected folder. Each failed delete of that folder
-        ' raises the level and repeats the pass below. state is not reset between selected
-        ' folders.
+        ' raises the level and repeats the pass below. state is reset for each selected
+        ' folder.
         Dim state As Integer = 0 'State-Machine
         If Form2.Fenster.Text = "2" Then
             For a = 0 To Form1.ListView2.SelectedItems.Count - 1
                 If LCase(Microsoft.VisualBasic.Left(Form2.Location_b.Text & Form1.ListView2.SelectedItems.Item(a).Text, Len(Form2.DateiOpsZielpfad.Text & Form1.ListView2.SelectedItems.Item(a).Text))) = LCase(Form2.DateiOpsZielpfad.Text & Form1.ListView2.SelectedItems.Item(a).Text) Then
+                    state = 0
 ' Re-entered by GoTo with a higher state. The subfolder list is rebuilt each time because earlier
 ' passes removed some entries.
 state_auswerten:    Form2.deleteEmptyFoldersList.Items.Clear()
@@ -297,6 +311,7 @@ state_auswerten:    Form2.deleteEmptyFoldersList.Items.Clear()
             For a = 0 To Form1.ListView1.SelectedItems.Count - 1
                 If LCase(Microsoft.VisualBasic.Left(Form2.Location.Text & Form1.ListView1.SelectedItems.Item(a).Text, Len(Form2.DateiOpsZielpfad.Text & Form1.ListView1.SelectedItems.Item(a).Text))) = LCase(Form2.DateiOpsZielpfad.Text & Form1.ListView1.SelectedItems.Item(a).Text) Then
                     'Verzeichnis Löschen
+                    state = 0
 state_auswerten1:
                     Form2.deleteEmptyFoldersList.Items.Clear()
                     Dim root As New IO.DirectoryInfo(Form2.Location.Text & Form1.ListView1.SelectedItems.Item(a).Text)
