@@ -1,6 +1,9 @@
 Partial Public Class Form10
     Inherits System.Windows.Forms.Form
 
+    ' Set by Button1_KeyDown when it has shown a code, so that Button1_KeyPress may replace it.
+    Private keyDownShown As Boolean
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
         ' While Timer1 is enabled, further presses are ignored. Only the Timer3 tick turns it off
@@ -22,7 +25,10 @@ Partial Public Class Form10
 
     Private Sub Button1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Button1.KeyDown
         On Error Resume Next
+        keyDownShown = False
         If Timer1.Enabled Then Exit Sub
+        keyDownShown = True
+        ' Keys that produce a character get their code from Button1_KeyPress.
         If Form1.lang.Text = "1" Then
             ' Str puts a leading space before a non-negative number, which separates it from the
             ' colon.
@@ -40,6 +46,16 @@ Partial Public Class Form10
             Me.Cursor = Cursors.WaitCursor
             Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help11", AppWinStyle.NormalFocus)
             Me.Cursor = Cursors.Arrow
+        End If
+    End Sub
+
+    Private Sub Button1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Button1.KeyPress
+        On Error Resume Next
+        If Not keyDownShown Then Exit Sub
+        If Form1.lang.Text = "1" Then
+            Label3.Text = "ASCII code of the pressed key:" + Str(Asc(e.KeyChar))
+        Else
+            Label3.Text = "ASCII-Code der gedrückten Taste:" + Str(Asc(e.KeyChar))
         End If
     End Sub
 
