@@ -89,7 +89,7 @@ On Error Resume Next
 
 ' The timer rewrites this timestamp every minute, so a value from the current minute is taken as
 ' another open window and this one exits.
-If GetSetting("Operation Center x64 Platform", "Timestamp", "textbausteine", "") = Strings.Left(TimeString, 5) Then lastTS0 = 1 : Application.Exit() : Exit Sub
+If GetSetting("Operation Center x64 Platform", "Timestamp", "textbausteine", "") = Strings.Left(TimeString, 5) Then lastTS0 = 1 : doNotSave = 1 : Application.Exit() : Exit Sub
 Me.Icon = Form1.Icon
 
 If GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) >= 9 Then
@@ -165,7 +165,7 @@ Me.Height = GetSetting("Operation Center x64 Platform", "Settings", "textbaustei
 If Me.Left + Me.Width < Me.Width / 10 Then DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_l") : DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_w")
 If Me.Top + Me.Height < Me.Height / 10 Then DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_t") : DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_h")
 If Me.Left > My.Computer.Screen.Bounds.Width - (Me.Width / 10) Then DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_l") : DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_w")
-If Me.Top + Me.Height > My.Computer.Screen.Bounds.Height - (Me.Height / 10) Then DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_t") : DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_h")
+If Me.Top > My.Computer.Screen.Bounds.Height - (Me.Height / 10) Then DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_t") : DeleteSetting("Operation Center x64 Platform", "Settings", "textbausteine_h")
 
 Me.Left = GetSetting("Operation Center x64 Platform", "Settings", "textbausteine_l", My.Computer.Screen.WorkingArea.Left + My.Computer.Screen.WorkingArea.Width - Me.Width)
 Me.Top = GetSetting("Operation Center x64 Platform", "Settings", "textbausteine_t", My.Computer.Screen.WorkingArea.Top + (My.Computer.Screen.WorkingArea.Height / 2) - (Me.Height) / 2)
@@ -235,7 +235,7 @@ End Sub
 Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 On Error Resume Next
 
-If ListView1.SelectedItems(0).Text = "" Then Exit Sub
+If ListView1.SelectedItems.Count = 0 Then Exit Sub
 Form14.Close()
 Dim tsr As String = ListView1.Items.Item(ListView1.SelectedIndices(0)).SubItems(1).Text
 tsr = tsr.Replace("\n", vbNewLine)
@@ -254,7 +254,7 @@ End Sub
 Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 On Error Resume Next
 
-If ListView1.SelectedItems(0).Text = "" Then Exit Sub
+If ListView1.SelectedItems.Count = 0 Then Exit Sub
 
 If Form1.lang.Text = "1" Then
 If MsgBox("Do you want to delete this text module?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Text Module") = MsgBoxResult.Yes Then
