@@ -87,6 +87,7 @@ Public Class Form18
                     Form23.initForm()
                     Form23.ShowDialog()
                     If GetSetting("Operation Center x64 Platform", "Temporary", "JPEG_cancel", 0) = 1 Then
+                        myBitmap.Dispose()
                         Me.Cursor = Cursors.Arrow
                         ' Leaves without writing a file and without an error message.
                         Exit Sub
@@ -126,6 +127,7 @@ Public Class Form18
                 If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".png" Then
                     myBitmap.Save(SaveFileDialog1.FileName, ImageFormat.Png)
                 End If
+                myBitmap.Dispose()
                 Me.Cursor = Cursors.Arrow
                 ' Counts as failed if any error was raised, if the file is missing, or if it has
                 ' zero length.
@@ -240,11 +242,11 @@ Public Class Form18
 
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Me.Cursor = Cursors.WaitCursor
-            ' Shown and repainted before the clipboard call, so the check mark appears at once
-            ' even if the copy takes time.
-            confirm.Visible = True
-            confirm.Refresh()
+            ' Shown and repainted after the clipboard call, only when the copy raised no error.
+            Err.Clear()
             Clipboard.SetImage(PictureBox2.Image)
+            confirm.Visible = (Err.Number = 0)
+            confirm.Refresh()
             Me.Cursor = Cursors.Arrow
         End If
 
