@@ -81,10 +81,11 @@ Public Class Form20
             endeY = beginY - endY
         End If
 
-        ' A drag under 10 pixels in both directions counts as a click and keeps the whole
-        ' screenshot. The sizes are already non-negative here, so only the upper bound matters.
+        ' A drag under 10 pixels in both directions, or with no width or no height, counts as a
+        ' click and keeps the whole screenshot. The sizes are already non-negative here, so only
+        ' the upper bound matters.
         ' Enter forces this branch by zeroing all four coordinates.
-        If endeX > -10 And endeX < 10 And endeY > -10 And endeY < 10 Then
+        If (endeX > -10 And endeX < 10 And endeY > -10 And endeY < 10) Or endeX = 0 Or endeY = 0 Then
             Form18.PictureBox2.Image = Form19.BackgroundImage
         Else
             Dim strB As New Bitmap(Form19.BackgroundImage)
@@ -94,6 +95,7 @@ Public Class Form20
                 ' of the cut-out, and the rest falls outside the bitmap.
                 g.DrawImage(strB, -beginnX, -beginnY)
             End Using
+            strB.Dispose()
             Form18.PictureBox2.Image = bmp
         End If
 
@@ -102,7 +104,7 @@ Public Class Form20
         ' A leading space in Label1.Text marks the capture-area mode, where the selection becomes
         ' the stored default area instead of opening the preview.
         If Microsoft.VisualBasic.Left(Label1.Text, 1) = " " Then
-            If endeX > -10 And endeX < 10 And endeY > -10 And endeY < 10 Then
+            If (endeX > -10 And endeX < 10 And endeY > -10 And endeY < 10) Or endeX = 0 Or endeY = 0 Then
                 Form21.CheckBox1.Checked = False
                 ' A click in this mode removes the stored area, so the whole screen is used again.
                 DeleteSetting("Operation Center x64 Platform", "Settings", "Screen_Capture_Area_X1")
@@ -131,7 +133,7 @@ Public Class Form20
 
             Dim bmp As New Bitmap(Form18.PictureBox2.Image.Width, CInt(Form18.PictureBox2.Image.Height * 1.026))
 
-            Using g As Graphics = Graphics.FromImage(bmp)
+            Using g As Graphics = Graphics.FromImage(bmp), shadow As New SolidBrush(Color.FromArgb(6, 0, 0, 0))
                 g.Clear(Color.Transparent)
 
                 ' Thirteen layers of alpha 6, each 0.2% lower and narrower on both sides, add up
@@ -139,24 +141,24 @@ Public Class Form20
                 ' only the strip below it shows. For a 1000 x 500 image the bitmap is 1000 x 513;
                 ' the first layer starts at (20, 1) and is 960 wide, the last starts at (44, 13)
                 ' and is 912 wide.
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.02), CInt(Form18.PictureBox2.Image.Height * 0.002), CInt(Form18.PictureBox2.Image.Width * 0.96), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.022), CInt(Form18.PictureBox2.Image.Height * 0.004), CInt(Form18.PictureBox2.Image.Width * 0.956), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.024), CInt(Form18.PictureBox2.Image.Height * 0.006), CInt(Form18.PictureBox2.Image.Width * 0.952), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.026), CInt(Form18.PictureBox2.Image.Height * 0.008), CInt(Form18.PictureBox2.Image.Width * 0.948), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.028), CInt(Form18.PictureBox2.Image.Height * 0.01), CInt(Form18.PictureBox2.Image.Width * 0.944), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.03), CInt(Form18.PictureBox2.Image.Height * 0.012), CInt(Form18.PictureBox2.Image.Width * 0.94), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.032), CInt(Form18.PictureBox2.Image.Height * 0.014), CInt(Form18.PictureBox2.Image.Width * 0.936), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.034), CInt(Form18.PictureBox2.Image.Height * 0.016), CInt(Form18.PictureBox2.Image.Width * 0.932), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.036), CInt(Form18.PictureBox2.Image.Height * 0.018), CInt(Form18.PictureBox2.Image.Width * 0.928), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.038), CInt(Form18.PictureBox2.Image.Height * 0.02), CInt(Form18.PictureBox2.Image.Width * 0.924), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.04), CInt(Form18.PictureBox2.Image.Height * 0.022), CInt(Form18.PictureBox2.Image.Width * 0.92), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.042), CInt(Form18.PictureBox2.Image.Height * 0.024), CInt(Form18.PictureBox2.Image.Width * 0.916), Form18.PictureBox2.Image.Height)
-                g.FillRectangle(New SolidBrush(Color.FromArgb(6, 0, 0, 0)), CInt(Form18.PictureBox2.Image.Width * 0.044), CInt(Form18.PictureBox2.Image.Height * 0.026), CInt(Form18.PictureBox2.Image.Width * 0.912), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.02), CInt(Form18.PictureBox2.Image.Height * 0.002), CInt(Form18.PictureBox2.Image.Width * 0.96), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.022), CInt(Form18.PictureBox2.Image.Height * 0.004), CInt(Form18.PictureBox2.Image.Width * 0.956), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.024), CInt(Form18.PictureBox2.Image.Height * 0.006), CInt(Form18.PictureBox2.Image.Width * 0.952), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.026), CInt(Form18.PictureBox2.Image.Height * 0.008), CInt(Form18.PictureBox2.Image.Width * 0.948), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.028), CInt(Form18.PictureBox2.Image.Height * 0.01), CInt(Form18.PictureBox2.Image.Width * 0.944), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.03), CInt(Form18.PictureBox2.Image.Height * 0.012), CInt(Form18.PictureBox2.Image.Width * 0.94), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.032), CInt(Form18.PictureBox2.Image.Height * 0.014), CInt(Form18.PictureBox2.Image.Width * 0.936), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.034), CInt(Form18.PictureBox2.Image.Height * 0.016), CInt(Form18.PictureBox2.Image.Width * 0.932), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.036), CInt(Form18.PictureBox2.Image.Height * 0.018), CInt(Form18.PictureBox2.Image.Width * 0.928), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.038), CInt(Form18.PictureBox2.Image.Height * 0.02), CInt(Form18.PictureBox2.Image.Width * 0.924), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.04), CInt(Form18.PictureBox2.Image.Height * 0.022), CInt(Form18.PictureBox2.Image.Width * 0.92), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.042), CInt(Form18.PictureBox2.Image.Height * 0.024), CInt(Form18.PictureBox2.Image.Width * 0.916), Form18.PictureBox2.Image.Height)
+                g.FillRectangle(shadow, CInt(Form18.PictureBox2.Image.Width * 0.044), CInt(Form18.PictureBox2.Image.Height * 0.026), CInt(Form18.PictureBox2.Image.Width * 0.912), Form18.PictureBox2.Image.Height)
 
                 g.DrawImage(Form18.PictureBox2.Image, 0, 0)
             End Using
 
-            Form18.PictureBox1.Image = bmp.Clone
+            Form18.PictureBox1.Image = bmp
 
             Form18.Hide()
             Form18.confirm.Visible = False
@@ -200,9 +202,12 @@ Public Class Form20
                     If Form1.lang.Text = "1" Then Label2.Text = endeX.ToString & " x " & endeY.ToString & " pixels" Else Label2.Text = endeX.ToString & " x " & endeY.ToString & " Pixel"
                 End If
             End If
+            drawPen.Dispose()
         End Using
         ' The background is rebuilt on every tick, so the previous frame does not stay visible.
+        Dim oldBackground As Image = Me.BackgroundImage
         Me.BackgroundImage = bmp
+        If oldBackground IsNot Nothing Then oldBackground.Dispose()
         Me.Refresh()
     End Sub
 
