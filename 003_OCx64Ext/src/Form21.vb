@@ -15,8 +15,9 @@ Public Class Form21
         ' Under Mono Application.Exit raises FormClosing again; the close runs once.
         If closingOnce = 1 Then Exit Sub
         closingOnce = 1
-        ' Every close of this form, including the one in Button2_Click, calls Application.Exit.
-        Application.Exit()
+        ' Every close of this form calls Application.Exit, except when Form17 has been shown
+        ' again, as in Button2_Click.
+        If Not Form17.Visible Then Application.Exit()
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
