@@ -108,7 +108,9 @@ Public Class Form24
     Public Sub cacheBitmap()
         On Error Resume Next
         ' Clone keeps bitmap0 separate from the BackgroundImage object.
+        Dim oldBmp As Bitmap = bitmap0
         bitmap0 = Me.BackgroundImage.Clone
+        If oldBmp IsNot Nothing AndAlso oldBmp IsNot bitmap0 Then oldBmp.Dispose()
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
@@ -167,7 +169,9 @@ Public Class Form24
         End Using
         ' use bitmap
         Me.ShowInTaskbar = True
+        Dim oldBg As Image = Me.BackgroundImage
         Me.BackgroundImage = bit
+        If oldBg IsNot Nothing AndAlso oldBg IsNot bit Then oldBg.Dispose()
         cacheBitmap()
 
         ' Going back to Normal with Left and Top at 0 keeps mouse coordinates equal to bitmap
