@@ -20,15 +20,15 @@ Partial Public Class Form29
         If Vorschau = 1 Then
             width = PictureBox2.Image.Width
             height = PictureBox2.Image.Height
-            ' The preview is reduced only when a side exceeds 900 pixels. Width is then set to 900
-            ' and height follows the aspect ratio, e.g. 1800x1200 gives 900 / 1.5 = 600.
+            ' The preview is reduced only when a side exceeds 900 pixels. The longer side is then set
+            ' to 900 and the other follows the aspect ratio, e.g. 1800x1200 gives 900 / 1.5 = 600.
             If PictureBox2.Image.Width > 900 Or PictureBox2.Image.Height > 900 Then
                 If PictureBox2.Image.Width > PictureBox2.Image.Height Then
                     width = 900
                     height = 900 / (PictureBox2.Image.Width / PictureBox2.Image.Height)
                 Else
-                    width = 900
-                    height = 900 / (PictureBox2.Image.Width / PictureBox2.Image.Height)
+                    height = 900
+                    width = 900 * (PictureBox2.Image.Width / PictureBox2.Image.Height)
                 End If
             End If
 
@@ -222,6 +222,7 @@ Partial Public Class Form29
                         ' Strokes rise into rows already visited. At width 900, j is 1 to 13, k is
                         ' 3, and the pen is Height / 400 wide, e.g. 1.5 pixels at height 600.
                         gr.DrawLine(p, n, i, n + j, i - Fix(Rnd() * k))
+                        p.Dispose()
                     End Using
 
                     ' Changing the For counter inside the loop takes effect, so together with Next
@@ -259,6 +260,7 @@ Partial Public Class Form29
                         ' sampled. Later GetPixel calls can therefore read stroke colours and drag
                         ' them further. At width 900 a stroke drops by up to 14 rows.
                         gr.DrawLine(p, n, i, n + j, i + Fix(Rnd() * k))
+                        p.Dispose()
                     End Using
 
                     n = n + j + 1
@@ -287,6 +289,7 @@ Partial Public Class Form29
                     Using gr = Graphics.FromImage(bildkopie)
                         Dim p As New Pen(pixcol)
                         gr.DrawLine(p, n, i, n + j, i - Fix(Rnd() * k))
+                        p.Dispose()
                     End Using
 
                     n = n + j + 1
@@ -381,13 +384,13 @@ Partial Public Class Form29
             ' grey), which moves it 10 % further from its weighted grey. Matrix01 is red's share
             ' in green.
             newsaturation.Matrix00 = (0.3086F * (1 - saturation)) + saturation
-            newsaturation.Matrix01 = 0.6094F * (1 - saturation)
-            newsaturation.Matrix02 = 0.082F * (1 - saturation)
-            newsaturation.Matrix10 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix01 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix02 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix10 = 0.6094F * (1 - saturation)
             newsaturation.Matrix11 = (0.6094F * (1 - saturation)) + saturation
-            newsaturation.Matrix12 = 0.082F * (1 - saturation)
-            newsaturation.Matrix20 = 0.3086F * (1 - saturation)
-            newsaturation.Matrix21 = 0.6094F * (1 - saturation)
+            newsaturation.Matrix12 = 0.6094F * (1 - saturation)
+            newsaturation.Matrix20 = 0.082F * (1 - saturation)
+            newsaturation.Matrix21 = 0.082F * (1 - saturation)
             newsaturation.Matrix22 = (0.082F * (1 - saturation)) + saturation
             newsaturation.Matrix33 = 1
 
@@ -414,13 +417,13 @@ Partial Public Class Form29
             ' A saturation of 0.9 pulls each channel 10 % toward the pixel's weighted grey.
             Dim saturation As Single = 0.9F
             newsaturation.Matrix00 = (0.3086F * (1 - saturation)) + saturation
-            newsaturation.Matrix01 = 0.6094F * (1 - saturation)
-            newsaturation.Matrix02 = 0.082F * (1 - saturation)
-            newsaturation.Matrix10 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix01 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix02 = 0.3086F * (1 - saturation)
+            newsaturation.Matrix10 = 0.6094F * (1 - saturation)
             newsaturation.Matrix11 = (0.6094F * (1 - saturation)) + saturation
-            newsaturation.Matrix12 = 0.082F * (1 - saturation)
-            newsaturation.Matrix20 = 0.3086F * (1 - saturation)
-            newsaturation.Matrix21 = 0.6094F * (1 - saturation)
+            newsaturation.Matrix12 = 0.6094F * (1 - saturation)
+            newsaturation.Matrix20 = 0.082F * (1 - saturation)
+            newsaturation.Matrix21 = 0.082F * (1 - saturation)
             newsaturation.Matrix22 = (0.082F * (1 - saturation)) + saturation
             newsaturation.Matrix33 = 1
 
@@ -454,6 +457,7 @@ Partial Public Class Form29
                     Using gr = Graphics.FromImage(bildkopie)
                         Dim mybrush As New SolidBrush(pixcol)
                         gr.FillRectangle(mybrush, j, i, Form30.TrackBar1.Value, Form30.TrackBar1.Value)
+                        mybrush.Dispose()
                     End Using
                 Next
                 ProgressBar1.Value = Fix((100 / bildkopie.Height) * i)
@@ -476,6 +480,7 @@ Partial Public Class Form29
                         ' outline exactly one block wide. Neighbouring outlines touch without
                         ' overlapping, and the block interiors keep their original pixels.
                         gr.DrawRectangle(myPen, j, i, Form30.TrackBar1.Value - 1, Form30.TrackBar1.Value - 1)
+                        myPen.Dispose()
                     End Using
                 Next
                 ProgressBar1.Value = Fix((100 / bildkopie.Height) * i)
@@ -543,7 +548,7 @@ Partial Public Class Form29
 
                     bildkopie.SetPixel(i, bildkopie.Height - 1 - j, Color.FromArgb(r, g, b))
                 Next
-                ProgressBar1.Value = Fix((100 / bildkopie.Height) * i)
+                ProgressBar1.Value = Fix((100 / bildkopie.Width) * i)
                 ProgressBar1.Refresh()
             Next
 
@@ -580,7 +585,7 @@ Partial Public Class Form29
                     If zaehler > 0 Then bildkopie.SetPixel(i, Fix(zaehler), Color.FromArgb(r, g, b))
                     zaehler = zaehler - 1
                 Next
-                ProgressBar1.Value = Fix((100 / bildkopie.Height) * i)
+                ProgressBar1.Value = Fix((100 / bildkopie.Width) * i)
                 ProgressBar1.Refresh()
             Next
         Else
