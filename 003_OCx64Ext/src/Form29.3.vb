@@ -152,6 +152,8 @@ Partial Public Class Form29
 10:     If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dateiname.Text = SaveFileDialog1.FileName
             Dim sicherungFehler As Integer = 0
+            Dim bakErstellt As Integer = 0
+            Dim geschrieben As Integer = 0
             Err.Clear()
             ' blockBak is 1 after a failed save. A retry to the same name then does not delete the
             ' .bak, which may by then be the only copy of the old file.
@@ -168,15 +170,18 @@ Partial Public Class Form29
                     ' A failed rename skips writing entirely, so the existing file stays
                     ' untouched.
                     If Err.Number > 0 Then sicherungFehler = 1 : GoTo 20
+                    bakErstellt = 1
                 End If
             End If
             ' Extensions are compared case-insensitively. A name matching none of the three blocks
-            ' writes nothing and is caught by the existence check below.
+            ' writes nothing and counts as a failed save below.
             If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".bmp" Or LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".dib" Then
                 Me.Cursor = Cursors.WaitCursor
                 ' The applied image in PictureBox2 is saved, never the preview.
                 Dim tmpb1 = New Bitmap(PictureBox2.Image)
                 tmpb1.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                tmpb1.Dispose()
+                geschrieben = 1
             End If
             If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".jpg" Or LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".jpe" Or LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".jpeg" Or LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".jfif" Then
                 ' Preset to "cancelled"; Form23 has to clear it for the save to go on. By this
@@ -185,6 +190,7 @@ Partial Public Class Form29
                 Form23.initForm()
                 Form23.ShowDialog()
                 If GetSetting("Operation Center x64 Platform", "Temporary", "JPEG_cancel", 0) = 1 Then
+                    If bakErstellt = 1 Then Rename(SaveFileDialog1.FileName & ".bak", SaveFileDialog1.FileName)
                     Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End If
@@ -221,15 +227,20 @@ Partial Public Class Form29
                 myEncoderParameters.Param(0) = myEncoderParameter
                 Dim tmpb2 = New Bitmap(PictureBox2.Image)
                 tmpb2.Save(SaveFileDialog1.FileName, myImageCodecInfo, myEncoderParameters)
+                tmpb2.Dispose()
+                geschrieben = 1
             End If
             If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".png" Then
                 Me.Cursor = Cursors.WaitCursor
                 Dim tmpb3 = New Bitmap(PictureBox2.Image)
                 tmpb3.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                tmpb3.Dispose()
+                geschrieben = 1
             End If
             ' Errors from the rename or the save, a missing file and a zero-length file all count
             ' as a failed save.
             If Err.Number > 0 Then sicherungFehler = 1
+            If geschrieben = 0 Then sicherungFehler = 1
             If My.Computer.FileSystem.FileExists(SaveFileDialog1.FileName) = False Then sicherungFehler = 1
 20:         If FileSystem.FileLen(SaveFileDialog1.FileName) = 0 Then sicherungFehler = 1
             Me.Cursor = Cursors.Arrow
