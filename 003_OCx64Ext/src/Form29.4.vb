@@ -15,6 +15,7 @@ Partial Public Class Form29
         ' Clearing the flag here matters when a slider was already at 0: no ValueChanged fires
         ' then, and the flag would otherwise still be 1 and swallow the next real slider move.
         BlockThisTime = 0
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         FilterSelected = ListBox1.SelectedItem.ToString
         ' The selected text is matched against both the German and the English labels, so these
         ' strings must equal those added by the tab buttons exactly.
