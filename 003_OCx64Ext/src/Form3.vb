@@ -506,7 +506,7 @@ Public Class Form3
                                     ' The limits are given in KB. A minimum of 10 drops files
                                     ' smaller than 10240 bytes. When both limits are untouched,
                                     ' the file length is not read at all.
-                                    If FileLen(ListBox1.Items.Item(b).ToString & tmpFileName) < filesizeMin * 1024 Then
+                                    If FileLen(ListBox1.Items.Item(b).ToString & tmpFileName) < CLng(filesizeMin) * 1024 Then
                                         GoTo 14
                                     End If
                                     If FileLen(ListBox1.Items.Item(b).ToString & tmpFileName) > filesizeMax * 1024 Then
@@ -925,6 +925,7 @@ Public Class Form3
                     ' Each bucket is filled from its top edge to the bottom. The next bucket then
                     ' paints over everything below its own top, leaving stacked bands.
                     graphicsMain.FillRectangle(brushScale, 0, ypos, Form11.PictureBox1.Width - 1, Form11.PictureBox1.Height - 1 - ypos)
+                    brushScale.Dispose()
                     ' The empty name of slot 0 is shown as the root folder of the drive.
                     If j = 0 And RootSubdir(j) = "" Then
                         If Form1.lang.Text = "1" Then
@@ -950,12 +951,15 @@ Public Class Form3
                 ' Free space fills the remaining area below all buckets.
                 brushScale = New SolidBrush(Color.Gainsboro)
                 graphicsMain.FillRectangle(brushScale, 0, ypos, Form11.PictureBox1.Width - 1, Form11.PictureBox1.Height - 1 - ypos)
+                brushScale.Dispose()
                 If Form1.lang.Text = "1" Then
                     graphicsMain.DrawString("Free space  (" + Strings.Format(tmpFactor * freeBytesAvailable, "0.00") + " %)", fontMain, brushMain, 5, ypos)
                 Else
                     graphicsMain.DrawString("Freier Speicherplatz  (" + Strings.Format(tmpFactor * freeBytesAvailable, "0.00") + " %)", fontMain, brushMain, 5, ypos)
                 End If
             End Using
+            fontMain.Dispose()
+            brushMain.Dispose()
             Form11.PictureBox1.Image = pictureScale
 
             Dim pictureScaleTwo As New Bitmap(1000, 50)
@@ -965,18 +969,28 @@ Public Class Form3
                 ' works out to (scanned + free) / (scanned / 1000), which is at least 1000, so
                 ' yellow covers the full width. The narrower fills below are drawn over it.
                 Dim RectArea As New Rectangle(0, 0, Fix((cntDocsBytes + cntImagesBytes + cntMusicBytes + cntVideosBytes + ttlBytes + freeBytesAvailable - cntDocsBytes - cntImagesBytes - cntMusicBytes - cntVideosBytes) / (ttlBytes / 1000)), 49)
-                graphicsSecond.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 64)), RectArea)
+                Using barBrush As New SolidBrush(Color.FromArgb(255, 255, 64))
+                    graphicsSecond.FillRectangle(barBrush, RectArea)
+                End Using
                 RectArea = New Rectangle(0, 0, Fix((cntDocsBytes + cntImagesBytes + cntMusicBytes + cntVideosBytes) / (ttlBytes / 1000)), 49)
-                graphicsSecond.FillRectangle(New SolidBrush(Color.FromArgb(64, 255, 255)), RectArea)
+                Using barBrush As New SolidBrush(Color.FromArgb(64, 255, 255))
+                    graphicsSecond.FillRectangle(barBrush, RectArea)
+                End Using
                 RectArea = New Rectangle(0, 0, Fix((cntDocsBytes + cntImagesBytes + cntMusicBytes) / (ttlBytes / 1000)), 49)
-                graphicsSecond.FillRectangle(New SolidBrush(Color.FromArgb(64, 64, 255)), RectArea)
+                Using barBrush As New SolidBrush(Color.FromArgb(64, 64, 255))
+                    graphicsSecond.FillRectangle(barBrush, RectArea)
+                End Using
                 RectArea = New Rectangle(0, 0, Fix((cntDocsBytes + cntImagesBytes) / (ttlBytes / 1000)), 49)
-                graphicsSecond.FillRectangle(New SolidBrush(Color.FromArgb(64, 255, 64)), RectArea)
+                Using barBrush As New SolidBrush(Color.FromArgb(64, 255, 64))
+                    graphicsSecond.FillRectangle(barBrush, RectArea)
+                End Using
                 ' Drawn last and narrowest. From the left the bar reads red documents, green
                 ' images, blue music, cyan videos, then yellow for the rest. With 200 GB scanned,
                 ' 20 GB of documents give 100 px of red.
                 RectArea = New Rectangle(0, 0, Fix((cntDocsBytes) / (ttlBytes / 1000)), 49)
-                graphicsSecond.FillRectangle(New SolidBrush(Color.FromArgb(255, 64, 64)), RectArea)
+                Using barBrush As New SolidBrush(Color.FromArgb(255, 64, 64))
+                    graphicsSecond.FillRectangle(barBrush, RectArea)
+                End Using
             End Using
             Form11.PictureBox3.Image = pictureScaleTwo
             Dim valueBuffer As String = "Datei"
