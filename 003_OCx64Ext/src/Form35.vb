@@ -36,6 +36,7 @@ Public Class Form35
                     mxy(j + a, i + a) = bitmap.GetPixel(j + a, i + a)
                 Next
             Next
+            bitmap.Dispose()
         End If
         If TrackBar1.Value = 3 Then
             Dim bitmap As Bitmap = New Bitmap(Matrix_30x30.Image)
@@ -48,6 +49,7 @@ Public Class Form35
                     mxy(j + a, i + a) = bitmap.GetPixel(j + a, i + a)
                 Next
             Next
+            bitmap.Dispose()
         End If
 
         If TrackBar1.Value = 4 Then
@@ -61,6 +63,7 @@ Public Class Form35
                     mxy(j + a, i + a) = bitmap.GetPixel(j + a, i + a)
                 Next
             Next
+            bitmap.Dispose()
         End If
         If TrackBar1.Value = 5 Then
             Dim bitmap As Bitmap = New Bitmap(Matrix_50x50.Image)
@@ -73,6 +76,7 @@ Public Class Form35
                     mxy(j + a, i + a) = bitmap.GetPixel(j + a, i + a)
                 Next
             Next
+            bitmap.Dispose()
         End If
         If TrackBar1.Value = 6 Then
             Dim bitmap As Bitmap = New Bitmap(Matrix_60x60.Image)
@@ -85,6 +89,7 @@ Public Class Form35
                     mxy(j + a, i + a) = bitmap.GetPixel(j + a, i + a)
                 Next
             Next
+            bitmap.Dispose()
         End If
 
     End Sub
