@@ -51,18 +51,23 @@ Partial Public Class Form36
                 dwRotation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", CStr(0))
             End If
             Dim fs As New System.IO.FileStream(ListView1.SelectedItems.Item(0).SubItems(1).Text & ListView1.SelectedItems.Item(0).Text, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim img1 As New Bitmap(Image.FromStream(fs).Width, Image.FromStream(fs).Height)
+            Dim srcImg As Image = Image.FromStream(fs)
+            Dim img1 As New Bitmap(srcImg.Width, srcImg.Height)
+            If Form1.tempField.Image IsNot Nothing Then Form1.tempField.Image.Dispose() : Form1.tempField.Image = Nothing
             ' A GIF is drawn onto a new bitmap, and a clone of that bitmap is kept as the image to
             ' show.
             If LCase(Microsoft.VisualBasic.Right(ListView1.SelectedItems.Item(0).Text, 4)) = ".gif" Then
                 Using g As Graphics = Graphics.FromImage(img1)
-                    g.DrawImage(Image.FromStream(fs), 0, 0, img1.Width, img1.Height)
+                    g.DrawImage(srcImg, 0, 0, img1.Width, img1.Height)
                 End Using
                 Form1.tempField.Image = CType(img1.Clone, Image)
             Else
-                Form1.tempField.Image = Image.FromStream(fs)
+                Form1.tempField.Image = New Bitmap(srcImg)
             End If
+            srcImg.Dispose()
+            img1.Dispose()
             fs.Close()
+            If Form2.PictureBox1.Image IsNot Nothing Then Form2.PictureBox1.Image.Dispose() : Form2.PictureBox1.Image = Nothing
             Dim showUsualWay As Integer = 1
             If dwRotation = 3 Then
                 ' DrawImage maps the source's upper-left, upper-right and lower-left corners to
