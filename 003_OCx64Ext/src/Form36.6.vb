@@ -210,14 +210,16 @@ quitSearch:
             End If
 
             Me.Cursor = Cursors.WaitCursor
+                Err.Clear()
                 My.Computer.FileSystem.CopyFile(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, nFile & ListView1.SelectedItems(0).Text, True)
+                Dim copyFailed As Boolean = (Err.Number <> 0)
 
                 ' Gives the copy the same attributes as the source file.
                 File.SetAttributes(nFile & ListView1.SelectedItems(0).Text, File.GetAttributes(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text))
 
             Me.Cursor = Cursors.Arrow
-            ' Errors are suppressed, so the only check is whether the target exists.
-            If My.Computer.FileSystem.FileExists(nFile & ListView1.SelectedItems(0).Text) = False Then
+            ' Errors are suppressed, so the check is the copy's error number and whether the target exists.
+            If copyFailed Or My.Computer.FileSystem.FileExists(nFile & ListView1.SelectedItems(0).Text) = False Then
                 If Form1.lang.Text = "1" Then
                     MsgBox("The file could not be copied.", vbCritical, "Copy")
                 Else
