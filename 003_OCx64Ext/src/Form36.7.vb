@@ -235,7 +235,7 @@ Partial Public Class Form36
                 Else
                     ' This branch is reached only when the term has no leading quote and no
                     ' trailing asterisk.
-                    If LCase(Microsoft.VisualBasic.Left(foundFile, Len(TextBox5.Text.Replace(Chr(34), "").Replace("*", "")))) = LCase(TextBox5.Text) Then
+                    If LCase(Microsoft.VisualBasic.Left(foundFile, Len(TextBox5.Text.Replace(Chr(34), "").Replace("*", "")))) = LCase(TextBox5.Text.Replace(Chr(34), "").Replace("*", "")) Then
                         foundAddFlag = 1
                     End If
                 End If
