@@ -104,10 +104,11 @@ Public Class Form37
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim errCode As Integer
                 lastDN = SaveFileDialog1.FileName
-                mciSendString("save capture """ & lastDN & """", Nothing, 0, CType(0, IntPtr))
                 errCode = 0
                 ' A PCM WAV header is 44 bytes. A file of 44 bytes or fewer holds no samples.
-                If File.Exists(lastDN) = False Then
+                If mciSendString("save capture """ & lastDN & """", Nothing, 0, CType(0, IntPtr)) <> 0 Then
+                    errCode = 1
+                ElseIf File.Exists(lastDN) = False Then
                     errCode = 1
                 ElseIf FileLen(lastDN) <= 44 Then
                     errCode = 2
