@@ -537,7 +537,7 @@ Public Class Form4
                     Analysieren()
                 End If
 
-                If p = 1 Then
+                If p = 1 And abbruch = 0 Then
                     Form3.CancelSearch.Text = "0"
                     Form3.Action.Text = "2"
                     Form3.txtSearchSpec.Text = tmpStr
@@ -857,7 +857,7 @@ Public Class Form4
             LenofAllFileInfo = 0 : LenofFileInfo = 0
             For x = 0 To CheckedListBox2.CheckedItems.Count - 1 ' Bearbeitung aller Kontrollkästchen mit einem Häkchen
                 LenofFileInfo = 0
-                LenofFileInfo = FileLen(CheckedListBox2.Items(x).ToString)
+                LenofFileInfo = FileLen(CheckedListBox2.CheckedItems(x).ToString)
                 LenofAllFileInfo = LenofAllFileInfo + LenofFileInfo
             Next
             SaveSetting("Operation Center x64 Platform", "Temporary", "Can_Clean", LenofAllFileInfo)
