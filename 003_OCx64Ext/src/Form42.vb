@@ -95,19 +95,24 @@ TimerSuperStart:
                 changeOrientation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
             End If
 
+            Err.Clear()
             Dim imFile As New IO.FileStream(bildMemo, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim imFileBM As New Bitmap(Image.FromStream(imFile).Width, Image.FromStream(imFile).Height)
+            Dim imFileImg As Image = Image.FromStream(imFile)
 
             ' Drawing the GIF into a new bitmap gives an image that no longer depends on imFile.
             If LCase(Microsoft.VisualBasic.Right(bildMemo, 4)) = ".gif" Then
-                Using g = Graphics.FromImage(imFileBM)
-                    g.DrawImage(Image.FromStream(imFile), 0, 0, imFileBM.Width, imFileBM.Height)
+                Using imFileBM As New Bitmap(imFileImg.Width, imFileImg.Height)
+                    Using g = Graphics.FromImage(imFileBM)
+                        g.DrawImage(imFileImg, 0, 0, imFileBM.Width, imFileBM.Height)
+                    End Using
+                    Form43.TempField.Image = imFileBM.Clone()
                 End Using
-                Form43.TempField.Image = imFileBM.Clone()
             Else
-                Form43.TempField.Image = Image.FromStream(imFile)
+                Form43.TempField.Image = New Bitmap(imFileImg)
             End If
+            imFileImg.Dispose()
             imFile.Close()
+            If Err.Number <> 0 Then Leinwand.Visible = True : bildPos += 1 : Timer4.Enabled = True : Exit Sub
             If nextEffekt = "kein" Then GoTo 11 'Will das Bild ausblenden? Dann zunächst Löschbild holen.
             Leinwand.Image = Form43.Clear.Image
             Refresh()
@@ -440,9 +445,13 @@ TimerSuperStart:
                 Timer2.Enabled = False
                 Leinwand.Image = transpImgCopy.Clone()
             Else
+                Dim oldImage As Image = Leinwand.Image
                 Leinwand.Image = New Bitmap(transpImgCopy, transpImgCopy.Width, transpImgCopy.Height)
+                If oldImage IsNot Nothing AndAlso oldImage IsNot Form43.Clear.Image Then oldImage.Dispose()
                 Using g As Graphics = Graphics.FromImage(Leinwand.Image)
-                    g.FillRectangle(New SolidBrush(Color.FromArgb(transpEffect, 0, 0, 0)), 0, 0, Leinwand.Image.Width, Leinwand.Image.Height)
+                    Using br As New SolidBrush(Color.FromArgb(transpEffect, 0, 0, 0))
+                        g.FillRectangle(br, 0, 0, Leinwand.Image.Width, Leinwand.Image.Height)
+                    End Using
                 End Using
                 If transpEffect = 255 - 15 Then Leinwand.Visible = True
             End If
