@@ -263,6 +263,8 @@ nextRecord:
                 If Art = "LNK-Datei" Then Art = "Verknüpfung"
             End If
 
+            Größe = ""
+            Geändert = ""
             Größe = finfo.Length.ToString("n0")
 
 
@@ -274,7 +276,8 @@ nextRecord:
 
             ' Zero-padding makes text order match numeric order: 1234 becomes
             ' "00000000000000001234". Geändert1 in yyyyMMddHHmmss sorts by time the same way.
-            Dim Größe1 As String = finfo.Length.ToString("D20") 'fix the size so it sorts
+            Dim Größe1 As String = ""
+            Größe1 = finfo.Length.ToString("D20") 'fix the size so it sorts
             Geändert = FormatDateTime(finfo.LastWriteTime, DateFormat.ShortDate) &
             " " & FormatDateTime(finfo.LastWriteTime, DateFormat.ShortTime)
 
@@ -282,7 +285,8 @@ nextRecord:
                 Geändert = finfo.LastWriteTime.ToString("dd/MM/yyyy") & " " & FormatDateTime(finfo.LastWriteTime, DateFormat.ShortTime)
             End If
 
-            Dim Geändert1 As String = finfo.LastWriteTime.ToString("yyyyMMddHHmmss")
+            Dim Geändert1 As String = ""
+            Geändert1 = finfo.LastWriteTime.ToString("yyyyMMddHHmmss")
             iconPrefix = "app_"
 
             If fast_read = 0 Then
