@@ -327,11 +327,13 @@ Public Class Form51
                     End If
                 End If
                 Cursor = Cursors.WaitCursor
+                Err.Clear()
                 My.Computer.FileSystem.CopyFile(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, final & ListView1.SelectedItems(0).Text, True)
+                Dim copyErr As Integer = Err.Number
                 ' The copy receives the source file's attributes after CopyFile.
                 File.SetAttributes(final & ListView1.SelectedItems(0).Text, File.GetAttributes(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text))
                 Cursor = Cursors.Arrow
-                If My.Computer.FileSystem.FileExists(final & ListView1.SelectedItems(0).Text) = False Then
+                If copyErr <> 0 Or My.Computer.FileSystem.FileExists(final & ListView1.SelectedItems(0).Text) = False Then
                     If Form1.lang.Text = "1" Then
                         MsgBox("The file could not be copied.", MsgBoxStyle.Critical, "Copy")
                     Else
@@ -421,17 +423,20 @@ Public Class Form51
             End If
 
             Dim file1 As New FileStream(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, FileMode.Open, FileAccess.Read)
-            Dim newpic As New Bitmap(Bitmap.FromStream(file1).Width, Bitmap.FromStream(file1).Height)
+            Dim srcpic As Image = Bitmap.FromStream(file1)
+            Dim newpic As New Bitmap(srcpic.Width, srcpic.Height)
             ' A GIF is drawn onto a plain bitmap of the same size, so only a single still image
             ' reaches the viewer.
             If LCase(Microsoft.VisualBasic.Right(ListView1.SelectedItems(0).Text, 4)) = ".gif" Then
                 Using g As Graphics = Graphics.FromImage(newpic)
-                    g.DrawImage(Bitmap.FromStream(file1), 0, 0, newpic.Width, newpic.Height)
+                    g.DrawImage(srcpic, 0, 0, newpic.Width, newpic.Height)
                 End Using
                 Form2.PictureBox1.Image = newpic.Clone()
             Else
-                Form2.PictureBox1.Image = Bitmap.FromStream(file1)
+                Form2.PictureBox1.Image = New Bitmap(srcpic)
             End If
+            newpic.Dispose()
+            srcpic.Dispose()
             file1.Close()
             If endV = 3 Then
                 ' Result 3 rotates by 180 degrees. The upper-left corner maps to (W,H), the
@@ -657,9 +662,19 @@ Public Class Form51
 
         Dim md5 As New MD5CryptoServiceProvider()
         ' FileShare.Read lets other programs keep reading the file while it is hashed.
+        Err.Clear()
         Dim file As New FileStream(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, FileMode.Open, FileAccess.Read, FileShare.Read)
         md5.ComputeHash(file)
         file.Close()
+        If Err.Number <> 0 Then
+            Cursor = Cursors.Arrow
+            If Form1.lang.Text = "1" Then
+                MsgBox("The file could not be read.", MsgBoxStyle.Critical, "MD5")
+            Else
+                MsgBox("Die Datei konnte nicht gelesen werden.", MsgBoxStyle.Critical, "MD5")
+            End If
+            Exit Sub
+        End If
         Dim result() As Byte = md5.Hash
         Dim strbuild As New StringBuilder()
         Dim b As Byte
@@ -683,9 +698,19 @@ Public Class Form51
         Cursor = Cursors.WaitCursor
 
         Dim sha256 As New SHA256CryptoServiceProvider()
+        Err.Clear()
         Dim file As New FileStream(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, FileMode.Open, FileAccess.Read, FileShare.Read)
         sha256.ComputeHash(file)
         file.Close()
+        If Err.Number <> 0 Then
+            Cursor = Cursors.Arrow
+            If Form1.lang.Text = "1" Then
+                MsgBox("The file could not be read.", MsgBoxStyle.Critical, "SHA-256")
+            Else
+                MsgBox("Die Datei konnte nicht gelesen werden.", MsgBoxStyle.Critical, "SHA-256")
+            End If
+            Exit Sub
+        End If
         Dim result() As Byte = sha256.Hash
         Dim strbuild As New StringBuilder()
         Dim b As Byte
