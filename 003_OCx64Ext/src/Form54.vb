@@ -188,6 +188,7 @@ Public Class Form54
             End If
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Cursor = Cursors.WaitCursor
+                If Len(TextBox1.Text) > 0 And Microsoft.VisualBasic.Right(TextBox1.Text, 1) <> "\" And Microsoft.VisualBasic.Right(TextBox1.Text, 1) <> "/" Then TextBox1.Text = TextBox1.Text & "\"
                 SaveSetting("Operation Center x64 Platform", "Settings", "Export_Pfad", TextBox1.Text)
                 SaveSetting("Operation Center x64 Platform", "Settings", "Export_Filter", TextBox2.Text)
                 If CheckBox1.Checked = True Then
@@ -236,7 +237,15 @@ Public Class Form54
                 Step0.Enabled = False
                 Dim instr As String, outstr As String
                 FileOpen(9, WorkDir & "~export.tmp", OpenMode.Input)
+                Err.Clear()
                 FileOpen(10, SaveFileDialog1.FileName, OpenMode.Output)
+                If Err.Number <> 0 Then
+                    FileClose(9)
+                    Cursor = Cursors.Arrow
+                    Step0.Enabled = True
+                    MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
+                    Exit Sub
+                End If
                 ' The plain text list has no header row and repeats each path unchanged.
                 If ComboBox1.Text = "Reine Textliste" Or ComboBox1.Text = "Pure text list" Then
 
