@@ -98,6 +98,8 @@ Public Class Form55
     Private Sub ListBox1_DoubleClick(sender As Object, e As EventArgs) Handles ListBox1.DoubleClick
         On Error Resume Next
 
+        If String.IsNullOrEmpty(ListBox1.Text) Then Exit Sub
+
         Me.Cursor = Cursors.WaitCursor
 
         Clipboard.SetText(ListBox1.Text)
