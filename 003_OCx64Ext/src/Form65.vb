@@ -53,12 +53,17 @@ Public Class Form65
                 End If
             End If
 
+            Err.Clear()
             Dim md5cr As New System.Security.Cryptography.MD5CryptoServiceProvider
             ' The folder in column 1 is joined directly to the name, so it must end with a
             ' separator.
             Dim streami As New System.IO.FileStream(Form51.ListView1.Items(i).SubItems(1).Text & Form51.ListView1.Items(i).Text, FileMode.Open, FileAccess.Read, FileShare.Read)
             md5cr.ComputeHash(streami)
             streami.Close()
+            If Err.Number <> 0 Then
+                showHashError(i)
+                GoTo 10
+            End If
             Dim hash As Byte() = md5cr.Hash()
             Dim sb As New System.Text.StringBuilder
             For Each b As Byte In hash
@@ -70,6 +75,10 @@ Public Class Form65
             streami = New System.IO.FileStream(Form51.ListView1.Items(i).SubItems(1).Text & Form51.ListView1.Items(i).Text, FileMode.Open, FileAccess.Read, FileShare.Read)
             sha256cr.ComputeHash(streami)
             streami.Close()
+            If Err.Number <> 0 Then
+                showHashError(i)
+                GoTo 10
+            End If
             Dim hash2 As Byte() = sha256cr.Hash()
             sb = New System.Text.StringBuilder
             For Each b As Byte In hash2
@@ -109,6 +118,18 @@ Public Class Form65
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         On Error Resume Next
         abbruch = 1
+    End Sub
+
+    Private Sub showHashError(i As Integer)
+        Dim msg As String = Err.Description
+        Err.Clear()
+        Form51.ListView1.Items(i).SubItems(6).Text = ""
+        Form51.ListView1.Items(i).SubItems(7).Text = ""
+        If Form1.lang.Text = "1" Then
+            MsgBox("The checksum could not be calculated: " & Form51.ListView1.Items(i).Text & vbCrLf & msg)
+        Else
+            MsgBox("Die Prüfsumme konnte nicht berechnet werden: " & Form51.ListView1.Items(i).Text & vbCrLf & msg)
+        End If
     End Sub
 
     Private Sub Form65_Load(sender As Object, e As EventArgs) Handles MyBase.Load
