@@ -126,13 +126,13 @@ Public Class Form7
         Fixed_total = 0
         FileOpen(1, WorkDir & "~sha256_verify_" & TmpDay & ".tmp", OpenMode.Input)
         While EOF(1) = False
-            ' Each pair takes two lines, source then destination; only the second line's size is
+            ' Each pair takes two lines, source then destination; only the first line's size is
             ' counted.
-            SHA256_File = LineInput(1)
             SHA256_File = LineInput(1)
             ' Sizes are counted in whole units of 1000 bytes, truncated: 2,999 bytes adds 2, and
             ' files under 1000 bytes add nothing.
             Fixed_total = Fixed_total + Fix((FileLen(SHA256_File) / 1000))
+            SHA256_File = LineInput(1)
         End While
         FileClose(1)
 
@@ -146,10 +146,12 @@ Public Class Form7
             SHA256_Return = ""
 
             Fixed_done = Fixed_done + Fix(FileLen(SHA256_Path) / 1000)
-            If Form1.lang.Text = "1" Then
-                Me.Text = "Verify Copied Files – " & Fix(Fixed_done / Fixed_total * 100).ToString & " %"
-            Else
-                Me.Text = "Kopierte Dateien verifizieren – " & Fix(Fixed_done / Fixed_total * 100).ToString & " %"
+            If Fixed_total > 0 Then
+                If Form1.lang.Text = "1" Then
+                    Me.Text = "Verify Copied Files – " & Fix(Fixed_done / Fixed_total * 100).ToString & " %"
+                Else
+                    Me.Text = "Kopierte Dateien verifizieren – " & Fix(Fixed_done / Fixed_total * 100).ToString & " %"
+                End If
             End If
 
             Calculate_SHA256()
@@ -251,6 +253,7 @@ Public Class Form7
         SHA256.ComputeHash(s1)
         s1.Close()
         Dim hash As Byte() = SHA256.Hash
+        SHA256.Clear()
         'Return string value
         Dim Hex_Value As StringBuilder = New StringBuilder
         Dim b As Byte
