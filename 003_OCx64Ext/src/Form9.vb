@@ -271,7 +271,8 @@ Public Class Form9
         ' the other, so the view lists folders first, each group in alphabetical order.
         Entry = Dir(DirLocation & "*.*", vbReadOnly + vbHidden + vbSystem + vbDirectory)
         Do While Entry <> ""
-            If My.Computer.FileSystem.DirectoryExists(DirLocation & Entry) Then
+            If Entry = "." Or Entry = ".." Then
+            ElseIf My.Computer.FileSystem.DirectoryExists(DirLocation & Entry) Then
                 ListBox1.Items.Add(Entry)
             Else
                 ListBox2.Items.Add(Entry)
@@ -448,7 +449,20 @@ Public Class Form9
             If Strings.Right(newfile, 25) = "[Sicherung nicht möglich]" Then
                 GoTo 20
             End If
+            Err.Clear()
             Dim Source As New IO.FileStream(newfile, IO.FileMode.Open, IO.FileAccess.Read)
+            If Err.Number <> 0 Then
+                Me.Cursor = System.Windows.Forms.Cursors.Arrow
+                If Form1.lang.Text = "1" Then
+                    MsgBox("The file " & newfile & " could not be opened.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Saving")
+                Else
+                    MsgBox("Die Datei " & newfile & " konnte nicht geöffnet werden.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Sichern")
+                End If
+                Panel3.Visible = False
+                Panel2.Visible = True
+                Me.CancelButton = Button2
+                Exit Sub
+            End If
             ' FileMode.Create truncates an existing file of the same name, which is what the
             ' overwrite prompt warns about.
             Dim Target As New IO.FileStream(Ziel & ListView1.SelectedItems(Dateizaehler).Text, IO.FileMode.Create)
@@ -488,6 +502,7 @@ Public Class Form9
                         End If
                     Loop Until Byte1 > 3
 7:                  Target.Write(ByteData, zEntry, 1)
+                    Source.Position = zEntry
                 Next
             Else
                 ' Chunks start at 1, 501, 1001 and so on, and each chunk occupies the same offsets
@@ -662,7 +677,7 @@ Public Class Form9
                 End If
                 GoTo 3
             Else
-                GoTo 1
+                Exit Sub
             End If
 2:          Dim Zeit2 = 0
             Dim Entry = Dir(Ziel & "*.*", vbReadOnly + vbHidden + vbSystem + vbDirectory)
@@ -775,7 +790,7 @@ Public Class Form9
                         If Strings.Right(Strings.Left(foldername, Zeit4), 1) = "\" Then
                             My.Computer.FileSystem.CreateDirectory(Ziel & Strings.Left(foldername, Zeit4))
                             DirControl2 = 0
-                            DirControl2 = GetAttr(Strings.Left(ComboBox1.Text, 3) & Strings.Left(foldername, Zeit4))
+                            DirControl2 = GetAttr(Strings.Left(ComboBox1.Text, 2) & "\" & Strings.Left(foldername, Zeit4))
                         End If
                         ' GetAttr reports folders with the directory bit 16 (vbDirectory).
                         ' Subtracting it leaves only flags such as hidden or read-only for
