@@ -40,6 +40,7 @@ Public Class Form1
         Dim startExtSignalTimer = (DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
         Dim toooo = 0
 
+        Err.Clear()
         Using archive As System.IO.Compression.ZipArchive = System.IO.Compression.ZipFile.OpenRead(zipPath)
             For i = 0 To archive.Entries.Count - 1
                 ListBox1.Items.Add(archive.Entries(i).ToString().Replace("/", "\"))
@@ -55,6 +56,10 @@ Public Class Form1
                 End If
             Next
         End Using
+        If Err.Number <> 0 Then
+            Application.Exit()
+            End
+        End If
 
         FileOpen(1, (userDir & "\~zip_preview.tmp"), OpenMode.Output)
         ' ListBox1 is sorted, so the preview file lists entries alphabetically rather than in
