@@ -37,6 +37,7 @@ Public Class Form2
             uspc2 = (GetSetting("Operation Center x64 Platform", "Temporary", "packer1", "") & "|||||").Split("|"c)
             Dim targetDir As String = SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
             Dim exportline As String
+            Dim extLaunched As Boolean = False
             If LCase(Strings.Right(sourcePath, Len(uspc(0)))) = LCase(uspc(0)) Then
                 If File.Exists("C:\Program Files\" & uspc(1) & "\" & uspc(2)) Or File.Exists("C:\Program Files (x86)\" & uspc(1) & "\" & uspc(2)) Then
                     exportline = uspc(3)
@@ -82,13 +83,14 @@ Public Class Form2
                     PrintLine(1, "cls")
                     FileClose(1)
                     ' Shell returns without waiting for the batch, so the result reported below
-                    ' covers only the built-in ZIP step.
+                    ' covers only the built-in GZ and ZIP steps.
                     Shell(targetDir & "~extract.bat", vbNormalFocus)
+                    extLaunched = True
                 End If
             End If
-            ' The second profile is checked on its own. If both suffixes match, both write the
-            ' same ~extract.bat and both are launched.
-            If LCase(Strings.Right(sourcePath, Len(uspc2(0)))) = LCase(uspc2(0)) Then
+            ' The second profile is checked on its own. If the first profile already launched
+            ' ~extract.bat, the second one is skipped.
+            If LCase(Strings.Right(sourcePath, Len(uspc2(0)))) = LCase(uspc2(0)) And Not extLaunched Then
                 If LCase(Strings.Right(sourcePath, Len(uspc2(0)))) = LCase(uspc2(0)) Then
                     If File.Exists("C:\Program Files\" & uspc2(1) & "\" & uspc2(2)) Or File.Exists("C:\Program Files (x86)\" & uspc2(1) & "\" & uspc2(2)) Then
                         exportline = uspc2(3)
@@ -127,6 +129,11 @@ Public Class Form2
                     End If
                 End If
             End If
+            Dim errFlag As Integer = 0
+            Dim extraErr As String = ""
+            ' Under On Error Resume Next, failures set Err instead of throwing. Clearing here
+            ' means only the GZ and ZIP extraction decide errFlag.
+            Err.Clear()
             If LCase(Strings.Right(sourcePath, 3)) = ".gz" Then
                 ' The output name is the archive file name minus ".gz", so "data.csv.gz" becomes
                 ' "data.csv". dest is joined directly and must end with a separator. An existing
@@ -139,13 +146,9 @@ Public Class Form2
                             End Using
                         End Using
                     End Using
+                    If Err.Number > 0 Then File.Delete(dest & Strings.Left(Dir(sourcePath, vbReadOnly Or vbHidden Or vbSystem), Len(Dir(sourcePath, vbReadOnly Or vbHidden Or vbSystem)) - 3))
                 End If
             End If
-            Dim errFlag As Integer = 0
-            Dim extraErr As String = ""
-            ' Under On Error Resume Next, failures set Err instead of throwing. Clearing here
-            ' means only the ZIP extraction decides errFlag.
-            Err.Clear()
             If LCase(Strings.Right(sourcePath, 4)) = ".zip" Then
                 ZipFile.ExtractToDirectory(sourcePath, dest)
             End If
@@ -164,7 +167,7 @@ Public Class Form2
                 Application.DoEvents()
             Loop Until Timer2.Enabled = False
             If errFlag = 1 Then
-                ' Form1 receives 0 when the ZIP step failed and 1 otherwise.
+                ' Form1 receives 0 when the GZ or ZIP step failed and 1 otherwise.
                 Form1.extSignalAuswertung(0)
                 If Form1.lang.Text = "1" Then
                     MsgBox("An error occurred while extracting.", MsgBoxStyle.Critical, Text)
