@@ -31,7 +31,7 @@ Public Class Form12
         Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
         Form3.editField.SelectionLength = 1
         Form3.editField.SelectedText = Mid(Replace(Form2.RichTextBox1.SelectedText, vbCr, ""), Len(Form3.editField.Text), 1)
-        Dim tempfind1 As Integer = 1
+        Dim tempfind1 As Integer = -1
 
         ' The mode is chosen by the exact window title in either language, so the caller must set
         ' one of these six titles verbatim.
@@ -40,10 +40,10 @@ Public Class Form12
             Do
                 tempfind1 = InStr(tempfind1 + 2, Form3.editField.Text, ChrW(13) & ChrW(10), vbTextCompare)
                 If tempfind1 > 0 Then
-                    Form3.editField.SelectionStart = tempfind1 - 2
+                    Form3.editField.SelectionStart = tempfind1 - 1
                     Form3.editField.SelectionLength = 2
                     If Form3.editField.SelectionProtected = True Then GoTo AbbruchNoChanges
-                    Form3.editField.Text = ChrW(10)
+                    Form3.editField.SelectedText = ChrW(10)
                 End If
             Loop While tempfind1 > 0
 
@@ -55,6 +55,7 @@ Public Class Form12
             ' InStr is 1-based and SelectionStart 0-based, so a break found at p is selected from
             ' p - 1.
             tempfind1 = InStr(tempfind1 + 2, Form3.editField.Text, ChrW(10), vbTextCompare)
+            If tempfind1 = 0 Then Exit Do
             If tempfind1 > 0 Then
                 ' Mono's SelectionStart keeps the last length, with which the break of an empty
                 ' line would not be selected and the search would not end; it is cleared first.
@@ -64,6 +65,7 @@ Public Class Form12
                 If Form3.editField.SelectionProtected = True Then GoTo AbbruchNoChanges
                 If Me.Text = "Replace Line Breaks with Text" Or Me.Text = "Zeilenumbrüche durch Text ersetzen" Then
                     Form3.editField.SelectedText = Me.TextBox1.Text
+                    tempfind1 = tempfind1 + Len(Me.TextBox1.Text) - 2
                 End If
                 If Me.Text = "Text am Anfang jeder Zeile einfügen" Or Me.Text = "Add Text at the Beginning of Every Line" Then
                     ' The text goes after each break, so it starts every line except the first;
@@ -78,7 +80,7 @@ Public Class Form12
                     tempfind1 = tempfind1 + Len(Me.TextBox1.Text) - 1
                 End If
             End If
-        Loop While tempfind1 > 0
+        Loop
 
         ' The last line has no trailing break, so it is appended separately.
         If Me.Text = "Text am Ende jeder Zeile einfügen" Or Me.Text = "Add Text at the End of Every Line" Then
