@@ -40,7 +40,9 @@ Partial Public Class Form2
 
         ' The first pass only sizes the columns, so every cell written later falls inside an
         ' existing column. File number 1 must be closed before the second pass reopens it.
+        Err.Clear()
         FileOpen(1, dn, OpenMode.Input)
+        If Err.Number > 0 Then Exit Sub
         Do While Not EOF(1)
 
             i = 0
@@ -142,7 +144,7 @@ Partial Public Class Form2
             ' On Error Resume Next keeps running after a failed read, so this flag is the only
             ' record of the failure. It is reported at the end.
             If Err.Number > 0 Then bool = 1
-            For coz = 0 To iArr.Length
+            For coz = 0 To iArr.Length - 1
                 i = 0
                 iArr(coz) = iArr(coz).Replace(vbCr, "")
                 ' Empty lines are skipped and do not advance ghj, so grid rows stay contiguous.
