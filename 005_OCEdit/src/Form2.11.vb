@@ -67,7 +67,7 @@ Partial Public Class Form2
         Else
             Panel1.BackColor = Color.White
             RichTextBox1.BackColor = Color.White
-            DataGridView1.BackColor = Color.White
+            DataGridView1.BackgroundColor = Color.White
         End If
         Form3.backCol1.BackColor = Color.FromArgb(Ocp_backCol1R, Ocp_backCol1G, Ocp_backCol1B)
         Form3.backCol2.BackColor = Color.FromArgb(Ocp_backCol2R, Ocp_backCol2G, Ocp_backCol2B)
@@ -152,7 +152,9 @@ Partial Public Class Form2
             If GetSetting("Operation Center x64 Platform", "Settings", "No_Blue_Borders", 0) = 3 Then sepIntense = 214
         End If
 
-        If Ocp_Design = "Blau" Then
+        If AugenschonendeFarbpaletteToolStripMenuItem.Checked Then
+            ToolStripButton3.Image = Form3.deleteDark.Image
+        ElseIf Ocp_Design = "Blau" Then
             ToolStripButton3.Image = Form3.deleteHeller.Image
         Else
             ToolStripButton3.Image = Form3.deleteNorm.Image
@@ -232,8 +234,15 @@ Partial Public Class Form2
                 End If
             Next
         Next
+        Dim oldLeft As Image = menuLeft.BackgroundImage
+        Dim oldRight As Image = menuRight.BackgroundImage
         menuLeft.BackgroundImage = New Bitmap(leftScreenBuffer, menuLeft.Width, menuLeft.Height)
         menuRight.BackgroundImage = New Bitmap(rightScreenBuffer, menuLeft.Width, menuLeft.Height)
+        If oldLeft IsNot Nothing AndAlso oldLeft IsNot menuLeft.BackgroundImage Then oldLeft.Dispose()
+        If oldRight IsNot Nothing AndAlso oldRight IsNot menuRight.BackgroundImage Then oldRight.Dispose()
+        leftScreenBuffer.Dispose()
+        rightScreenBuffer.Dispose()
+        tmp1.Dispose()
 
         menuLeft.Left = MenuStrip1.Left
         menuLeft.Top = MenuStrip1.Top
