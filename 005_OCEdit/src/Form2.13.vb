@@ -20,6 +20,7 @@ Partial Public Class Form2
         Clipboard.SetImage(placeholderImage)
         Form3.insertImageField.Clear()
         Form3.insertImageField.Paste()
+        placeholderImage.Dispose()
 
         Dim picScale As String
         Dim picScaleValues As String()
@@ -63,6 +64,10 @@ Partial Public Class Form2
                 End If
             Next
         End If
+        Dim loadedImage = bitmap0
+        bitmap0 = New Bitmap(loadedImage)
+        loadedImage.Dispose()
+        fs.Close()
 
         ' Code 3: the three points receive the source's upper-left, upper-right and lower-left
         ' corners at (W,H), (0,H) and (W,0), turning the picture 180°.
@@ -72,6 +77,7 @@ Partial Public Class Form2
             Using g As Graphics = Graphics.FromImage(destinationImage)
                 g.DrawImage(bitmap0, destinationArray)
             End Using
+            bitmap0.Dispose()
             bitmap0 = destinationImage
         End If
         ' Code 6: width and height swap and the picture turns 90° clockwise.
@@ -81,6 +87,7 @@ Partial Public Class Form2
             Using g As Graphics = Graphics.FromImage(destinationImage)
                 g.DrawImage(bitmap0, destinationArray)
             End Using
+            bitmap0.Dispose()
             bitmap0 = destinationImage
         End If
         ' Codes 8 and 9: width and height swap and the picture turns 90° counter-clockwise. Any
@@ -91,23 +98,28 @@ Partial Public Class Form2
             Using g As Graphics = Graphics.FromImage(destinationImage)
                 g.DrawImage(bitmap0, destinationArray)
             End Using
+            bitmap0.Dispose()
             bitmap0 = destinationImage
         End If
 
         ' Proportion is taken after rotation, so the caps below keep the rotated aspect ratio.
         Dim proportion = bitmap0.Width() / bitmap0.Height()
         Dim newWidth = bitmap0.Width() / (Form3.dpiMeasure.Width / 100)
-        If bitmap0.Width > maxImageWidth / (Form3.dpiMeasure.Width / 100) Then
+        If newWidth > maxImageWidth / (Form3.dpiMeasure.Width / 100) Then
             newWidth = maxImageWidth / (Form3.dpiMeasure.Width / 100)
         End If
         ' The long side is capped at 2400 pixels with the aspect kept, e.g. 4800×3600 (proportion
         ' 1.33) becomes 2400×1800, while 3000×6000 (proportion 0.5) passes the width check and
         ' becomes 1200×2400.
         If bitmap0.Width > 2400 Then
-            bitmap0 = New Bitmap(bitmap0, 2400, 2400 / proportion)
+            Dim resizedWidthImage = New Bitmap(bitmap0, 2400, 2400 / proportion)
+            bitmap0.Dispose()
+            bitmap0 = resizedWidthImage
         End If
         If bitmap0.Height > 2400 Then
-            bitmap0 = New Bitmap(bitmap0, 2400 * proportion, 2400)
+            Dim resizedHeightImage = New Bitmap(bitmap0, 2400 * proportion, 2400)
+            bitmap0.Dispose()
+            bitmap0 = resizedHeightImage
         End If
 
         Clipboard.SetImage(bitmap0)
