@@ -53,13 +53,19 @@ Partial Public Class Form2
 
         Dim tempFolder As String
         ' Both print files go into this fixed folder and are overwritten on every print. If the
-        ' folder is missing, the failed steps are skipped and the helper program is still started.
+        ' print file cannot be written, the user is told and the helper program is not started.
         tempFolder = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\" & "User\"
 
         Me.Cursor = Cursors.WaitCursor
         If isCSV = 1 Then
             ' File number 1 is hard-coded. OpenMode.Output truncates any earlier ~print.txt.
+            Err.Clear()
             FileOpen(1, tempFolder & "~print.txt", OpenMode.Output)
+            If Err.Number <> 0 Then
+                Me.Cursor = Cursors.Arrow
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Exit Sub
+            End If
 
             Dim rCount As Integer
 			For rCount = 0 To DataGridView1.Rows.Count - 1
@@ -89,10 +95,16 @@ Partial Public Class Form2
         Else
             ' Rich text is saved as RTF so the helper keeps the formatting. Plain text and table
             ' output both use ~print.txt.
+            Err.Clear()
             If isRichtext = 1 Then
                 RichTextBox1.SaveFile(tempFolder & "~print.rtf", RichTextBoxStreamType.RichText)
             Else
                 RichTextBox1.SaveFile(tempFolder & "~print.txt", RichTextBoxStreamType.PlainText)
+            End If
+            If Err.Number <> 0 Then
+                Me.Cursor = Cursors.Arrow
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Exit Sub
             End If
         End If
 
