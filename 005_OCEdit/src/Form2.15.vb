@@ -246,15 +246,17 @@ Partial Public Class Form2
             End If
         End If
 
-        ' Only the change between 8 and 9-or-more is tracked. Going from 9 to 12 leaves
-        ' lastFontArt at 1, so the new size is not applied here. A stored size below 8 matches
-        ' neither exit, so setFontArt runs on every tick.
-        If GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) >= 9 And lastFontArt = 1 Then Exit Sub
+        ' The change between 8 and 9-or-more is tracked, and lastFontSize records the last
+        ' applied size of 9 or more, so going from 9 to 12 is applied as well. A stored size
+        ' below 8 matches neither exit, so setFontArt runs on every tick.
+        Static lastFontSize As String = ""
+        If GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) >= 9 And lastFontArt = 1 And GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) = lastFontSize Then Exit Sub
         If GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) = 8 And lastFontArt = 0 Then Exit Sub
 
         If GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8) >= 9 Then
             setFontArt(GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8))
             lastFontArt = 1
+            lastFontSize = GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8)
         Else
             setFontArt(GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8))
             lastFontArt = 0
@@ -407,6 +409,7 @@ Partial Public Class Form2
             Form11.Label7.Text = "–"
         Else
             Form11.TextBox1.Text = dateiName
+            Form11.Label7.Text = "–"
             If Form3.lang.Text = "1" Then
                 ' FileLen reads the saved file on disk, so unsaved edits are not reflected in this
                 ' size.
