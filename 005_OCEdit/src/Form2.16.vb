@@ -146,15 +146,20 @@ Lbl10:  Dim foundPos As Object = InStr(nextStart, Form3.editField.Text, vbLf, Co
         Form3.editField.Clear()
         ' This works on the whole document, not the selection.
         Form3.editField.Rtf = RichTextBox1.Rtf
+		Dim nextStart As Integer = 1
 		While True
 			' foundPos is 1-based and is used directly as a 0-based start, so the second blank of
 			' the pair is deleted. For "a  b", InStr gives 2 and index 2 is removed. Repeating
-			' this shrinks any run of blanks to one.
-			Dim foundPos As Object = InStr(Form3.editField.Text, "  ", CompareMethod.Text) 'Lookup repeating blancs
+			' this shrinks any unprotected run of blanks to one.
+			Dim foundPos As Object = InStr(nextStart, Form3.editField.Text, "  ", CompareMethod.Text) 'Lookup repeating blancs
 			If foundPos > 0 Then
                 Form3.editField.SelectionStart = foundPos
                 Form3.editField.SelectionLength = 1
-                Form3.editField.SelectedText = ""
+                If Form3.editField.SelectionProtected Then
+                    nextStart = foundPos + 1
+                Else
+                    Form3.editField.SelectedText = ""
+                End If
             Else
                 Exit While
             End If
@@ -175,16 +180,20 @@ Lbl10:  Dim foundPos As Object = InStr(nextStart, Form3.editField.Text, vbLf, Co
 LblL3:  If Strings.Left(Form3.editField.Text, 1) = vbLf Then
             Form3.editField.SelectionStart = 0
             Form3.editField.SelectionLength = 1
-            Form3.editField.SelectedText = ""
-            GoTo LblL3
+            If Not Form3.editField.SelectionProtected Then
+                Form3.editField.SelectedText = ""
+                GoTo LblL3
+            End If
         End If
 		'Remove appending linebreaks
 LblL5:  If Strings.Right(Form3.editField.Text, 1) = vbLf Then
             ' Len - 1 is the 0-based index of the last character.
             Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
             Form3.editField.SelectionLength = 1
-            Form3.editField.SelectedText = ""
-            GoTo LblL5
+            If Not Form3.editField.SelectionProtected Then
+                Form3.editField.SelectedText = ""
+                GoTo LblL5
+            End If
         End If
 		'Two or more line breaks to 1 line break
         Dim oldLength, foundPos
@@ -295,9 +304,14 @@ Lbl10:  Cursor = Cursors.WaitCursor
         ' lines.
         Dim tempDir As String = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
         If RichTextBox1.SelectionLength = 0 Then RichTextBox1.SelectAll()
+        Err.Clear()
         FileOpen(1, tempDir & "~professionalediting.tmp", OpenMode.Output)
         PrintLine(1, RichTextBox1.SelectedText)
         FileClose(1)
+        If Err.Number <> 0 Then
+            Cursor = Cursors.Arrow
+            Exit Sub
+        End If
         Form3.duplikateListe.Items.Clear()
         Dim lastEntry As String = ""
         Dim thisEntry As String
