@@ -297,8 +297,9 @@ Make_Join:
             GoTo Make_Join
         End If
 
-        ' Drops the last 19 characters so the sentinel is removed from the result.
-        RichTextBox1.Text = Strings.Left(document, Len(document) - 19)
+        ' Drops the sentinel and the line break before it, then any trailing breaks or tabs left
+        ' at the end of the result.
+        RichTextBox1.Text = Strings.Left(document, Len(document) - 18).TrimEnd(ChrW(10), ChrW(9))
 
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -582,7 +583,7 @@ top:
             If startPos <> 0 Then
                 ' Starts the backward search before the current selection so the match already
                 ' selected is not found again.
-                pos = RichTextBox1.SelectionStart - 2
+                pos = RichTextBox1.SelectionStart
 
                 ' After a wrap-around the caret sits at the end of the text, so the search starts
                 ' there.
