@@ -113,7 +113,7 @@ Partial Public Class Form2
 
                         If Clipboard.GetText() = "👍" Then isSymbol = 1
                         If Clipboard.GetText() = "👎" Then isSymbol = 1
-                        If isSymbol = 1 Then
+                        If isSymbol = 1 And isCSV <> 1 Then
                             RichTextBox1.SelectionStart = alteStelle
                             ' Len counts UTF-16 code units, so 📞 gives 2 and ✉ gives 1.
                             RichTextBox1.SelectionLength = Len(Clipboard.GetText())
