@@ -106,7 +106,7 @@ Partial Public Class Form2
         ComboBox1.Items.Add("Position")
         If Form3.lang.Text = "1" Then ComboBox1.Items.Add("Line") Else ComboBox1.Items.Add("Zeile")
         ComboBox1.Text = "Position"
-        If Strings.Right(Command, 2) = "/v" Then
+        If LCase(Strings.Right(Command, 2)) = "/v" Then
             RichTextBox1.SelectAll()
             ' View mode indents the text 76 pixels on both sides.
             RichTextBox1.SelectionIndent = 76
@@ -140,7 +140,7 @@ Partial Public Class Form2
             If My.Computer.FileSystem.FileExists(commandCopy) = True Then
                 loadAtStart(commandCopy)
             Else
-                If Strings.Right(Command, 2) = "/v" Then
+                If LCase(Strings.Right(Command, 2)) = "/v" Then
                     If Form3.lang.Text = "1" Then MsgBox("The file """ & commandCopy & """ does not exist anymore.", MsgBoxStyle.Critical, "View") Else MsgBox("Die Datei """ & commandCopy & """ existiert nicht mehr.", MsgBoxStyle.Critical, "Betrachten")
                 Else
                     If Form3.lang.Text = "1" Then MsgBox("The file """ & commandCopy & """ does not exist anymore.", MsgBoxStyle.Critical, "Edit") Else MsgBox("Die Datei """ & commandCopy & """ existiert nicht mehr.", MsgBoxStyle.Critical, "Bearbeiten")
