@@ -332,11 +332,11 @@ Partial Public Class Form2
         If j = MsgBoxResult.Yes Then
             Dim d As String
             Me.Cursor = Cursors.WaitCursor
-            d = LCase(e.LinkText)
-            If Strings.Left(d, 6) = "ftp://" Then GoTo 10
-            If Strings.Left(d, 7) = "http://" Then GoTo 10
-            If Strings.Left(d, 8) = "https://" Then GoTo 10
-            If Strings.Left(d, 7) = "file://" Then GoTo 10
+            d = e.LinkText
+            If LCase(Strings.Left(d, 6)) = "ftp://" Then GoTo 10
+            If LCase(Strings.Left(d, 7)) = "http://" Then GoTo 10
+            If LCase(Strings.Left(d, 8)) = "https://" Then GoTo 10
+            If LCase(Strings.Left(d, 7)) = "file://" Then GoTo 10
             d = "http://" & d
 10:
             ' Double quotes are stripped so the link cannot end the quoted argument passed to
@@ -532,6 +532,7 @@ Partial Public Class Form2
 
 5:
             q2 = DataGridView1.CurrentCell.RowIndex
+6:
 
             ' The search starts at the row after the current cell, so other cells in the current
             ' row are not searched.
@@ -573,10 +574,10 @@ Partial Public Class Form2
 
                 If j2 = MsgBoxResult.Yes Then
                     DataGridView1.CurrentCell = DataGridView1.Item(0, 0)
-                    q2 = 0
+                    q2 = -1
                     m2 = 0
                     thruOnce = 1
-                    GoTo 5
+                    GoTo 6
                 Else
                     Exit Sub
                 End If
@@ -590,9 +591,9 @@ Partial Public Class Form2
             If RichTextBox1.SelectionStart + RichTextBox1.SelectionLength = 0 Then
 
             Else
-                ' InStr is 1-based, so SelectionStart + 1 is the current match. +2 starts one
-                ' character later, so the same match is not found again.
-                n = RichTextBox1.SelectionStart + 2
+                ' InStr is 1-based, so SelectionStart + 1 is the current match. With a selection,
+                ' +2 starts one character later, so the same match is not found again.
+                n = RichTextBox1.SelectionStart + If(RichTextBox1.SelectionLength > 0, 2, 1)
             End If
 
             Dim g1 As Integer
@@ -649,7 +650,7 @@ Partial Public Class Form2
                         thruOnce = 1
                         RichTextBox1.SelectionStart = 0
                         RichTextBox1.SelectionLength = 0
-                        If CheckBox1.Checked Then
+                        If CheckBox2.Checked Then
                             ' After the wrap, position 0 is checked directly. If it doesn't match,
                             ' the search resumes from the second character (n = 2).
                             If Strings.Left(RichTextBox1.Text, Len(TextBox1.Text)) = TextBox1.Text Then
