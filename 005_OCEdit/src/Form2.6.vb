@@ -118,8 +118,11 @@ Partial Public Class Form2
         If RichTextBox1.SelectionLength > 0 Then
             If isRichtext = 1 Then
                 ' Rich text documents copy the RTF string of the selection, so formatting is kept.
-                ' Other documents copy plain text.
-                Clipboard.SetText(RichTextBox1.SelectedRtf)
+                ' Other documents copy plain text. The RTF string goes in as RTF for other programs
+                ' and as text, from which this editor's paste takes it as formatted content.
+                Dim rtfData As New DataObject(DataFormats.Rtf, RichTextBox1.SelectedRtf)
+                rtfData.SetText(RichTextBox1.SelectedRtf)
+                Clipboard.SetDataObject(rtfData, True)
             Else
                 Clipboard.SetText(RichTextBox1.SelectedText)
             End If
@@ -259,6 +262,9 @@ Partial Public Class Form2
 5:
         ' Startposition der Suche hinter dem Cursor bestimmen.
         If RichTextBox1.SelectionStart + RichTextBox1.SelectionLength = 0 Then
+        ElseIf RichTextBox1.SelectionLength = 0 Then
+            ' InStr is 1-based, so SelectionStart + 1 starts at the caret.
+            wo = RichTextBox1.SelectionStart + 1
         Else
             ' InStr is 1-based, so SelectionStart + 1 is the selection start and + 2 begins one
             ' character later, skipping the current match. With no selection at index 0, wo keeps
@@ -278,17 +284,17 @@ Partial Public Class Form2
                 ' Suchen nach Muster.
 
                 If CheckBox1.Checked = True Then
-                    ' The four leading spaces shift every InStr result by 4, which the - 5 below
-                    ' undoes. Example: a match at the very start returns 5 and gives
+                    ' InStr is 1-based, which the - 1 below
+                    ' undoes. Example: a match at the very start returns 1 and gives
                     ' SelectionStart 0.
-                    startSearch = InStr(1, "    " & RichTextBox1.Text, TextBox2.Text, vbBinaryCompare)
+                    startSearch = InStr(1, RichTextBox1.Text, TextBox2.Text, vbBinaryCompare)
                 Else
-                    startSearch = InStr(1, "    " & LCase(RichTextBox1.Text), LCase(TextBox2.Text), vbBinaryCompare)
+                    startSearch = InStr(1, LCase(RichTextBox1.Text), LCase(TextBox2.Text), vbBinaryCompare)
                 End If
 
                 If startSearch <> 0 Then
                     ' Gefunden. Fundstelle markieren.
-                    RichTextBox1.SelectionStart = startSearch - 5
+                    RichTextBox1.SelectionStart = startSearch - 1
                     RichTextBox1.SelectionLength = Len(TextBox2.Text)
                 End If
             Else
@@ -408,11 +414,11 @@ Partial Public Class Form2
                 pos = RichTextBox1.SelectionStart
 
                 RichTextBox1.SelectedText = TextBox3.Text
-                ' Leaves the caret on the last inserted character, so the +2 above starts the next
+                ' Leaves the caret just after the inserted text, so the +1 above starts the next
                 ' search just after the replacement. Example: pos 10, replacement "xyz" gives
-                ' SelectionStart 12, wo 14, which is 0-based index 13, the first character after
+                ' SelectionStart 13, wo 14, which is 0-based index 13, the first character after
                 ' "xyz".
-                RichTextBox1.SelectionStart = pos + Len(TextBox3.Text) - 1
+                RichTextBox1.SelectionStart = pos + Len(TextBox3.Text)
 
                 thruOnce = firstTerm
             End If
@@ -562,7 +568,9 @@ Partial Public Class Form2
         Else
             ' Ansonsten gewöhnlich fortfahren und ausschneiden.
             If isRichtext = 1 Then
-                Clipboard.SetText(RichTextBox1.SelectedRtf)
+                Dim rtfData As New DataObject(DataFormats.Rtf, RichTextBox1.SelectedRtf)
+                rtfData.SetText(RichTextBox1.SelectedRtf)
+                Clipboard.SetDataObject(rtfData, True)
             Else
                 Clipboard.SetText(RichTextBox1.SelectedText)
             End If
