@@ -64,13 +64,11 @@ Partial Public Class Form2
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
-            ' Cleared before saving and set again only when the UTF-8 text filter is used, so a
-            ' later Speichern writes the same encoding.
-            isUTF8 = 0
             ' The extension decides the format, not the chosen filter. "x.RTF" entered under a
             ' text filter is still saved as rich text.
             If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".rtf" Then
                 convertToRichtext()
+                isUTF8 = 0
 
                 Err.Clear()
                 ' The existing file becomes the backup. An old .bak is set to normal attributes
@@ -118,6 +116,9 @@ Partial Public Class Form2
                     convertToText()
                 End If
 
+                ' Cleared before saving and set again only when the UTF-8 text filter is used, so a
+                ' later Speichern writes the same encoding.
+                isUTF8 = 0
                 Err.Clear()
                 If GetSetting("Operation Center x64 Platform", "Settings", "Editor_Create_Bak_File", 1) = 1 And blockBak = 0 Then
                     If IO.File.Exists(SaveFileDialog1.FileName) Then
@@ -219,6 +220,7 @@ Partial Public Class Form2
         csvNewName = 0
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
+            isUTF8 = If(SaveFileDialog1.FilterIndex = 2, 1, 0)
             saveCSV(SaveFileDialog1.FileName)
             Me.Cursor = Cursors.Arrow
         End If
@@ -283,6 +285,7 @@ Partial Public Class Form2
                 Rename(dn, dn & ".bak")
                 If Err().Number > 0 Then
                     saveInBackground = 1
+                    SetAttr(dn, attr)
                     GoTo 20
                 End If
             End If
@@ -320,7 +323,7 @@ Partial Public Class Form2
         ' The file is first written with PrintLine, then reread with the system default code page
         ' and rewritten as UTF-8. Encoding.UTF8 adds a byte order mark, unlike the UTF-8 text
         ' saves.
-        If SaveFileDialog1.FilterIndex = 2 Then
+        If isUTF8 = 1 Then
             'convert to UTF8
             Dim text As String = System.IO.File.ReadAllText(dn, System.Text.Encoding.Default)
             System.IO.File.WriteAllText(dn, text, Encoding.UTF8)
@@ -332,8 +335,8 @@ Partial Public Class Form2
         End If
 
         If fileExists = 1 Then
-            ' Not reached when the backup rename failed, because the original file then stays
-            ' untouched.
+            ' Not reached when the backup rename failed; that path restores the attributes
+            ' itself.
             SetAttr(dn, attr)
         End If
 
@@ -468,6 +471,7 @@ Partial Public Class Form2
                     Rename(dateiName, dateiName & ".bak")
                     If Err().Number > 0 Then
                         saveInBackground = 1
+                        SetAttr(dateiName, attr)
                         GoTo 10
                     End If
                 End If
@@ -493,26 +497,26 @@ Partial Public Class Form2
                 saveInBackground = 1
             End If
 
-            If fileExists = 1 Then
-                SetAttr(dateiName, attr)
-            End If
-
             If convertToText2 = 1 Then
                 convertToText()
                 Err.Clear()
                 If isUTF8 = 1 Then
                     isUTF8 = 1
                     Dim UTF8Encoding As New System.Text.UTF8Encoding(False)
-                    Dim nd As New StreamWriter(SaveFileDialog1.FileName & "_pre~", False, UTF8Encoding)
+                    Dim nd As New StreamWriter(dateiName, False, UTF8Encoding)
                     nd.Write(RichTextBox1.Text)
                     nd.Close()
                 Else
-                    RichTextBox1.SaveFile(SaveFileDialog1.FileName & "_pre~", RichTextBoxStreamType.PlainText)
+                    RichTextBox1.SaveFile(dateiName, RichTextBoxStreamType.PlainText)
                 End If
 
                 If Err().Number > 0 Then
                     saveInBackground = 1
                 End If
+            End If
+
+            If fileExists = 1 Then
+                SetAttr(dateiName, attr)
             End If
 10:
 
