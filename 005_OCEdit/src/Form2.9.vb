@@ -63,8 +63,12 @@ Partial Public Class Form2
                 RichTextBox1.ReadOnly = False
                 RichTextBox1.Clear()
                 ' The preview file is read before the timeout flag is checked. If the file is
-                ' missing, the error is swallowed and the box stays cleared.
+                ' missing or unreadable, hasError is set and the box stays cleared.
+                Err.Clear()
                 RichTextBox1.Rtf = My.Computer.FileSystem.ReadAllText(docxPath & "~preview.tmp", System.Text.Encoding.ASCII)
+                If Err.Number > 0 Then
+                    hasError = 1
+                End If
                 If Strings.Right(Command(), 2) = "/v" Then
                     RichTextBox1.ReadOnly = True
                 End If
@@ -332,10 +336,18 @@ Partial Public Class Form2
             changed = 0
             dateiName = dn
             ' In view mode the file name is kept. Otherwise a DOCX or ODT leaves dateiName empty,
-            ' the title shows untitled, and the folder setup and error message below are skipped.
+            ' the title shows untitled, a read error is reported here, and the folder setup below
+            ' is skipped.
             If LCase(Strings.Right(Command(), 2)) = "/v" Then
             ElseIf LCase(Strings.Right(dn, 5)) = ".docx" = True Or LCase(Strings.Right(dn, 4)) = ".odt" = True Then
                 dateiName = ""
+                If hasError = 1 Then
+                    If Form3.lang.Text = "1" Then
+                        MsgBox("An error occurred while reading the file.", MsgBoxStyle.Critical, "Error")
+                    Else
+                        MsgBox("Beim Lesen der Datei trat ein Fehler auf.", MsgBoxStyle.Critical, "Fehler")
+                    End If
+                End If
                 If Form3.lang.Text = "1" Then
                     Me.Text = "untitled – Edit"
                 Else
