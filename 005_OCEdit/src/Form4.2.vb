@@ -23,13 +23,13 @@ Partial Public Class Form4
         Dim sel_start As Integer = Form2.RichTextBox1.SelectionStart
         Dim sel_len As Integer = Form2.RichTextBox1.SelectionLength
         ' dictionary(k) holds a wrong form and dictionary2(k) its correction, so the two arrays
-        ' must stay paired by index. Index 0 is never read because the scan runs 1 To 371. Index
+        ' must stay paired by index. Index 0 is never read because the scan runs 1 To 372. Index
         ' ranges also carry behaviour: entries 168 to 215 are matched case-sensitively, and
         ' entries 171 to 214 are dropped when they directly follow '.', '!' or '?'. Inserting or
         ' removing an entry before or inside that block changes which words get that treatment.
         ' Growing the table means changing this bound, the loop bound and the progress factor
         ' below together.
-        Dim dictionary(371), dictionary2(371) As String
+        Dim dictionary(372), dictionary2(372) As String
 
         ' The passes read their start position from the selection, so the caret is moved to the
         ' top first. Otherwise the first pass would begin at the user's caret.
@@ -648,18 +648,18 @@ Partial Public Class Form4
         dictionary2(302) = "occurrence"
         dictionary(303) = "excercise"
         dictionary2(303) = "exercise"
-        dictionary(304) = "excercises"
-        dictionary2(304) = "exercises"
+        dictionary(372) = "excercises"
+        dictionary2(372) = "exercises"
         dictionary(304) = "symphaty"
         dictionary2(304) = "sympathy"
         dictionary(305) = "symphatic"
-        dictionary2(305) = "sympathic"
+        dictionary2(305) = "sympathetic"
         dictionary(306) = "symphatical"
         dictionary2(306) = "sympathical"
         dictionary(307) = "symphathy"
         dictionary2(307) = "sympathy"
         dictionary(308) = "symphathic"
-        dictionary2(308) = "sympathic"
+        dictionary2(308) = "sympathetic"
         dictionary(309) = "symphathical"
         dictionary2(309) = "sympathical"
         dictionary(310) = "renowed"
@@ -801,7 +801,7 @@ Partial Public Class Form4
         Dim Catch_words_Number As Integer = 0
         ' First pass. w walks the table in index order, which is also the order in which hits are
         ' offered.
-        For w = 1 To 371
+        For w = 1 To 372
             ' The German table is shorter; its first empty entry ends the first pass.
             If dictionary(w) = "" Then Exit For
             ' This Do body runs exactly once, since Loop While 0 = 1 is never true. It exists so
@@ -967,10 +967,10 @@ Partial Public Class Form4
                         If j > 21 Then Exit Do
                     Loop
                 End If
-                ' This percentage covers the first pass only: Fix(w * 0.33). For example, w = 150
-                ' gives 49 and w = 304 gives 100. Larger w would go past 100 (371 gives 122),
-                ' hence the clamp. The later passes show text instead of a percentage.
-                Catch_words_Number = Fix(w * 0.33)
+                ' This percentage covers the first pass only: Fix(w * 100 / 372). For example,
+                ' w = 186 gives 50 and w = 372 gives 100. The clamp keeps it at most 100. The
+                ' later passes show text instead of a percentage.
+                Catch_words_Number = Fix(w * 100 / 372)
                 If Catch_words_Number > 100 Then Catch_words_Number = 100
                 ' Str puts a leading space before a non-negative number, which supplies the gap in
                 ' "Review 49 % complete.".
