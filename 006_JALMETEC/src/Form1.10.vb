@@ -22,7 +22,7 @@ Partial Public Class Form1
         If startUpCompleted = 0 Then Exit Sub
         ' Only a change to visible columns 0 to 3 saves, and then all four widths are written
         ' together.
-        If e.ColumnIndex >= 3 Then
+        If e.ColumnIndex > 3 Then
             Exit Sub
         End If
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window1_Col0", ListView1.Columns(0).Width)
@@ -49,7 +49,7 @@ Partial Public Class Form1
         End If
         ' Spaltenbreiten sichern
         If startUpCompleted = 0 Then Exit Sub
-        If e.ColumnIndex >= 3 Then
+        If e.ColumnIndex > 3 Then
             Exit Sub
         End If
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window2_Col0", ListView2.Columns(0).Width)
@@ -405,7 +405,7 @@ Partial Public Class Form1
             Next
             ListView2.ListViewItemSorter = New ListViewItemComparer(6)
             ' LastColumnSO2 alternates between 0 and 99 on each repeated click of the same column.
-            If LastColumnSO2 = 1 Then
+            If LastColumnSO2 = 99 Then
                 LastColumnSO2 = 0
             Else
                 LastColumnSO2 = 99
