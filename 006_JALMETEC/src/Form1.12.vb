@@ -110,16 +110,18 @@ Partial Public Class Form1
                 checkorientation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
             End If
             Dim fs = New FileStream(tempviewpath, FileMode.Open, FileAccess.Read)
-            Dim img As Bitmap = New Bitmap(Image.FromStream(fs).Width, _
-            Image.FromStream(fs).Height)
+            Dim src As Image = Image.FromStream(fs)
+            Dim img As Bitmap = New Bitmap(src.Width, _
+            src.Height)
             If LCase(Microsoft.VisualBasic.Right(tempviewpath, 4)) = ".gif" Then
                 Using g As Graphics = Graphics.FromImage(img)
-                    g.DrawImage(Image.FromStream(fs), 0, 0, img.Width, img.Height)
+                    g.DrawImage(src, 0, 0, img.Width, img.Height)
                 End Using
                 Form3.tempField.Image = CType(img.Clone, Image)
             Else
-                Form3.tempField.Image = Image.FromStream(fs)
+                Form3.tempField.Image = New Bitmap(src)
             End If
+            src.Dispose()
             fs.Close()
             Dim canshow As Integer = 1
             If checkorientation = 3 Then
