@@ -107,7 +107,9 @@ Partial Public Class Form1
         Status1.Refresh()
         Dim CustomIcons As New ImageList
         CustomIcons.ColorDepth = ColorDepth.Depth32Bit
+        Dim oldIcons As ImageList = ListView1.SmallImageList
         ListView1.SmallImageList = CustomIcons
+        If oldIcons IsNot Nothing Then oldIcons.Dispose()
         ' Icons are a sixth smaller than the measured height, truncated, e.g. 24 gives 20.
         CustomIcons.ImageSize = New Size(CInt(Fix(Form3.iconSizeMeasure.Height / 1.2)), CInt(Fix(Form3.iconSizeMeasure.Height / 1.2)))
         Dim cloudDrive As Icon
@@ -263,7 +265,9 @@ Partial Public Class Form1
         'Alle Dateieinträge hinzufügen
         For I = 0 To Form3.ListBox2.Items.Count - 1
             Dim File_Counter As String = Fullpath & Form3.ListBox2.Items.Item(I).ToString
-            Dim fi As FileInfo = My.Computer.FileSystem.GetFileInfo(File_Counter)
+            Dim fi As FileInfo = Nothing
+            fi = My.Computer.FileSystem.GetFileInfo(File_Counter)
+            If fi Is Nothing OrElse Not fi.Exists Then Continue For
             FileSize = (fi.Length).ToString("n0")
 
             ' Only files add to the total; subfolder contents are not counted.
@@ -312,11 +316,13 @@ Partial Public Class Form1
                     If CustomIcons.Images.ContainsKey(IconExtractName & fi.Name) = False Then
                         cloudDrive = Icon.ExtractAssociatedIcon(fi.FullName)
                         CustomIcons.Images.Add(IconExtractName & fi.Name, cloudDrive)
+                        If cloudDrive IsNot Nothing Then cloudDrive.Dispose()
                     End If
                 Else
                     If CustomIcons.Images.ContainsKey(fi.Extension.ToLower) = False Then
                         cloudDrive = Icon.ExtractAssociatedIcon(fi.FullName)
                         CustomIcons.Images.Add(fi.Extension.ToLower, cloudDrive)
+                        If cloudDrive IsNot Nothing Then cloudDrive.Dispose()
                     End If
                 End If
 
