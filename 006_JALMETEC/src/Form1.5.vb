@@ -47,6 +47,7 @@ es_weiter:
         Else
             diff1 = Len(Form3.locationLocal.Text)
         End If
+        If Len(lo) <= diff1 Then Exit Sub
 
         ' Cut the remembered path one level below the current one. For example, "C:\a\" and
         ' "C:\a\b\c\" give "C:\a\b\".
