@@ -267,11 +267,13 @@ Partial Public Class Form1
         End If
 
         Dim verz = ""
+        Dim verz2 = ""
         Dim count = 0
         For i% = 1 To Len(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
             If Strings.Right(Strings.Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i%), 1) = "\" Then count = count + 1
             If count = 3 Then
                 verz = Strings.Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i%) & tcloud1(0) & "\"
+                verz2 = Strings.Left(My.Computer.FileSystem.SpecialDirectories.MyDocuments, i%) & tcloud2(0) & "\"
                 Exit For
             End If
         Next
@@ -281,7 +283,7 @@ Partial Public Class Form1
             NavCDrv30.Visible = True
         End If
 
-        If System.IO.Directory.Exists(verz) And Len(tcloud2(0)) > 0 And tcloud2(3) = "on" Then
+        If System.IO.Directory.Exists(verz2) And Len(tcloud2(0)) > 0 And tcloud2(3) = "on" Then
             NavCDrv33.Visible = True
         End If
 
