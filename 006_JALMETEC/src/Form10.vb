@@ -8,9 +8,11 @@ Public Class Form10
         On Error Resume Next
 
         ' Dark only if all three channels are under 128, so (100,100,200) doesn't count. isOn is
-        ' never set back to "0" here.
+        ' set back to "0" here when the background is not dark.
         If BackColor.R < 128 And BackColor.G < 128 And BackColor.B < 128 Then
             isOn.Text = "1"
+        Else
+            isOn.Text = "0"
         End If
 
     End Sub
