@@ -67,6 +67,7 @@ Public Class Form6
 
         Dim LVi As Integer
         Dim fcount As Long
+        Dim tmpFile As String
 
         fcount = 0
 
@@ -202,15 +203,22 @@ Public Class Form6
                         mboxbutton = -99
                     End If
                 End If
-                ' Errors from these two lines are discarded by Err.Clear below, so a missing local
-                ' file does not count as a failure; only a failed download does.
-                SetAttr(Form3.locationLocal.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, FileAttribute.Normal)
-                My.Computer.FileSystem.DeleteFile(Form3.locationLocal.Text & Form1.ListView2.SelectedItems.Item(LVi).Text)
+                ' The download goes to a temporary file first and replaces the local file only
+                ' once it has arrived; a missing local file does not count as a failure.
                 Err.Clear()
-                My.Computer.Network.DownloadFile(Form2.ComboBox1.Text & Form3.locationServer.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, Form3.locationLocal.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, Form2.TextBox2.Text, Form2.TextBox4.Text)
+                tmpFile = System.IO.Path.GetTempFileName()
+                My.Computer.FileSystem.DeleteFile(tmpFile)
+                Err.Clear()
+                My.Computer.Network.DownloadFile(Form2.ComboBox1.Text & Form3.locationServer.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, tmpFile, Form2.TextBox2.Text, Form2.TextBox4.Text)
                 If Err.Number > 0 Then
                     Fehler = 1
+                Else
+                    SetAttr(Form3.locationLocal.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, FileAttribute.Normal)
+                    Err.Clear()
+                    My.Computer.FileSystem.MoveFile(tmpFile, Form3.locationLocal.Text & Form1.ListView2.SelectedItems.Item(LVi).Text, True)
+                    If Err.Number > 0 Then Fehler = 1
                 End If
+                My.Computer.FileSystem.DeleteFile(tmpFile)
 11:             ProgressBar1.Value = LVi
                 My.Application.DoEvents()
                 If pause = 1 Then
