@@ -146,6 +146,7 @@ Public Class Form7
                     If My.Computer.FileSystem.DirectoryExists(Form3.locationLocal.Text & Form1.ListView1.SelectedItems(i).Text) Then
                         ' The flags make hidden, system and sub-folder entries count, so a folder
                         ' holding only those is still reported as not empty.
+                        x = 0
                         dateiname = Dir(Form3.locationLocal.Text & Form1.ListView1.SelectedItems(i).Text & "\*.*", vbReadOnly Or vbHidden Or vbSystem Or vbDirectory)
                         Do While dateiname <> ""
                             If dateiname = "." Or dateiname = ".." Then
