@@ -174,6 +174,7 @@ FolderSelection:
                     returnValue5 = MsgBox("Der ausgewählte Ziel-Ordner enthält bereits Dateien. Möchten Sie fortfahren?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
                 End If
                 If returnValue5 = MsgBoxResult.No Then
+                    If Form4.noDriveUpdateCurrent.Text <> "1" Then Timer2.Enabled = True
                     Exit Sub
                 End If
             End If
@@ -229,7 +230,11 @@ FolderSelection:
                 Form12.ShowDialog()
                 Me.Close()
             End If
+            Exit Sub
         End If
+        ' Polling resumes when the form stays open after a rejected start, unless it was off
+        ' because the drive listing is slow.
+        If Form4.noDriveUpdateCurrent.Text <> "1" Then Timer2.Enabled = True
     End Sub
 
     ''' <summary>
