@@ -135,10 +135,10 @@ Public Class Form15
                 For tx_pos2 = Len(duplicateline) To 1 Step -1
                     If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(duplicateline, tx_pos2), 1) = "." Then
                         fname = Microsoft.VisualBasic.Left(duplicateline, tx_pos2 - 1)
-                        If flag_duplicate = 1 Then
+                        If flag_duplicate = 1 AndAlso fname.EndsWith(" (" + Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Str(jav), Microsoft.VisualBasic.Len(Microsoft.VisualBasic.Str(jav)) - 1) + ")") Then
                             ' Cuts the found " (n)" off the end of the base name, so a duplicate
                             ' of "b (3).jpg" is numbered from "b" rather than becoming "b (3)
-                            ' (2)". This assumes the suffix sits directly before the extension.
+                            ' (2)". This is only done when the suffix sits directly before the extension.
                             fname = Microsoft.VisualBasic.Left(fname, Microsoft.VisualBasic.Len(fname) - Microsoft.VisualBasic.Len(" (" + Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Str(jav), Microsoft.VisualBasic.Len(Microsoft.VisualBasic.Str(jav)) - 1) + ")"))
                         End If
                         ext = Microsoft.VisualBasic.Right(duplicateline, Microsoft.VisualBasic.Len(duplicateline) - tx_pos2)
@@ -146,7 +146,7 @@ Public Class Form15
                     End If
                 Next
 
-                If flag_duplicate = 1 Then
+                If flag_duplicate = 1 AndAlso fname.EndsWith(" (" + Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Str(jav), Microsoft.VisualBasic.Len(Microsoft.VisualBasic.Str(jav)) - 1) + ")") Then
                     fname = Microsoft.VisualBasic.Left(fname, Microsoft.VisualBasic.Len(fname) - Microsoft.VisualBasic.Len(" (" + Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Str(jav), Microsoft.VisualBasic.Len(Microsoft.VisualBasic.Str(jav)) - 1) + ")"))
                 Else
                     jav = 2
@@ -276,12 +276,11 @@ gefunden:
                         Else
                             returnval = MsgBox("Sollen alle weiteren Dateien überschrieben werden?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "Datei existiert bereits")
                         End If
-                        If returnval = MsgBoxResult.No Then GoTo 10
                         If returnval = MsgBoxResult.Cancel Then
                             abbruch = 1
                             GoTo 20
                         End If
-                        dateizahl = -99
+                        If returnval <> MsgBoxResult.No Then dateizahl = -99
                     End If
                     ' Clears read-only and similar attributes so the overwrite does not fail on
                     ' them.
@@ -459,6 +458,7 @@ Vergleich_erledigt:
             Else
                 'lösche den gespeicherten SHA256_Verify-Schlüssel
                 DeleteSetting("Operation Center x64 Platform", "Settings", "Copy_SHA256_Check")
+                My.Computer.FileSystem.DeleteFile(WorkDir + "~sha256_verify_" + datePF + ".tmp")
             End If
         Else
             'Prüfung ist nicht angefordert
