@@ -174,6 +174,7 @@ Public Class Form2
                 End If
 
                 If msgAnswer = MsgBoxResult.No Then
+                    response.Close()
                     Exit Sub
                 Else
                     Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -184,6 +185,7 @@ Public Class Form2
 
         End If
 
+        response.Close()
 
         slashes = 0
 
@@ -555,6 +557,7 @@ Public Class Form2
                 End If
             Next
 
+            dis = 0
             If Strings.Right(dis_d, 1) = "/" Then
                 dis = 1
             End If
@@ -599,7 +602,7 @@ Public Class Form2
 
             Else
 
-                i = ende
+                i = ende - 1
                 For m = 0 To endt
                     chkOK = 0
                     chkOK = InStr(1, " " & adrParts(i), disAllowedDir(m), vbTextCompare)
@@ -785,7 +788,7 @@ Public Class Form2
 
                                             If slashes = 4 Then
                                                 rootF = Strings.Left(adr, k)
-                                                s2 = rootF & s2 & "/"
+                                                s2 = rootF & s2
                                                 Exit For
 
                                             End If
@@ -804,7 +807,7 @@ Public Class Form2
 
                                             If slashes = 3 Then
                                                 rootF = Strings.Left(adr, k)
-                                                s2 = rootF & s2 & "/"
+                                                s2 = rootF & s2
                                                 Exit For
 
                                             End If
@@ -823,7 +826,7 @@ Public Class Form2
 
                                             If slashes = 2 Then
                                                 rootF = Strings.Left(adr, k)
-                                                s2 = rootF & s2 & "/"
+                                                s2 = rootF & s2
                                                 Exit For
 
                                             End If
