@@ -836,6 +836,7 @@ Partial Public Class Form3
             ' Exactly 200 iterations run (i from 0 to 199), one for each P control.
             i += 1
         Loop Until i = 200
+        ImagesVisibleUntilCopy = ImagesVisibleUntil
         ' When the file count in Form4.Dateien does not exceed ImagesVisibleUntil, no paging is
         ' offered. The scrollbar is hidden and keyboard focus goes to getKeys.
         If Form4.Dateien.Items.Count <= ImagesVisibleUntil Then
@@ -844,10 +845,9 @@ Partial Public Class Form3
             getKeys.Focus()
         Else
 
-            ' ImagesVisibleUntilCopy still holds the value from the previous pass, because it is
-            ' only updated at the end of this method. Because of that, a size change reaches the
-            ' scrollbar one pass later. Example: copy 14, 100 files and 5 per row give Fix(100 /
-            ' 14) = 7, then 14 * 7 + 14 + 1 - 5 = 108.
+            ' ImagesVisibleUntilCopy already holds this pass's value, set right after the loop,
+            ' so a size change reaches the scrollbar in the same pass. Example: copy 14, 100 files
+            ' and 5 per row give Fix(100 / 14) = 7, then 14 * 7 + 14 + 1 - 5 = 108.
             VScrollBar1.Maximum = Fix(ImagesVisibleUntilCopy * Fix(Form4.Dateien.Items.Count / ImagesVisibleUntilCopy)) + ImagesVisibleUntilCopy + 1 - ImagesPerLine
             ' One page step moves by a whole screen of images (copy + 1, so 15 in the example).
             ' One small step moves by one row.
@@ -864,8 +864,7 @@ Partial Public Class Form3
 
 20:     VScrollBar1_ValueChanged(Me, e)
 
-        ' The copy is saved only after the scrollbar has been set up, so the next pass sizes the
-        ' scrollbar from this pass's visible count.
+        ' The copy keeps this pass's visible count after the scrollbar has been set up.
         ImagesVisibleUntilCopy = ImagesVisibleUntil
     End Sub
 
