@@ -300,7 +300,7 @@ Partial Public Class Form3
             End If
         Next
 20:
-        lccopy = selFileDir & selFileName
+        lccopy = Form4.Dateien.Items(ImagesStart + MarkID).ToString
 
         If ToolStripButton34.Checked Then
             If File.Exists(selFileDir & "Descriptions.oc") Then
