@@ -52,7 +52,9 @@ Partial Public Class Form3
         ' decoded image.
         Dim FS As New FileStream(dn, FileMode.Open, FileAccess.Read)
 
-        Form4.tempField.Image = New Bitmap(Image.FromStream(FS))
+        Dim srcImage As Image = Image.FromStream(FS)
+        Form4.tempField.Image = New Bitmap(srcImage)
+        srcImage.Dispose()
 
         FS.Close()
 
@@ -150,21 +152,26 @@ Partial Public Class Form3
             exifcorr = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", CType(0, String))
         End If
 
+        Err.Clear()
         Dim FS As New FileStream(Form4.Dateien.Items(CType(ImageSelected, Integer)).ToString, FileMode.Open, FileAccess.Read)
 
-        Dim tempbitmap As New Bitmap(Image.FromStream(FS).Width, Image.FromStream(FS).Height)
+        Dim srcImage As Image = Image.FromStream(FS)
+        Dim tempbitmap As New Bitmap(srcImage.Width, srcImage.Height)
 
         ' GIF is not in the orientation list above, so it is always shown unrotated.
         If LCase(Strings.Right(Form4.Dateien.Items(CType(ImageSelected, Integer)).ToString, 4)) = ".gif" Then
             'Code vom Bildbearbeitungsforum angepasst. Was immer es da auch für Probleme geben sollte, hier bekommen wir die besten ergebnisse!
             Using gr As Graphics = Graphics.FromImage(tempbitmap)
-                gr.DrawImage(Image.FromStream(FS), 0, 0, tempbitmap.Width, tempbitmap.Height)
+                gr.DrawImage(srcImage, 0, 0, tempbitmap.Width, tempbitmap.Height)
             End Using
             Form4.tempField.Image = tempbitmap.Clone
         Else
-            Form4.tempField.Image = New Bitmap(Image.FromStream(FS))
+            Form4.tempField.Image = New Bitmap(srcImage)
         End If
         FS.Close()
+        srcImage.Dispose()
+        tempbitmap.Dispose()
+        If Err.Number <> 0 Then Exit Sub
 
         Dim welles As Integer = 1
         If exifcorr = 3 Then
