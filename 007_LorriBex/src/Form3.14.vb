@@ -79,9 +79,9 @@ Partial Public Class Form3
             ' touched either.
             If i_selectimages > ImagesVisibleUntil Then Exit For
             ' ImagesStart + i_selectimages is the index into Form4.Dateien, so position 7 with
-            ' ImagesStart 400 shows item 407. This check ends the pass once that index exceeds
+            ' ImagesStart 400 shows item 407. This check ends the pass once that index reaches
             ' Dateien.Items.Count.
-            If i_selectimages > Form4.Dateien.Items.Count - ImagesStart Then Exit For
+            If i_selectimages >= Form4.Dateien.Items.Count - ImagesStart Then Exit For
 
             ' Holds 0 or 1 and becomes 1 when the file at this position is found in the basket. It
             ' is declared inside the loop with an initializer, so it restarts at 0 for each
