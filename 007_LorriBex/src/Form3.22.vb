@@ -72,6 +72,7 @@ weiter:
                         Using gfx = Graphics.FromImage(bmp)
                             gfx.DrawImage(Form4.tempField.Image, ptsf)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = bmp
                     End If
                     If Asc(utf8.GetString(prop.Value, 0, prop.Len - 1)) = 6 Then
@@ -82,6 +83,7 @@ weiter:
                         Using gfx = Graphics.FromImage(bmp)
                             gfx.DrawImage(Form4.tempField.Image, ptsf)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = bmp
                     End If
                     If Asc(utf8.GetString(prop.Value, 0, prop.Len - 1)) = 8 Or Asc(utf8.GetString(prop.Value, 0, prop.Len - 1)) = 9 Then
@@ -90,6 +92,7 @@ weiter:
                         Using gfx = Graphics.FromImage(bmp)
                             gfx.DrawImage(Form4.tempField.Image, ptsf)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = bmp
                     End If
                 End If
@@ -109,8 +112,8 @@ weiter:
                         ' 200x150.
                         newHeight = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
                     Else
-                        newWidth = thumbnailSize
-                        newHeight = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
+                        newWidth = thumbnailSize / (Form4.tempField.Image.Height / Form4.tempField.Image.Width)
+                        newHeight = thumbnailSize
                     End If
                 End If
                 Dim bmp = New Bitmap(newWidth, newHeight)
@@ -123,6 +126,7 @@ weiter:
                 Form4.tempField.Image.Dispose()
                 Form4.tempField.Image = Form4.Clear.Image.Clone
                 bmp.Save(Form4.Thumbnails.Text & newName, System.Drawing.Imaging.ImageFormat.Png)
+                bmp.Dispose()
                 FileOpen(9, Form4.Thumbnails.Text & newName & ".info", 2)
                 PrintLine(9, FileDateTime(Form4.Dateien.Items(i).ToString))
                 PrintLine(9, Form4.tempField.Image.Width.ToString & "x" & Form4.tempField.Image.Height.ToString)
