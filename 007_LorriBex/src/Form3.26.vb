@@ -532,12 +532,16 @@ Partial Public Class Form3
         With DirectCast(sender, ToolStripSeparator).Bounds
             ' A 30 px pen in the toolbar back color paints over the whole separator first, so only
             ' the custom line below stays visible.
-            g.DrawLine(New System.Drawing.Pen(ToolStrip4.BackColor, 30), .Width \ 2, 0, .Width \ 2, .Bottom)
+            Dim backPen As System.Drawing.Pen = New System.Drawing.Pen(ToolStrip4.BackColor, 30)
+            g.DrawLine(backPen, .Width \ 2, 0, .Width \ 2, .Bottom)
+            backPen.Dispose()
 
             ' This line is drawn 1% of dpiMeasure.Width wide (192 gives 1 px) and runs from 12% to
             ' 76% of the separator height. Alpha is sepIntense. Color.FromArgb throws on a channel
             ' outside 0 to 255, and On Error Resume Next then skips the line, so nothing is drawn.
-            g.DrawLine(New System.Drawing.Pen(Color.FromArgb(sepIntense, colorR0, colorG0, colorB0), CSng(Fix(My.Forms.Form4.dpiMeasure.Width * 0.01))), CSng(.Width \ 2), CSng(.Bottom * 0.12), CSng(.Width \ 2), CSng(.Bottom * 0.76))
+            Dim linePen As System.Drawing.Pen = New System.Drawing.Pen(Color.FromArgb(sepIntense, colorR0, colorG0, colorB0), CSng(Fix(My.Forms.Form4.dpiMeasure.Width * 0.01)))
+            g.DrawLine(linePen, CSng(.Width \ 2), CSng(.Bottom * 0.12), CSng(.Width \ 2), CSng(.Bottom * 0.76))
+            If linePen IsNot Nothing Then linePen.Dispose()
         End With
 
     End Sub
@@ -549,9 +553,13 @@ Partial Public Class Form3
         Dim colorB0 As String = GetSetting("Operation Center x64 Platform", "Settings", "gui_colorB0", "42")
         Dim g As System.Drawing.Graphics = e.Graphics
         With DirectCast(sender, ToolStripSeparator).Bounds
-            g.DrawLine(New System.Drawing.Pen(ToolStrip4.BackColor, 30), .Width \ 2, 0, .Width \ 2, .Bottom)
+            Dim backPen As System.Drawing.Pen = New System.Drawing.Pen(ToolStrip4.BackColor, 30)
+            g.DrawLine(backPen, .Width \ 2, 0, .Width \ 2, .Bottom)
+            backPen.Dispose()
 
-            g.DrawLine(New System.Drawing.Pen(Color.FromArgb(sepIntense, colorR0, colorG0, colorB0), CSng(Fix(My.Forms.Form4.dpiMeasure.Width * 0.01))), CSng(.Width \ 2), CSng(.Bottom * 0.12), CSng(.Width \ 2), CSng(.Bottom * 0.76))
+            Dim linePen As System.Drawing.Pen = New System.Drawing.Pen(Color.FromArgb(sepIntense, colorR0, colorG0, colorB0), CSng(Fix(My.Forms.Form4.dpiMeasure.Width * 0.01)))
+            g.DrawLine(linePen, CSng(.Width \ 2), CSng(.Bottom * 0.12), CSng(.Width \ 2), CSng(.Bottom * 0.76))
+            If linePen IsNot Nothing Then linePen.Dispose()
         End With
 
 
