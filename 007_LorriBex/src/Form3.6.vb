@@ -254,7 +254,7 @@ Partial Public Class Form3
 
         ' A command-line argument is taken as the folder to open. Any folder that does not exist
         ' falls back to the example images.
-        If Command() = "" Then Form4.Location.Text = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Dir", My.Application.Info.DirectoryPath & "\Example Images\") Else Form4.Location.Text = Command()
+        If Command() = "" Then Form4.Location.Text = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Dir", My.Application.Info.DirectoryPath & "\Example Images\") Else Form4.Location.Text = Command().Trim().Trim(Chr(34))
         If Directory.Exists(Form4.Location.Text) = False Then
             Form4.Location.Text = My.Application.Info.DirectoryPath & "\Example Images\"
         End If
