@@ -1,6 +1,8 @@
 Partial Public Class Form3
     Inherits System.Windows.Forms.Form
 
+    Private scaledIcons As New List(Of Image)
+
     ''' <summary>
     ''' Reads the saved theme from the VB settings store and colours this window. Every value falls
     ''' back to its default when the key is missing. Calling it again repeats the same steps from
@@ -89,6 +91,10 @@ Partial Public Class Form3
             ToolStripButton19.Image = Form4.Layout_inv.Image
             ToolStripButton32.Image = Form4.icon2_inv.Image
             ToolStripButton43.Image = Form4.icon8_inv.Image
+            For Each oldIcon As Image In scaledIcons
+                oldIcon.Dispose()
+            Next
+            scaledIcons.Clear()
 
 
             Dim size As Integer = ToolStrip4.Height
@@ -99,16 +105,19 @@ Partial Public Class Form3
             ' image raises an error and leaves the button as it is.
             Dim img2 As Image = New Bitmap(img, CInt(Fix(size * 0.53 * ratio)), CInt(Fix(size * 0.53)))
             ToolStripButton19.Image = img2
+            scaledIcons.Add(img2)
 
             img = ToolStripButton32.Image
             ratio = img.Width / img.Height
             img2 = New Bitmap(img, CInt(Fix(size * 0.53 * ratio)), CInt(Fix(size * 0.53)))
             ToolStripButton32.Image = img2
+            scaledIcons.Add(img2)
 
             img = ToolStripButton43.Image
             ratio = img.Width / img.Height
             img2 = New Bitmap(img, CInt(Fix(size * 0.53 * ratio)), CInt(Fix(size * 0.53)))
             ToolStripButton43.Image = img2
+            scaledIcons.Add(img2)
         End If
         ' Only these five designs assign sepIntense. Any other design leaves whatever value it
         ' held before.
