@@ -357,6 +357,7 @@ neu:
                         Using g As Graphics = Graphics.FromImage(img)
                             g.DrawImage(Form4.tempField.Image, ma)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = img
                     End If
                     ' Value 6 gives a quarter turn clockwise into an H x W bitmap. The top-left
@@ -370,6 +371,7 @@ neu:
                         Using g As Graphics = Graphics.FromImage(img)
                             g.DrawImage(Form4.tempField.Image, ma)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = img
                     End If
                     ' Values 8 and 9 both give a quarter turn counter-clockwise into an H x W
@@ -383,14 +385,15 @@ neu:
                         Using g As Graphics = Graphics.FromImage(img)
                             g.DrawImage(Form4.tempField.Image, ma)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = img
                     End If
                 End If
             Next objItem
 
             ' An image no larger than thumbnailSize in both directions keeps its own size.
-            ' Otherwise the width becomes thumbnailSize and the height is thumbnailSize divided by
-            ' the width/height ratio. A 4000x3000 image with thumbnailSize 200 gives 200 / 1.333 =
+            ' Otherwise the longer side becomes thumbnailSize and the other side is thumbnailSize
+            ' divided by the longer/shorter ratio. A 4000x3000 image with thumbnailSize 200 gives 200 / 1.333 =
             ' 150. The Double result is rounded when it is stored in the Integer.
             Dim newWidth As Integer = Form4.tempField.Image.Width
             Dim newHeight As Integer = Form4.tempField.Image.Height
@@ -399,8 +402,8 @@ neu:
                     newWidth = thumbnailSize
                     newHeight = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
                 Else
-                    newWidth = thumbnailSize
-                    newHeight = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
+                    newHeight = thumbnailSize
+                    newWidth = thumbnailSize / (Form4.tempField.Image.Height / Form4.tempField.Image.Width)
                 End If
             End If
 
@@ -440,6 +443,7 @@ weiter1:
             k = Form4.tempField.Image.Width.ToString & "x" & Form4.tempField.Image.Height.ToString
 
             ' From here on, tempField holds the thumbnail, which the slot receives below.
+            Form4.tempField.Image.Dispose()
             Form4.tempField.Image = thumbnail
 
 weiter:
