@@ -196,7 +196,7 @@ Public Class Form31
 
     Private Sub TreeView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeView1.KeyDown
         On Error Resume Next
-        If e.KeyCode = Keys.Add And TreeView1.SelectedNode.IsExpanded Then
+        If e.KeyCode = Keys.Add AndAlso TreeView1.SelectedNode IsNot Nothing AndAlso TreeView1.SelectedNode.IsExpanded Then
             cancelAction = 1
         End If
         If e.KeyCode = Keys.Space Then
@@ -211,6 +211,22 @@ Public Class Form31
 
         Me.BackColor = Form3.Panel9.BackColor
         TreeView1.BackColor = Form3.Panel9.BackColor
+        Dim design$ = GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau")
+        Dim borders$ = GetSetting("Operation Center x64 Platform", "Settings", "No_Blue_Borders", CStr(0))
+        If design = "Schwarz" Then
+            If borders = 3 Then TreeView1.ForeColor = Color.FromArgb(255, 255, 255)
+            If borders = 2 Then TreeView1.ForeColor = Color.FromArgb(26, 244, 74)
+            If borders = 1 Then TreeView1.ForeColor = Color.FromArgb(255, 167, 45)
+            If borders = 0 Then TreeView1.ForeColor = Color.FromArgb(55, 141, 255)
+        ElseIf design = "Dunkelgrau" Or design = "Dunkelblau" Then
+            If borders = 1 Then
+                TreeView1.ForeColor = Color.White
+            Else
+                TreeView1.ForeColor = Color.FromArgb(248, 248, 255)
+            End If
+        Else
+            TreeView1.ForeColor = Color.Black
+        End If
         oldDesign = GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau")
     End Sub
 
