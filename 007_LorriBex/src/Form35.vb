@@ -343,6 +343,8 @@ nextFileFFI:
 
                     My.Computer.FileSystem.CopyFile(Form4.Thumbnails.Text + "\descrip.tmp", verz + "Descriptions.oc", True)
 
+                    IO.File.SetAttributes(verz + "Descriptions.oc", IO.FileAttributes.Hidden)
+
                 End If
 
             End If
