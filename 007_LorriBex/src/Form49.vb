@@ -23,7 +23,7 @@ Public Class Form49
             DeleteSetting("Operation Center x64 Platform", "Settings", "Neuer_Ordner_Wechseln_zu")
         End If
 
-        If Strings.Left(TextBox1.Text, 1) = "\" Then
+        If TextBox1.Text = "" Or Strings.Left(TextBox1.Text, 1) = "\" Then
             If Form4.lang.Text = "1" Then
                 MsgBox("Invalid specification.", MsgBoxStyle.Critical, "New Folder")
             Else
