@@ -46,7 +46,7 @@ Public Class Form5
             Else
 
                 If e.X > Me.Width * 0.92 Then
-                    If bildPos >= Form4.Dateien.Items.Count Then Exit Sub
+                    If bildPos >= IIf(Form4.Sammelkorb_work.Items.Count > 1, Form4.Sammelkorb_work.Items.Count, Form4.Dateien.Items.Count) Then Exit Sub
                     NextImage()
                     Me.Cursor = Cursors.Arrow
                 Else
@@ -110,7 +110,7 @@ Public Class Form5
 
         End If
         If e.KeyCode = Keys.Right Then
-            If bildPos >= Form4.Dateien.Items.Count Then Exit Sub
+            If bildPos >= IIf(Form4.Sammelkorb_work.Items.Count > 1, Form4.Sammelkorb_work.Items.Count, Form4.Dateien.Items.Count) Then Exit Sub
             NextImage()
 
         End If
@@ -187,8 +187,13 @@ Public Class Form5
             ' The file is read through a stream that is closed right after loading, so no handle
             ' on the file stays open while the photo is shown.
             Dim M1 As New IO.FileStream(curfile1, IO.FileMode.Open, IO.FileAccess.Read)
-        Form4.tempField.Image = Image.FromStream(M1)
+        Dim loadedImage As Image = Image.FromStream(M1)
+        Dim oldTemp As Image = Form4.tempField.Image
+        Form4.tempField.Image = New Bitmap(loadedImage)
+        loadedImage.Dispose()
         M1.Close()
+        If oldTemp IsNot Nothing AndAlso oldTemp IsNot Form4.tempField.Image Then oldTemp.Dispose()
+        Dim oldShown As Image = PictureBox1.Image
             Dim redrawindicator = 1
             If myResult = 3 Then
                 ' Value 3 puts the upper-left, upper-right and lower-left corners at (W,H), (0,H)
@@ -242,6 +247,7 @@ Public Class Form5
             PictureBox1.Image = Form4.tempField.Image.Clone
 
             End If
+        If oldShown IsNot Nothing AndAlso oldShown IsNot PictureBox1.Image AndAlso oldShown IsNot Form4.Clear.Image Then oldShown.Dispose()
             ' bildPos advances even when reading failed, because errors resume at the next line.
             bildPos = bildPos + 1
 
@@ -285,11 +291,11 @@ Public Class Form5
             Exit Sub
         End If
         If e.X < Me.Width * 0.08 Then
-            If bildPos < 2 Then Exit Sub
+            If bildPos < 2 Then GoTo 5
             Me.Cursor = Cursors.PanWest
         Else
             If e.X > Me.Width * 0.92 Then
-                If bildPos >= Form4.Dateien.Items.Count Then Exit Sub
+                If bildPos >= IIf(Form4.Sammelkorb_work.Items.Count > 1, Form4.Sammelkorb_work.Items.Count, Form4.Dateien.Items.Count) Then GoTo 5
                 Me.Cursor = Cursors.PanEast
             Else
                 Me.Cursor = Cursors.Arrow
@@ -372,7 +378,10 @@ Public Class Form5
     Public Sub closeMe()
         On Error Resume Next
         PictureBox1.Image = Form4.Clear.Image
-        Cursor.Show()
+        If isMouseVisible = 0 Then
+            Cursor.Show()
+            isMouseVisible = 1
+        End If
         Form3.Show()
         If fileDeleted = 1 Then
             Form3.EinlesenLokal()
