@@ -109,9 +109,12 @@ Public Class Form6
         Dim s As String = ""
         Dim i As Integer
 
-        For i = Len(TextBox1.Text) To 1 Step -1
-            If Microsoft.VisualBasic.Strings.Right(Microsoft.VisualBasic.Strings.Left(TextBox1.Text, i), 1) = "/" Then
-                s = Microsoft.VisualBasic.Strings.Right(TextBox1.Text, Len(TextBox1.Text) - i)
+        Dim u As String = TextBox1.Text
+        If InStr(u, "?") > 0 Then u = Microsoft.VisualBasic.Strings.Left(u, InStr(u, "?") - 1)
+
+        For i = Len(u) To 1 Step -1
+            If Microsoft.VisualBasic.Strings.Right(Microsoft.VisualBasic.Strings.Left(u, i), 1) = "/" Then
+                s = Microsoft.VisualBasic.Strings.Right(u, Len(u) - i)
                 Exit For
             End If
         Next
@@ -217,10 +220,11 @@ Public Class Form6
                     t = 20000
                 End If
 
+                Err.Clear()
                 My.Computer.Network.DownloadFile(TextBox1.Text, TextBox2.Text & s, "", "", False, t, True)
-                ' Under On Error Resume Next a failed download raises nothing, so a missing target
-                ' file is the only failure signal here.
-                If My.Computer.FileSystem.FileExists(TextBox2.Text & s) = False Then
+                ' Under On Error Resume Next a failed download raises nothing, so the error number
+                ' and a missing target file are the failure signals here.
+                If Err.Number <> 0 Or My.Computer.FileSystem.FileExists(TextBox2.Text & s) = False Then
                     If Form4.lang.Text = "1" Then 'Sprache ist Englisch
                         MsgBox("The photo could not be imported.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Me.Text)
                     Else
