@@ -238,6 +238,7 @@ Partial Public Class Form1
         If playDragLeaveSound = 1 Then
             If Form2.Fenster.Text = "2" Then
                 Call dragLeavingSound()
+                playDragLeaveSound = 0
             Else
                 playDragLeaveSound = 0
             End If
