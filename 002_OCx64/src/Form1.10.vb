@@ -601,7 +601,7 @@ StartPreview:
 
                 Form2.TempField.Image = tempImage.Clone
             Else
-                Form2.TempField.Image = Image.FromStream(fs)
+                Form2.TempField.Image = New Bitmap(Image.FromStream(fs))
             End If
 
             fs.Close()
