@@ -376,6 +376,24 @@ Public Class OCx64Tests
         Assert.NotNull(Started("OCEdit.exe", dir & "read.txt/v"))
     End Sub
 
+    ' A file that does not decode opens no viewer, rather than the previous picture under its name.
+    <Fact>
+    Public Sub Viewing_an_image_opens_the_viewer_and_a_broken_one_none()
+        Dim dir = Folder("broken.bmp")
+        Using b As New Bitmap(30, 20)
+            b.Save(dir.Replace("\", "/") & "good.bmp", Imaging.ImageFormat.Bmp)
+        End Using
+        Dim shown As New List(Of String)
+        Using OnForm(Of Form47)(Sub(d)
+                                    shown.Add(d.Text.Split(" "c)(0) & " " & d.PictureBox1.Image.Width)
+                                    d.Close()
+                                End Sub)
+            MainForm().Betrachten(dir & "good.bmp")
+            MainForm().Betrachten(dir & "broken.bmp")
+        End Using
+        Assert.Equal({"good.bmp 30"}, shown)
+    End Sub
+
     ' --- X-07 copy, X-08 delete, X-09 secure delete ---
 
     <Fact>
