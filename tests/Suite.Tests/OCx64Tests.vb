@@ -556,6 +556,23 @@ Public Class OCx64Tests
         Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/services"))
     End Sub
 
+    ' The converted docx replaces a ~print.rtf left from an earlier print.
+    <Fact>
+    Public Sub Printing_a_docx_hands_its_converted_text_to_Ext_services()
+        Dim dir = Folder()
+        Using z = IO.Compression.ZipFile.Open(dir & "d.docx", IO.Compression.ZipArchiveMode.Create)
+            Using w As New StreamWriter(z.CreateEntry("word/document.xml").Open())
+                w.Write("<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>docx words</w:t></w:r></w:p></w:body></w:document>")
+            End Using
+        End Using
+        Dim f = MainForm()
+        File.WriteAllText(Res.WorkDir.Text & "~print.rtf", "{\rtf1 earlier print}")
+        Pane(1, dir, "d.docx")
+        f.Drucken()
+        Assert.Contains("docx words", File.ReadAllText(Res.WorkDir.Text & "~print.rtf"))
+        Assert.NotNull(Started("OC-all-CPUs-Ext.exe", "/services"))
+    End Sub
+
     <Fact>
     Public Sub The_ASCII_table_starts_Ext_with_its_switch()
         Dim f = MainForm()
