@@ -721,6 +721,17 @@ Public Class OCx64Tests
         Assert.NotNull(Started("rundll32.exe", "appwiz.cpl,NewLinkHere", dir & "newlink.tmp"))
     End Sub
 
+    ' A file that does not decode leaves the wallpaper handed over before.
+    <Fact>
+    Public Sub Wallpaper_from_a_file_that_does_not_decode_keeps_the_last_one()
+        Dim dir = Folder("broken.bmp")
+        Dim f = MainForm()
+        File.WriteAllText(Res.WorkDir.Text & "Operation Center Wallpaper.png", "last wallpaper")
+        Pane(1, dir, "broken.bmp")
+        f.taskselExec("Als Desktophintergrund")
+        Assert.True(File.Exists(Res.WorkDir.Text & "Operation Center Wallpaper.png"))
+    End Sub
+
     <Fact>
     Public Sub A_description_is_saved_beside_the_file()
         Dim dir = Folder("desc.txt")
