@@ -607,13 +607,14 @@ Partial Public Class Form1
 
         If catAvailable = 1 Then
             Dim Current_Line As String
+            Err.Clear()
             If LCase(Form2.Fenster.Text) = "2" Then
                 ' File number 1 is fixed, so no other file may be open as #1 while this runs.
                 FileOpen(1, Form2.Location_b.Text & "Categorization.oc", OpenMode.Input)
             Else
                 FileOpen(1, Form2.Location.Text & "Categorization.oc", OpenMode.Input)
             End If
-            Do Until EOF(1)
+            Do Until Err.Number <> 0 OrElse EOF(1)
                 Current_Line = LineInput(1)
                 If LCase(Form2.Fenster.Text) = "2" Then
                     For i As Integer = 0 To ListView2.Items.Count() - 1
