@@ -83,10 +83,11 @@ Partial Public Class Form1
             loc = Form2.Location.Text
         End If
 
+        Err.Clear()
         FileOpen(1, loc & "Categorization.oc", OpenMode.Input)
 
         Dim a As String
-        While EOF(1) = False
+        While Err.Number = 0 AndAlso EOF(1) = False
             a = LineInput(1)
             ' Each line is a name plus one trailing character, which is dropped before the check;
             ' "Notes.txtX" checks "Notes.txt".
@@ -103,7 +104,7 @@ Partial Public Class Form1
         If q = 1 Then
             FileOpen(1, loc & "Categorization.oc", OpenMode.Input)
             FileOpen(2, loc & "Categorization.oc_", OpenMode.Output)
-            While EOF(1) = False
+            While Err.Number = 0 AndAlso EOF(1) = False
                 a = LineInput(1)
                 If File.Exists(loc & Strings.Left(a, Len(a) - 1)) Or Directory.Exists(loc & Strings.Left(a, Len(a) - 1)) = True Then
                     PrintLine(2, a)
