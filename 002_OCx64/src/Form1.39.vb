@@ -379,11 +379,13 @@ Partial Public Class Form1
         Dim K As Integer
 
         If katExists = 1 Then
+            Err.Clear()
             If Form2.Fenster.Text = "2" Then
                 FileOpen(1, Form2.Location_b.Text & "Categorization.oc", OpenMode.Input)
             Else
                 FileOpen(1, Form2.Location.Text & "Categorization.oc", OpenMode.Input)
             End If
+            If Err.Number <> 0 Then Exit Sub
             ' Each line holds an entry name plus a one-letter category suffix. The suffix is cut
             ' off before the existence check, so entries whose file or folder no longer exists are
             ' dropped from the rewritten list.
