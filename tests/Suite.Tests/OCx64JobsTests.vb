@@ -192,6 +192,19 @@ Public Class OCx64JobsTests
     End Sub
 
     <Fact>
+    Public Sub A_locked_category_list_stops_neither_the_listing_nor_a_new_category()
+        Dim dir = Folder("a.txt")
+        Dim list = dir.Replace("\", "/") & "Categorization.oc"
+        File.WriteAllText(list, "a.txtr" & vbCrLf)
+        Dim f = MainForm()
+        Using lock As New FileStream(list, FileMode.Open, FileAccess.ReadWrite, FileShare.None), answer = AnswerMsgBoxes(DialogResult.OK)
+            Assert.Contains("a.txt", Pane(dir, "a.txt").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            f.setKateg("g")
+        End Using
+        Assert.Equal("a.txtr", File.ReadAllText(list).Trim())
+    End Sub
+
+    <Fact>
     Public Sub Duplicate_makes_a_second_copy_beside_the_file()
         Dim dir = Folder("d.txt")
         Dim f = MainForm()
