@@ -525,6 +525,11 @@ Public Class OCx64Tests
             f.ToolStripButton23.PerformClick()
         End Using
         Assert.Equal("g1.txt", Assert.Single(lv.SelectedItems.Cast(Of ListViewItem)()).Text)
+        ' Same extension: a name that ends in a dot has none, so nothing else is selected.
+        lv = Pane(1, Folder("e1.", "e2."), "e1.")
+        f.ToolStripButton36.Enabled = True
+        f.ToolStripButton36.PerformClick()
+        Assert.Equal("e1.", Assert.Single(lv.SelectedItems.Cast(Of ListViewItem)()).Text)
     End Sub
 
     <Fact>
