@@ -74,6 +74,7 @@ Public Class Form19
                     ' The algorithm is chosen by the window title. initForm always sets an MD5
                     ' title, so a caller wanting SHA-256 must set Me.Text to exactly "SHA256
                     ' zeigen" or "Show SHA256" after initForm and before this tick.
+                    Form2.SHA256_MD5.Text = "00"
                     If Me.Text = "SHA256 zeigen" Or Me.Text = "Show SHA256" Then
                         Call Form2.CalculateSHA256(Form2.Location_b.Text & Form1.ListView2.SelectedItems.Item(i).Text)
                     Else
@@ -109,6 +110,7 @@ Public Class Form19
 
                 Else
 
+                    Form2.SHA256_MD5.Text = "00"
                     If Me.Text = "SHA256 zeigen" Or Me.Text = "Show SHA256" Then
                         Call Form2.CalculateSHA256(Form2.Location.Text & Form1.ListView1.SelectedItems.Item(i).Text)
                     Else
