@@ -290,7 +290,7 @@ Public Class Form54
             CheckBox2.Checked = True
             CheckBox1.Checked = True
             SaveSetting("Operation Center x64 Platform", "Settings", "Allow_Single_Selection", 1)
-            SaveSetting("Operation Center x64 Platform", "Settings", "Font_Size", 12)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Font_Size", 14)
             Form1.setFontArt(14)
             SaveSetting("Operation Center x64 Platform", "Settings", "Preview_Width", 0.2)
             Form1.resizing(2)
