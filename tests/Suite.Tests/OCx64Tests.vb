@@ -739,9 +739,12 @@ Public Class OCx64Tests
 
     <Fact>
     Public Sub A_description_is_saved_beside_the_file()
-        Dim dir = Folder("desc.txt")
+        Dim dir = Folder("desc.txt", "gone.txt")
+        File.WriteAllText(dir & "Descriptions.oc", "gone.txt" & vbCrLf & "old words" & vbCrLf)
         Dim f = MainForm()
         Pane(1, dir, "desc.txt")
+        ' A file deleted elsewhere after the listing: its entry, the list's last, must not cost the list.
+        File.Delete(dir & "gone.txt")
         Using OnForm(Of Form24)(Sub(d)
                                     d.TextBox1.Text = "my words"
                                     d.Button1.PerformClick()
@@ -750,6 +753,7 @@ Public Class OCx64Tests
         End Using
         Assert.Contains("my words", File.ReadAllText(dir & "Descriptions.oc"))
         Assert.Equal("my words", f.getDescrFromFile(dir, "desc.txt"))
+        Assert.Equal("old words", f.getDescrFromFile(dir, "gone.txt"))
     End Sub
 
     <Fact>
