@@ -224,6 +224,21 @@ Public Class OCx64FormsTests
     End Sub
 
     <Fact>
+    Public Sub Form18_reports_files_it_cannot_read_instead_of_no_differences()
+        OnUi(Sub()
+                 Dim d = NewDir()
+                 Pane(d)
+                 OC.Form18.TextBox1.Text = d & "missing1.bin"
+                 OC.Form18.TextBox2.Text = d & "missing2.bin"
+                 OC.Form18.initForm()
+                 OC.Form18.Show()
+                 OC.Form18.Button4.PerformClick()
+                 Assert.Equal({"OK Dateien vergleichen"}, seen)
+                 Assert.DoesNotContain("keine Unterschiede", OC.Form18.TextBox3.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Form22_starts_the_selected_file_with_the_typed_parameters()
         OnUi(Sub()
                  Dim d = NewDir()
