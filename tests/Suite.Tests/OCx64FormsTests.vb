@@ -239,6 +239,20 @@ Public Class OCx64FormsTests
     End Sub
 
     <Fact>
+    Public Sub Form20_reports_a_missing_destination_folder_and_the_program_keeps_running()
+        OnUi(Sub()
+                 Pane(NewDir())
+                 OC.Form20.initForm()
+                 OC.Form20.Show()
+                 OC.Form20.ListBox1.SelectedIndex = 0
+                 OC.Form20.TextBox1.Text = NewDir() & "missing/"
+                 OC.Form20.Button1.PerformClick()
+                 ' Its message, where the program used to quit.
+                 Assert.Equal({"OK Laufwerk kopieren"}, seen)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Form22_starts_the_selected_file_with_the_typed_parameters()
         OnUi(Sub()
                  Dim d = NewDir()
