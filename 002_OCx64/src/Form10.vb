@@ -8,7 +8,9 @@ Public Class Form10
         On Error Resume Next
         abbruch = 0
         Button1.Enabled = True
-        Boxshot.Image = System.Drawing.Image.FromFile(FileIO.SpecialDirectories.MyDocuments + "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package")
+        Dim img As Image = System.Drawing.Image.FromFile(FileIO.SpecialDirectories.MyDocuments + "\Operation Center x64 Platform\User\OC2025-all-CPUs-Package")
+        Boxshot.Image = New Bitmap(img)
+        img.Dispose()
         If Form2.lang.Text = "1" Then
             Me.Text = "Check for Updates"
             Label1.Text = "Contacting the update server..."
