@@ -65,6 +65,8 @@ Public Class OCx64ExtToolsTests
         Assert.Equal("", GetSetting(App, "Settings", "ASCII_Fav_65"))
         Raise(f.Button1, "OnKeyDown", New KeyEventArgs(Keys.B))
         Assert.Equal("ASCII-Code der gedrückten Taste: 66", f.Label3.Text)
+        Raise(f.Button1, "OnKeyPress", New KeyPressEventArgs("b"c))
+        Assert.Equal("ASCII-Code der gedrückten Taste: 98", f.Label3.Text)
         Assert.True(f.Panel2.Visible)
         f.Dispose()
     End Sub
