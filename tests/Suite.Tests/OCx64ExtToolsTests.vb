@@ -71,15 +71,15 @@ Public Class OCx64ExtToolsTests
         f.Dispose()
     End Sub
 
-    ' Saves through the editor's own "save as", filling in the file dialog and the JPEG quality dialog.
-    Private Shared Sub SaveAs(f As OCx64Ext.Form29, name As String)
+    ' Saves through the editor's own "save as", filling in the file dialog and the JPEG quality dialog (or cancelling it).
+    Private Shared Sub SaveAs(f As OCx64Ext.Form29, name As String, Optional cancelJpeg As Boolean = False)
         Dim fd = GetType(FileDialog)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                Dim q = OCx64Ext.My.MyProject.Forms.Form23
                                If q.Visible Then
                                    q.TrackBar1.Value = 70
-                                   q.Button1.PerformClick()
+                                   If cancelJpeg Then q.Button2.PerformClick() Else q.Button1.PerformClick()
                                    Exit Sub
                                End If
                                Dim combo = CType(fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.SaveFileDialog1), ComboBox)
@@ -143,6 +143,9 @@ Public Class OCx64ExtToolsTests
         Using saved As New Bitmap(Path.Combine(dir, "pic.jpg"))
             Assert.Equal(New Size(40, 20), saved.Size)
         End Using
+        ' Cancelling the quality dialog over the existing JPEG leaves it under its name.
+        SaveAs(f, Path.Combine(dir, "pic.jpg"), True)
+        Assert.True(IO.File.Exists(Path.Combine(dir, "pic.jpg")))
         f.Dispose()
     End Sub
 
