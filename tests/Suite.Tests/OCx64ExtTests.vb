@@ -362,6 +362,11 @@ Public Class OCx64ExtTests
                 Assert.Equal(New Size(40, 30), b.Size)
             End Using
         End Using
+        ' Cancel in the mass-capture settings goes back to the capture window.
+        Ext.Form17.Show()
+        Ext.Form21.Show()
+        Invoke(Ext.Form21, "Button2_Click", Ext.Form21, EventArgs.Empty)
+        Assert.True(Ext.Form17.Visible)
     End Sub
 
     <Fact>
