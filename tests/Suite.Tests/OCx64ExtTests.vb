@@ -528,6 +528,24 @@ Public Class OCx64ExtTests
     End Sub
 
     <Fact>
+    Public Sub Picture_editor_preview_keeps_a_tall_pictures_shape_and_saturation_keeps_grey()
+        Dim grey As New Bitmap(100, 1000)
+        Using g = Graphics.FromImage(grey)
+            g.Clear(Color.FromArgb(100, 100, 100))
+        End Using
+        Dim f = Ext.Form29
+        f.PictureBox1.Image = grey : f.PictureBox2.Image = New Bitmap(grey) : f.PictureBox3.Image = New Bitmap(grey)
+        f.Show()
+        f.Button7.PerformClick()
+        Assert.Equal(New Size(900, 90), f.PictureBox1.Image.Size)
+        f.Button12.PerformClick()
+        f.ListBox1.SelectedItem = "Sättigung erhöhen"
+        Dim px = DirectCast(f.PictureBox1.Image, Bitmap).GetPixel(5, 5)
+        ' Grey stays grey, up to the rounding of the matrix.
+        Assert.All({px.R, px.G, px.B}, Sub(c) Assert.InRange(CInt(c), 99, 101))
+    End Sub
+
+    <Fact>
     Public Sub Correction_stamp_copies_the_shift_clicked_source_to_the_click_point()
         Dim img As New Bitmap(100, 100)
         Using g = Graphics.FromImage(img)
