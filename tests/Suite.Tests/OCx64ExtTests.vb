@@ -846,5 +846,17 @@ Public Class OCx64ExtTests
         Assert.StartsWith("Name;Gr", lines(0))
         Assert.Equal({d & "a.txt;3;", d & "b.txt;5;"}, lines.Skip(1).ToArray())
         Assert.Equal("1", GetSetting(App, "Settings", "Export_Col2"))
+        ' A folder given without its closing separator gets one before the filter is added.
+        SaveSetting(App, "Timestamp", "export", "")
+        SaveSetting(App, "Settings", "Export_Pfad", d.TrimEnd("/"c))
+        f = New OCx64Ext.Form54
+        f.initForm()
+        f.TextBox2.Text = "*.txt"
+        f.ComboBox1.SelectedIndex = 0
+        f.CheckBox3.Checked = True
+        Using save = AnswerSaveDialog(f.SaveFileDialog1, csv), answer = AnswerMsgBoxes(DialogResult.No)
+            RunUntilExit(Sub() Invoke(f, "LinkLabel2_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left)))
+        End Using
+        Assert.Equal({d.TrimEnd("/"c) & "\a.txt;3;", d.TrimEnd("/"c) & "\b.txt;5;"}, File.ReadAllLines(csv).Skip(1).ToArray())
     End Sub
 End Class
