@@ -111,7 +111,7 @@ Partial Public Class Form1
         End If
 
         dritte = New IO.FileStream(WorkDir & "VELLETEC.data", IO.FileMode.Open, IO.FileAccess.Read)
-        Panel4.BackgroundImage = Image.FromStream(dritte)
+        Panel4.BackgroundImage = New Bitmap(Image.FromStream(dritte))
         dritte.Close()
 
 very_short_timeout:
