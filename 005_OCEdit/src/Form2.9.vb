@@ -69,7 +69,7 @@ Partial Public Class Form2
                 If Err.Number > 0 Then
                     hasError = 1
                 End If
-                If Strings.Right(Command(), 2) = "/v" Then
+                If LCase(Strings.Right(Command(), 2)) = "/v" Then
                     RichTextBox1.ReadOnly = True
                 End If
                 If docXMLError = 1 Then
@@ -96,7 +96,7 @@ Partial Public Class Form2
                 If Err.Number > 0 Then
                     hasError = 1
                 End If
-                If Strings.Right(Command(), 2) = "/v" Then
+                If LCase(Strings.Right(Command(), 2)) = "/v" Then
                     RichTextBox1.ReadOnly = True
                 End If
             Else
@@ -128,7 +128,7 @@ Partial Public Class Form2
                     ' it. Setting SelectionLength to 0 then removes the selection.
                     RichTextBox1.SelectAll()
                     RichTextBox1.Font = New Font(RichTextBox1.Font.Name, (SeitenbreiteBegrenzenToolStripMenuItem.Font.Size + 1))
-                    If Strings.Right(Command(), 2) = "/v" Then
+                    If LCase(Strings.Right(Command(), 2)) = "/v" Then
                         RichTextBox1.SelectionIndent = 76
                         RichTextBox1.SelectionRightIndent = 76
                     End If
