@@ -603,15 +603,15 @@ Partial Public Class Form2
             ' whole text.
             If n = 0 Then
                 If CheckBox2.Checked Then
-                    g1 = InStr(1, "    " & RichTextBox1.Text, TextBox1.Text, CompareMethod.Binary)
+                    g1 = InStr(1, RichTextBox1.Text, TextBox1.Text, CompareMethod.Binary)
                 Else
                     ' Lowercasing both sides with Binary comparison makes the match ignore case.
-                    g1 = InStr(1, "    " & LCase(RichTextBox1.Text), LCase(TextBox1.Text), CompareMethod.Binary)
+                    g1 = InStr(1, LCase(RichTextBox1.Text), LCase(TextBox1.Text), CompareMethod.Binary)
                 End If
                 If g1 = 0 Then GoTo 15
-                ' Example: text "abc", search "b". The padded text "    abc" gives InStr 6, and 6
-                ' - 5 = index 1. That is 4 for the padding plus 1 for 1-based to 0-based.
-                RichTextBox1.SelectionStart = g1 - 5
+                ' Example: text "abc", search "b". InStr gives 2, and 2 - 1 = index 1, from 1-based
+                ' to 0-based.
+                RichTextBox1.SelectionStart = g1 - 1
                 RichTextBox1.SelectionLength = Len(TextBox1.Text)
             Else
                 If CheckBox2.Checked Then
