@@ -606,7 +606,9 @@ Tryagain:
                     ' Case-insensitive search lowercases both sides and then compares binary.
                     findTXTPos = InStrRev("    " & LCase(RichTextBox1.Text), LCase(TextBox1.Text), 1, vbBinaryCompare)
                 End If
-                If findTXTPos = 0 Then
+                ' A match within the four spaces lies before the text, so it counts as none.
+                If findTXTPos < 5 Then
+                    findTXTPos = 0
                     GoTo nexk
                 Else
                     RichTextBox1.SelectionStart = findTXTPos - 5
