@@ -332,6 +332,14 @@ Public Class OCEditTests
         f2.RichTextBox1.Select(Txt(f2).IndexOf("drei"), 0)
         Run(f2, "StrgYToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.DoesNotContain("drei", Txt(f2))
+        ' A rich text selection is copied as RTF and pasted back as formatted text.
+        F.Form2 = Nothing
+        f2 = Load("k.rtf", "{\rtf1 fett\par}")
+        f2.RichTextBox1.Select(0, 4)
+        Run(f2, "KopierenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        f2.RichTextBox1.Select(4, 0)
+        Run(f2, "EinfügenToolStripMenuItem2_Click", Nothing, EventArgs.Empty)
+        Assert.StartsWith("fettfett", Txt(f2))
     End Sub
 
     <Fact>
@@ -341,6 +349,24 @@ Public Class OCEditTests
         Run(f2, "Button1_Click", Nothing, EventArgs.Empty)
         Assert.Equal(4, f2.RichTextBox1.SelectionStart)
         Assert.Equal(3, f2.RichTextBox1.SelectionLength)
+        ' From a caret right before a match, that match is the next one.
+        f2.TextBox1.Text = "abc"
+        f2.RichTextBox1.Select(8, 0)
+        Using AnswerMsgBoxes(DialogResult.No)
+            Run(f2, "Button1_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(8, f2.RichTextBox1.SelectionStart)
+        Assert.Equal(3, f2.RichTextBox1.SelectionLength)
+        ' In a table, continuing from the beginning searches the first row too.
+        F.Form2 = Nothing
+        f2 = Load("f.csv", "a;b" & vbCrLf & "c;d" & vbCrLf)
+        f2.DataGridView1.CurrentCell = f2.DataGridView1(0, 1)
+        f2.TextBox1.Text = "b"
+        Using AnswerMsgBoxes(DialogResult.Yes)
+            Run(f2, "Button1_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(1, f2.DataGridView1.CurrentCell.ColumnIndex)
+        Assert.Equal(0, f2.DataGridView1.CurrentCell.RowIndex)
     End Sub
 
     <Fact>
@@ -406,6 +432,10 @@ Public Class OCEditTests
         Assert.Equal("a#" & vbLf & "bb#" & vbLf & "cc#", Txt(f2))
         AddToLines(f2, "ToolStripButton16_Click", ", ")
         Assert.Equal("a#, bb#, cc#", Txt(f2))
+        ' An empty replacement removes every break, also of empty lines.
+        f2.RichTextBox1.Text = "a" & vbLf & vbLf & "b"
+        AddToLines(f2, "ToolStripButton16_Click", "")
+        Assert.Equal("ab", Txt(f2))
     End Sub
 
     ' A text with an empty line and a final line break, with the caret on the empty last line and
@@ -511,6 +541,10 @@ Public Class OCEditTests
         Dim f2 = Load("c.js", "a {" & vbLf & "b;" & vbLf & "}")
         Run(f2, "CodeformatierenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Contains(vbLf & vbTab & "b;", Txt(f2))
+        ' Code that ends in neither a tag nor a brace keeps its last character.
+        f2.RichTextBox1.Text = "a {" & vbLf & "b;" & vbLf & "}" & vbLf & "x = 1"
+        Run(f2, "CodeformatierenToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("a {" & vbLf & vbTab & "b;" & vbLf & "}" & vbLf & "x = 1", Txt(f2))
     End Sub
 
     <Fact>
