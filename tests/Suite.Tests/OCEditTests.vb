@@ -522,6 +522,10 @@ Public Class OCEditTests
         f2 = Load("en.txt", "I will recieve it.")
         F.Form3.lang.Text = "1"
         Assert.Equal({"receive"}, Spelling(f2).ToArray())
+        F.Form2 = Nothing : F.Form3 = Nothing
+        f2 = Load("en2.txt", "Two excercises.")
+        F.Form3.lang.Text = "1"
+        Assert.Equal({"exercises"}, Spelling(f2).ToArray())
     End Sub
 
     <Fact>
