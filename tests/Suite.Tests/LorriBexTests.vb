@@ -125,6 +125,15 @@ Public Class LorriBexTests
         Assert.StartsWith("2 Fotos, ", F3.Label1.Text)
         Assert.Equal(d & "\", GetSetting(App, "Settings", "Photo_Dir"))
         Assert.NotSame(F4.Clear.Image, F3.P0.Image)
+        ' A portrait photo larger than the thumbnail size is scaled to fit by its height.
+        Dim p = Pics()
+        Using b As New Bitmap(480, 800)
+            b.Save(p & "tall.png", Imaging.ImageFormat.Png)
+        End Using
+        ' The list skips a reload of the same start within 750 ms of the last one.
+        Threading.Thread.Sleep(800)
+        Show(p)
+        Assert.Equal(New Size(384, 640), F3.P0.Image.Size)
     End Sub
 
     <Fact>
