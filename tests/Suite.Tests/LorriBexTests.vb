@@ -285,6 +285,11 @@ Public Class LorriBexTests
         F3.AlleAuswählen()
         F3.DuplicateToolStripMenuItem.PerformClick()
         Assert.Equal({"a (2).png", "a.png"}, Names())
+        ' A " (n)" inside the name, not before the extension, stays part of it.
+        Show(Pics("b (2) x.png"))
+        F3.AlleAuswählen()
+        F3.DuplicateToolStripMenuItem.PerformClick()
+        Assert.Contains("b (2) x (2).png", Names())
     End Sub
 
     Private Shared Sub SetField(o As Object, name As String, v As Object)
