@@ -375,6 +375,11 @@ Public Class LorriBexTests
             f2.TextBox1.Text = site.Url & "page.html"
             Run(f2, "Button3_Click", f2, EventArgs.Empty)
             Assert.Equal({site.Url & "a.png", site.Url & "img/b.png"}, f2.CheckedListBox1.Items.Cast(Of Object).Select(Function(x) x.ToString))
+            ' A robots rule without a trailing slash blocks the addresses inside it.
+            LorriBex.My.MyProject.Forms.Form41.listBlocked.Items.Clear()
+            LorriBex.My.MyProject.Forms.Form41.listBlocked.Items.Add("/private")
+            f2.checkForRobotsDisallow(site.Url & "private/p.png")
+            Assert.Equal(1, CInt(Field(f2, "RobotsDisallow")))
             f2.TextBox2.Text = dest
             f2.TextBox3.Text = "Web_"
             Run(f2, "Button1_Click", f2, EventArgs.Empty)
