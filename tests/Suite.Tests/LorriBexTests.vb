@@ -739,6 +739,12 @@ Public Class LorriBexTests
         Dim h = f11.ListBox1.Handle
         f11.ListBox1.SelectedItem = "Anderes USB-Gerät"
         f11.TextBox1.Text = dest
+        ' A start refused for the missing label keeps the drive list polling.
+        f11.TextBox2.Text = ""
+        Using AnswerMsgBoxes(DialogResult.OK)
+            Run(f11, "Button1_Click", f11, EventArgs.Empty)
+        End Using
+        Assert.True(f11.Timer2.Enabled)
         f11.TextBox2.Text = "Karte_"
         Dim seen As New List(Of String)
         Using t1 = FileDialogAnswer("Fotos von einem USB-Gerät importieren", src & "card.png"), t2 = AnswerMsgBoxes(DialogResult.OK, seen)
