@@ -10,10 +10,14 @@ Partial Public Class Form3
             Dim _coordinate As Rectangle = (DirectCast(sender, ToolStripSeparator)).Bounds
             ' A 30-pixel pen in the toolbar's back colour covers the default separator before the
             ' custom line is drawn.
-            .DrawLine(New Pen(ToolStrip4.BackColor, 30), _coordinate.Width \ 2, 0, _coordinate.Width \ 2, _coordinate.Bottom)
+            Dim backPen As New Pen(ToolStrip4.BackColor, 30)
+            .DrawLine(backPen, _coordinate.Width \ 2, 0, _coordinate.Width \ 2, _coordinate.Bottom)
+            backPen.Dispose()
             ' Pen width is 1% of dpiMeasure.Width, truncated, so 250 gives 2. The line spans 12%
             ' to 76% of Bottom.
-            .DrawLine(New Pen(Color.FromArgb(sepIntense, inR, inG, inB), CSng(Fix(Form4.dpiMeasure.Width * 0.01))), CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.12), CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.76))
+            Dim linePen As New Pen(Color.FromArgb(sepIntense, inR, inG, inB), CSng(Fix(Form4.dpiMeasure.Width * 0.01)))
+            .DrawLine(linePen, CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.12), CSng(_coordinate.Width \ 2), CSng(_coordinate.Bottom * 0.76))
+            linePen.Dispose()
         End With
     End Sub
 
