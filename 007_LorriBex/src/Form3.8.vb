@@ -311,7 +311,9 @@ load:
             If My.Computer.FileSystem.FileExists(Form4.Thumbnails.Text & xstring) Then
                 Dim fs10 As FileStream
                 fs10 = New FileStream(Form4.Thumbnails.Text & xstring, FileMode.Open, FileAccess.Read)
-                Form4.tempField.Image = System.Drawing.Image.FromStream(fs10)
+                Using cached As Image = System.Drawing.Image.FromStream(fs10)
+                    Form4.tempField.Image = New Bitmap(cached)
+                End Using
                 fs10.Close()
                 ' The cached PNG is already turned and scaled, so orientation handling and
                 ' resizing are skipped.
