@@ -77,7 +77,6 @@ Partial Public Class Form3
         Form4.tempField.Image = Nothing
 
         Form4.tempField.Image = Image.FromStream(fs)
-        fs.Close()
 
         Dim bmp
         Dim DrawImg As Integer = 1
@@ -128,6 +127,8 @@ Partial Public Class Form3
         If DrawImg = 1 Then
             bmp = New Bitmap(Form4.tempField.Image, Form4.tempField.Image.Width, Form4.tempField.Image.Height)
         End If
+        ' The stream stays open until the photo has been drawn into bmp.
+        fs.Close()
 
         ' Attributes are reset so a read-only old file can still be deleted. Under On Error Resume
         ' Next a missing file only skips the line.
