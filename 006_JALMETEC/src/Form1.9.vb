@@ -451,13 +451,13 @@ noRefreshSound2:
             Exit Sub
         End If
         ' Clicking the same column again reverses the order through subitem 6, as in
-        ' EinlesenServer. LastColumnSO then becomes 99, or falls back to 0 when it was 1.
+        ' EinlesenServer. LastColumnSO then becomes 99, or falls back to 0 when it was 99.
         If e.Column = LastColumn Then
             For i As Integer = 0 To ListView1.Items.Count - 1
                 ListView1.Items.Item(i).SubItems(6).Text = (CStr((CInt(ListView1.Items.Count) - 1 - i).ToString("D20")))
             Next
             ListView1.ListViewItemSorter = New ListViewItemComparer(6)
-            If LastColumnSO = 1 Then LastColumnSO = 0 Else LastColumnSO = 99
+            If LastColumnSO = 99 Then LastColumnSO = 0 Else LastColumnSO = 99
             Exit Sub
         Else
             LastColumnSO = 0
