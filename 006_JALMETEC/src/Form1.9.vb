@@ -22,7 +22,9 @@ Partial Public Class Form1
 
         Dim iconobj As New ImageList
         iconobj.ColorDepth = ColorDepth.Depth32Bit
+        Dim oldIcons As ImageList = ListView2.SmallImageList
         ListView2.SmallImageList = iconobj
+        If oldIcons IsNot Nothing Then oldIcons.Dispose()
         Form3.iconSizeMeasure.Font = ListView2.Font
         ' The icons scale with the list font. For example, a measuring label 24 pixels high gives
         ' 20 x 20 icons, because 24 / 1.2 = 20.
