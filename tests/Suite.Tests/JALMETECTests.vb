@@ -464,12 +464,20 @@ Public Class JALMETECTests
     <Fact>
     Public Sub Download_copies_the_selected_server_file_to_the_local_folder()
         File.WriteAllText(OnServer("down.txt"), "download")
+        File.WriteAllText(OnServer("mine.txt"), "server") : File.WriteAllText(Path.Combine(local, "mine.txt"), "mine")
         Login()
         Pane("2")
         SelectOnly(F.Form1.ListView2, "down.txt")
         Quietly(Sub() Run(F.Form1, "buttonDownload_MouseDown", F.Form1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
         Assert.Equal("download", File.ReadAllText(Path.Combine(local, "down.txt")))
         Assert.Contains("down.txt", Names(F.Form1.ListView1))
+        ' Overwrite agreed, but the file is gone from the server by now: the local copy stays.
+        File.Delete(OnServer("mine.txt"))
+        SelectOnly(F.Form1.ListView2, "mine.txt")
+        Using mb = AnswerMsgBoxes(DialogResult.Yes)
+            Run(F.Form1, "buttonDownload_MouseDown", F.Form1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        End Using
+        Assert.Equal("mine", File.ReadAllText(Path.Combine(local, "mine.txt")))
     End Sub
 
     <Fact>
