@@ -56,6 +56,14 @@ Public Class OCCmprTests
         SeedReg(home, "Temporary", "ZIP_Destination", dest)
         Assert.True(RunExe(home, "OCCmpr.exe", "/unzip", 60))
         Assert.Equal("x;y" & vbCrLf & "1;2", File.ReadAllText(Path.Combine(dest, "data.csv")))
+
+        ' A damaged .gz is reported and leaves no empty output file behind.
+        File.WriteAllText(Path.Combine(dir, "bad.csv.gz"), "not gzip")
+        SeedReg(home, "Temporary", "ZIP_Source", Path.Combine(dir, "bad.csv.gz"))
+        SeedReg(home, "Temporary", "ZIP_Destination", dest)
+        RunExe(home, "OCCmpr.exe", "/unzip", 60, Function() MsgBoxShown())
+        Assert.True(MsgBoxShown("Beim Extrahieren trat ein Fehler auf."))
+        Assert.False(File.Exists(Path.Combine(dest, "bad.csv")))
     End Sub
 
     <Fact>
@@ -83,6 +91,13 @@ Public Class OCCmprTests
         Assert.True(RunExe(home, "OCCmpr.exe", "/preview", 60))
         Assert.Equal({"a.txt", "sub\b.txt"}, File.ReadAllLines(Path.Combine(user, "~zip_preview.tmp")))
         Assert.Equal("done", ReadReg(home, "Temporary", "ZIP_Preview"))
+
+        ' An archive that cannot be opened gives no empty listing and no "done".
+        File.Delete(Path.Combine(user, "~zip_preview.tmp"))
+        SeedReg(home, "Temporary", "ZIP_Preview", Path.Combine(dir, "missing.zip"))
+        Assert.True(RunExe(home, "OCCmpr.exe", "/preview", 60))
+        Assert.False(File.Exists(Path.Combine(user, "~zip_preview.tmp")))
+        Assert.NotEqual("done", ReadReg(home, "Temporary", "ZIP_Preview"))
     End Sub
 
     <Fact>
