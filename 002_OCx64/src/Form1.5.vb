@@ -215,11 +215,11 @@ Partial Public Class Form1
 
 
         ' load 
-        rcLeft = My.Computer.Screen.WorkingArea.Left +
+        rcLeft =
                     GetSetting("Operation Center x64 Platform", "Settings",
                                "Window_left",
                                My.Computer.Screen.WorkingArea.Left + screenRight * 0.005)
-        rcTop = My.Computer.Screen.WorkingArea.Top +
+        rcTop =
                 GetSetting("Operation Center x64 Platform", "Settings",
                            "Window_top",
                            My.Computer.Screen.WorkingArea.Top + screenBottom * 0.005)
