@@ -564,12 +564,7 @@ Public Class OCx64Tests
     ' The converted docx replaces a ~print.rtf left from an earlier print.
     <Fact>
     Public Sub Printing_a_docx_hands_its_converted_text_to_Ext_services()
-        Dim dir = Folder()
-        Using z = IO.Compression.ZipFile.Open(dir & "d.docx", IO.Compression.ZipArchiveMode.Create)
-            Using w As New StreamWriter(z.CreateEntry("word/document.xml").Open())
-                w.Write("<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>docx words</w:t></w:r></w:p></w:body></w:document>")
-            End Using
-        End Using
+        Dim dir = DocxFolder()
         Dim f = MainForm()
         File.WriteAllText(Res.WorkDir.Text & "~print.rtf", "{\rtf1 earlier print}")
         Pane(1, dir, "d.docx")
@@ -810,14 +805,20 @@ Public Class OCx64Tests
         Assert.False(File.Exists(src & "m.txt"))
     End Sub
 
-    <Fact>
-    Public Sub A_docx_quick_view_goes_through_OCPreviewExt()
+    ' A folder holding d.docx, whose text is "docx words".
+    Private Function DocxFolder() As String
         Dim dir = Folder()
         Using z = IO.Compression.ZipFile.Open(dir & "d.docx", IO.Compression.ZipArchiveMode.Create)
             Using w As New StreamWriter(z.CreateEntry("word/document.xml").Open())
                 w.Write("<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>docx words</w:t></w:r></w:p></w:body></w:document>")
             End Using
         End Using
+        Return dir
+    End Function
+
+    <Fact>
+    Public Sub A_docx_quick_view_goes_through_OCPreviewExt()
+        Dim dir = DocxFolder()
         Dim f = MainForm()
         Pane(1, dir, "d.docx")
         f.Quickview(dir & "d.docx", 1)
