@@ -278,11 +278,11 @@ Public Class Form1
         readContents = readContents.Replace("â€ž", Chr(132))
         readContents = readContents.Replace("â€œ", Chr(147))
         ' Word stores font sizes in half-points, so each size tag gets a 13-character marker whose
-        ' eighth character is Chr(40 + size / 2). For example, w:val="24" becomes Chr(52), which
-        ' is "4", and that decodes back to 12 pt. The original tag stays after the marker, so it
+        ' eighth character is ChrW(256 + size / 2). For example, w:val="24" becomes ChrW(268),
+        ' and that decodes back to 12 pt. The original tag stays after the marker, so it
         ' is skipped later like any other tag.
         For szVal = 1 To 220
-            readContents = readContents.Replace("<w:sz w:val=""" & szVal.ToString & """", "###???X" & Chr(40 + Fix(szVal / 2)) & "??°°°<w:sz w:val=""" & szVal.ToString & """")
+            readContents = readContents.Replace("<w:sz w:val=""" & szVal.ToString & """", "###???X" & ChrW(256 + Fix(szVal / 2)) & "??°°°<w:sz w:val=""" & szVal.ToString & """")
         Next
 
         ' This is a millisecond count from a fixed date. Only differences between two such counts
@@ -387,7 +387,7 @@ Public Class Form1
                 If Len(odtStFontName(odtSt4)) > 0 Then tstr = tstr & "###???F???°°°" & odtStFontName(odtSt4) & """/>"
                 If Len(odtStFontColor(odtSt4)) > 0 Then tstr = tstr & "###???C???°°°" & odtStFontColor(odtSt4)
                 If Len(odtStFontBgColor(odtSt4)) > 0 Then tstr = tstr & "###???A???°°°" & odtStFontBgColor(odtSt4) & """/>"
-                If Len(odtStFontSize(odtSt4)) > 0 Then tstr = tstr & "###???X" & Chr(40 + CInt(odtStFontSize(odtSt4))) & "??°°°"
+                If Len(odtStFontSize(odtSt4)) > 0 Then tstr = tstr & "###???X" & ChrW(256 + CInt(odtStFontSize(odtSt4))) & "??°°°"
                 ' Replacing the style attribute with ">" + markers + "<" closes the tag early and
                 ' reopens it. The markers then sit between tags and are collected as text. The
                 ' closing quote in the pattern keeps style "P1" from matching "P10".
@@ -813,8 +813,8 @@ Public Class Form1
                 i = matchStart
                 fontUnderline = 1
             ElseIf matchStart > 1 And Strings.Left(RichTextBox1.SelectedText, 7) = "###???X" Then
-                ' The eighth character holds the size plus 40, so "4" (Asc 52) gives 12 pt.
-                fontSizeMod = Asc(Strings.Right(Strings.Left(RichTextBox1.SelectedText, 8), 1)) - 40
+                ' The eighth character holds the size plus 256, so ChrW(268) gives 12 pt.
+                fontSizeMod = AscW(Strings.Right(Strings.Left(RichTextBox1.SelectedText, 8), 1)) - 256
                 i = matchStart
             ElseIf matchStart > 1 And RichTextBox1.SelectedText = "###???C???°°°" Then
                 i = matchStart
@@ -880,7 +880,7 @@ Public Class Form1
                 If LCase(RichTextBox1_SelectedText) = "darkyel" Then fontBgColor = "808000"
                 If LCase(RichTextBox1_SelectedText) = "darkgra" Then fontBgColor = "808080"
                 If LCase(RichTextBox1_SelectedText) = "lightgr" Then fontBgColor = "C0C0C0"
-                If LCase(Strings.Left(RichTextBox1_SelectedText, 5)) = "black" Then fontBgColor = "008000"
+                If LCase(Strings.Left(RichTextBox1_SelectedText, 5)) = "black" Then fontBgColor = "000000"
 
                 matchStart = InStr(i + 2, RichTextBox1.Text, "/")
                 RichTextBox1.SelectionLength = matchStart - RichTextBox1.SelectionStart + 1
@@ -1492,5 +1492,6 @@ skipbmp:
 
         ' The picture goes in at the caret, which the P branch placed where the marker was.
         RichTextBox1.SelectedRtf = xcrtf
+        If fs IsNot Nothing Then fs.Close()
     End Sub
 End Class
