@@ -17,10 +17,13 @@ Partial Public Class Form1
         On Error Resume Next
         ' A clone is drawn on, so fullMoon_Image stays unchanged and each call starts from the
         ' plain image.
+        Dim oldMoon As Image = fullMoon.Image
         fullMoon.Image = fullMoon_Image.Image.Clone()
+        If oldMoon IsNot Nothing AndAlso oldMoon IsNot fullMoon_Image.Image AndAlso oldMoon IsNot fullMoon.Image Then oldMoon.Dispose()
 
         ' A private copy, so GetPixel below reads the model image and never the control's live
         ' image.
+        If moon3D_copy IsNot Nothing Then moon3D_copy.Dispose()
         moon3D_copy = Moon_3D_Model.Image.Clone()
 
         Dim UnixBaseTime As New DateTime(1970, 1, 1, 0, 0, 0, 0)
@@ -77,17 +80,17 @@ Partial Public Class Form1
                 di00 = di00 * (yp / 50)
             End If
 
-            Using g As Graphics = Graphics.FromImage(Moon_Bitmap)
+            Using g As Graphics = Graphics.FromImage(Moon_Bitmap), red As New SolidBrush(Color.FromArgb(255, 0, 0))
                 ' Pure red on a transparent bitmap. Only the red channel is tested below, so
                 ' pixels outside the ellipse read R = 0 and stay untouched.
-                g.FillEllipse(New SolidBrush(Color.FromArgb(255, 0, 0)), 206 - CInt(B / 6192.6699029), 0 - di00, 206, 206 + (di00 * 2))
+                g.FillEllipse(red, 206 - CInt(B / 6192.6699029), 0 - di00, 206, 206 + (di00 * 2))
             End Using
 
             ' Snapshot taken before drawing, so the alpha test reads the original pixels, not ones
             ' painted in this pass.
             Dim Moon_Bitmap_Saved As New System.Drawing.Bitmap(fullMoon.Image)
 
-            Using g As Graphics = Graphics.FromImage(fullMoon.Image)
+            Using g As Graphics = Graphics.FromImage(fullMoon.Image), b48 As New SolidBrush(Color.FromArgb(48, 48, 48)), b170 As New SolidBrush(Color.FromArgb(48 + 122, 48, 48, 48)), b85 As New SolidBrush(Color.FromArgb(48 + 37, 48, 48, 48)), bPix As New SolidBrush(Color.Black)
                 Dim A1 As Integer = 0
                 ' Per-row state in A1: 0 and 1 paint alpha 85 and 170 on entering the opaque disc,
                 ' and 2 paints the model pixel. On leaving, 2 and 3 paint 170 and 85, and 4 stops.
@@ -101,27 +104,28 @@ Partial Public Class Form1
                                 ' advances only one step. In ascending order, 0 would run through
                                 ' to 2 within one pixel.
                                 If A1 = 2 Then
-                                    g.FillRectangle(New SolidBrush(Color.FromArgb(48, 48, 48)), x, y, 1, 1)
+                                    g.FillRectangle(b48, x, y, 1, 1)
                                     ' The dark base is laid first, so any transparency in the
                                     ' model pixel shows dark, not the full-moon image.
-                                    g.FillRectangle(New SolidBrush(moon3D_copy.GetPixel(x, y)), x, y, 1, 1)
+                                    bPix.Color = moon3D_copy.GetPixel(x, y)
+                                    g.FillRectangle(bPix, x, y, 1, 1)
                                 End If
                                 If A1 = 1 Then
-                                    g.FillRectangle(New SolidBrush(Color.FromArgb(48 + 122, 48, 48, 48)), x, y, 1, 1)
+                                    g.FillRectangle(b170, x, y, 1, 1)
                                     A1 = 2
                                 End If
                                 If A1 = 0 Then
-                                    g.FillRectangle(New SolidBrush(Color.FromArgb(48 + 37, 48, 48, 48)), x, y, 1, 1)
+                                    g.FillRectangle(b85, x, y, 1, 1)
                                     A1 = 1
                                 End If
                             Else
                                 ' Same reverse order as above, so the fade-out takes two pixels.
                                 If A1 = 3 Then
-                                    g.FillRectangle(New SolidBrush(Color.FromArgb(48 + 37, 48, 48, 48)), x, y, 1, 1)
+                                    g.FillRectangle(b85, x, y, 1, 1)
                                     A1 = 4
                                 End If
                                 If A1 = 2 Then
-                                    g.FillRectangle(New SolidBrush(Color.FromArgb(48 + 122, 48, 48, 48)), x, y, 1, 1)
+                                    g.FillRectangle(b170, x, y, 1, 1)
                                     A1 = 3
                                 End If
                             End If
@@ -129,6 +133,8 @@ Partial Public Class Form1
                     Next x
                 Next y
             End Using
+            Moon_Bitmap.Dispose()
+            Moon_Bitmap_Saved.Dispose()
 
         End If
 
@@ -387,6 +393,7 @@ Partial Public Class Form1
             Else
                 If My.Computer.FileSystem.FileExists(GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung", "")) = True Then
                     Shell(GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung", ""), AppWinStyle.NormalNoFocus, False, -1)
+                    Me.Cursor = Cursors.Arrow
                     Exit Sub
                 End If
             End If
