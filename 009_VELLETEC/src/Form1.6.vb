@@ -299,23 +299,29 @@ Partial Public Class Form1
         If DrawMaxClockOnce = 0 Then
             Using flag As Graphics = Graphics.FromImage(ClockFace)
                 flag.Clear(Color.Transparent)
-                flag.DrawEllipse(New Pen(penColor, 8), New Rectangle(20, 20, 400, 400))
-                ' Y is subtracted because screen Y grows downward, while angle 0 must point to 12
-                ' o'clock.
-                flag.DrawLine(New Pen(penColor, 8), Mid_x, Mid_y, CInt(Mid_x + X_hour), CInt(Mid_y - Y_hour))
-                flag.DrawLine(New Pen(penColor, 6), Mid_x, Mid_y, CInt(Mid_x + X_minute), CInt(Mid_y - Y_minute))
-                flag.DrawLine(New Pen(penColor, 4), Mid_x, Mid_y, CInt(Mid_x + X_second), CInt(Mid_y - Y_second))
+                Using pen8 As New Pen(penColor, 8), pen6 As New Pen(penColor, 6), pen4 As New Pen(penColor, 4)
+                    flag.DrawEllipse(pen8, New Rectangle(20, 20, 400, 400))
+                    ' Y is subtracted because screen Y grows downward, while angle 0 must point to 12
+                    ' o'clock.
+                    flag.DrawLine(pen8, Mid_x, Mid_y, CInt(Mid_x + X_hour), CInt(Mid_y - Y_hour))
+                    flag.DrawLine(pen6, Mid_x, Mid_y, CInt(Mid_x + X_minute), CInt(Mid_y - Y_minute))
+                    flag.DrawLine(pen4, Mid_x, Mid_y, CInt(Mid_x + X_second), CInt(Mid_y - Y_second))
+                End Using
             End Using
         End If
         ' A nonzero DrawMaxClockOnce skips the image update for exactly one tick and is then
         ' reset.
         If DrawMaxClockOnce = 0 Then
+            Dim oldFace As Image = Uhr.Image
             Uhr.Image = ClockFace.Clone
+            If oldFace IsNot Nothing Then oldFace.Dispose()
 
         Else
             DrawMaxClockOnce = 0
 
         End If
+        ClockFace.Dispose()
+        bocs2.Dispose()
         digitalUhr.Text = TimeString
 
     End Sub
