@@ -68,6 +68,7 @@ Partial Public Class Form1
             regKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
             ' This removes only the startup entry with this exact value name.
             regKey.DeleteValue("Operation Center Schnellzugriff")
+            regKey.Close()
         End If
 
         ' Under Mono, Application.Exit raises FormClosing again: closedOnce lets it run only once.
