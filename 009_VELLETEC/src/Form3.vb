@@ -63,7 +63,7 @@ Public Class Form3
 
         On Error Resume Next
 
-        For i = 0 To ListView2.Items.Count - 1
+        For i = ListView2.Items.Count - 1 To 0 Step -1
             If CLng(ListView2.Items.Item(i).Text) + 3600 < CLng(Fix((Date.Now() - #1/1/1970#).TotalSeconds)) Then
                 ListView2.Items.RemoveAt(i)
             End If
