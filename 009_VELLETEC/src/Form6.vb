@@ -212,6 +212,9 @@ Public Class Form6
                 Else
                     str = minutes.ToString("D2") + ":0" + (((DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds - startTimer - (minutes * 60000)) / 1000.0).ToString("0.0")
                 End If
+                If str.EndsWith(":60,0") Or str.EndsWith(":60.0") Then
+                    str = (minutes + 1).ToString("D2") + ":00.0"
+                End If
             Else
                 str = (((DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds - startTimer) / 1000.0).ToString("0.0")
             End If
