@@ -34,6 +34,7 @@ Partial Public Class Form1
                         Dim Regkey As RegistryKey
                         Regkey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                         Regkey.SetValue("Operation Center Schnellzugriff", Chr(34) & System.Reflection.Assembly.GetEntryAssembly.Location & Chr(34))
+                        Regkey.Close()
                     Else
                         CheckBox1.Checked = False
                         CheckBox1.Enabled = False
@@ -276,9 +277,9 @@ very_short_timeout:
             End If
         End If
 
-        PictureBox2.BackColor = Color.FromArgb(Panel1.BackColor.R * 1.3, Panel1.BackColor.G * 1.3, Panel1.BackColor.B * 1.3)
-        PictureBox4.BackColor = Color.FromArgb(Panel1.BackColor.R * 1.3, Panel1.BackColor.G * 1.3, Panel1.BackColor.B * 1.3)
-        PictureBox6.BackColor = Color.FromArgb(Panel1.BackColor.R * 1.3, Panel1.BackColor.G * 1.3, Panel1.BackColor.B * 1.3)
+        PictureBox2.BackColor = Color.FromArgb(Math.Min(255, Panel1.BackColor.R * 1.3), Math.Min(255, Panel1.BackColor.G * 1.3), Math.Min(255, Panel1.BackColor.B * 1.3))
+        PictureBox4.BackColor = Color.FromArgb(Math.Min(255, Panel1.BackColor.R * 1.3), Math.Min(255, Panel1.BackColor.G * 1.3), Math.Min(255, Panel1.BackColor.B * 1.3))
+        PictureBox6.BackColor = Color.FromArgb(Math.Min(255, Panel1.BackColor.R * 1.3), Math.Min(255, Panel1.BackColor.G * 1.3), Math.Min(255, Panel1.BackColor.B * 1.3))
 
         If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Schwarz" Then
             If GetSetting("Operation Center x64 Platform", "Settings", "No_Blue_Borders", 0) = 3 Then
@@ -302,15 +303,18 @@ very_short_timeout:
         ' dekorative Farblinie 1 Tiefstes Oben
         Dim bmp2 As Bitmap = New Bitmap(dekorPanelTop.Width, dekorPanelTop.Height)
         Using thegraphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp2)
-            thegraphic.Clear(Color.FromArgb(Panel1.BackColor.R * 2.03, Panel1.BackColor.G * 2.03, Panel1.BackColor.B * 2.03))
+            thegraphic.Clear(Color.FromArgb(Math.Min(255, Panel1.BackColor.R * 2.03), Math.Min(255, Panel1.BackColor.G * 2.03), Math.Min(255, Panel1.BackColor.B * 2.03)))
             Dim i As Integer
-            For i = 1 To bmp2.Height - 1
-                thegraphic.DrawLine(New Pen(Header.BackColor, 1), 0, i, i * 3, i)
-                thegraphic.DrawLine(New Pen(Header.BackColor, 1), bmp2.Width - i * 3, i, bmp2.Width, i)
-            Next
+            Using linePen As New Pen(Header.BackColor, 1)
+                For i = 1 To bmp2.Height - 1
+                    thegraphic.DrawLine(linePen, 0, i, i * 3, i)
+                    thegraphic.DrawLine(linePen, bmp2.Width - i * 3, i, bmp2.Width, i)
+                Next
+            End Using
         End Using
-        dekorPanelTop2.BackColor = Color.FromArgb(Panel1.BackColor.R * 1.77, Panel1.BackColor.G * 1.77, Panel1.BackColor.B * 1.77)
+        dekorPanelTop2.BackColor = Color.FromArgb(Math.Min(255, Panel1.BackColor.R * 1.77), Math.Min(255, Panel1.BackColor.G * 1.77), Math.Min(255, Panel1.BackColor.B * 1.77))
         dekorPanelTop.Image = bmp2.Clone
+        bmp2.Dispose()
 
         Dim bottomR As String = GetSetting("Operation Center x64 Platform", "Settings", "gui_colorR7", 248)
         Dim bottomG As String = GetSetting("Operation Center x64 Platform", "Settings", "gui_colorG7", 248)
