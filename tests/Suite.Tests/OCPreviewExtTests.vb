@@ -27,10 +27,11 @@ Public Class OCPreviewExtTests
         Dim rtf = Preview(MakeDoc(".docx", "word/document.xml",
             "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf &
             "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body>" &
-            "<w:p><w:r><w:rPr><w:b/></w:rPr><w:t>Bold words</w:t></w:r></w:p><w:p><w:r><w:t>Plain line</w:t></w:r></w:p></w:body></w:document>"))
+            "<w:p><w:r><w:rPr><w:b/></w:rPr><w:t>Bold words</w:t></w:r></w:p><w:p><w:r><w:t>Plain line</w:t></w:r></w:p><w:p><w:r><w:rPr><w:sz w:val=""40""/></w:rPr><w:t>Large line</w:t></w:r></w:p></w:body></w:document>"))
         Assert.StartsWith("{\rtf", rtf)
         Assert.Matches("\\b[ \\\\][^}]*Bold words", rtf)
         Assert.Contains("Plain line", rtf)
+        Assert.Matches("\\fs40[ \\][^}]*Large line", rtf)
     End Sub
 
     <Fact>
@@ -38,11 +39,13 @@ Public Class OCPreviewExtTests
         Dim rtf = Preview(MakeDoc(".odt", "content.xml",
             "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf &
             "<office:document-content xmlns:office=""urn:oasis:names:tc:opendocument:xmlns:office:1.0"" xmlns:style=""urn:oasis:names:tc:opendocument:xmlns:style:1.0"" xmlns:text=""urn:oasis:names:tc:opendocument:xmlns:text:1.0"" xmlns:fo=""urn:oasis:names:tc:opendocument:xmlns:xsl-fo-compatible:1.0"">" &
-            "<office:automatic-styles><style:style style:name=""T1"" style:family=""text""><style:text-properties fo:font-family=""Courier New"" fo:color=""#ff0000""/></style:style></office:automatic-styles>" &
+            "<office:automatic-styles><style:style style:name=""T1"" style:family=""text""><style:text-properties fo:font-family=""Courier New"" fo:color=""#ff0000"" fo:background-color=""#ffff00"" fo:font-size=""20pt""/></style:style></office:automatic-styles>" &
             "<office:body><office:text><text:p>Start <text:span text:style-name=""T1"">mono red</text:span> end</text:p></office:text></office:body></office:document-content>"))
         Assert.Contains("mono red", rtf)
         Assert.Contains("\red255\green0\blue0", rtf)
         Assert.Matches("\{\\f\d[^}]*(Courier|Mono)", rtf)
+        Assert.Matches("\\fs40[ \\][^}]*mono red", rtf)
+        Assert.DoesNotContain("""/>", rtf)
     End Sub
 
     <Fact>
