@@ -141,6 +141,19 @@ Public Class VELLETECTests
         Assert.Equal("120", GetSetting(App, "Settings", "VELLETEC_Left"))
     End Sub
 
+    ' Default Dunkelgrau with no stored colours: Panel1 is (225, 225, 236), so the lighter borders and the
+    ' decoration line reach white.
+    <Fact>
+    Public Sub Default_design_draws_lighter_borders_and_decoration_line()
+        Dim f = Quick()
+        Assert.Equal(Color.FromArgb(225, 225, 236), f.Panel1.BackColor)
+        Assert.Equal(Color.White.ToArgb(), f.PictureBox6.BackColor.ToArgb())
+        Assert.Equal(Color.White.ToArgb(), f.dekorPanelTop2.BackColor.ToArgb())
+        Dim dekor = CType(f.dekorPanelTop.Image, Bitmap)
+        Assert.Equal(Color.White.ToArgb(), dekor.GetPixel(dekor.Width \ 2, 1).ToArgb())
+        Assert.Equal(f.Header.BackColor.ToArgb(), dekor.GetPixel(0, 1).ToArgb())
+    End Sub
+
     <Fact>
     Public Sub Start_Uninst_quits_the_window()
         Dim f = Quick()
