@@ -170,6 +170,11 @@ Public Class VELLETECTests
         f.Timer7_Tick(f, EventArgs.Empty)
         f.Timer8_Tick(f, EventArgs.Empty)
         Assert.NotNull(f.Uhr.Image)
+        ' The next tick shows a new face and releases the one it replaces.
+        Dim face = f.Uhr.Image
+        f.Timer7_Tick(f, EventArgs.Empty)
+        Assert.Throws(Of ArgumentException)(Function() face.Width)
+        Assert.Equal(Color.White.ToArgb(), CType(f.Uhr.Image, Bitmap).GetPixel(220, 20).ToArgb())
         Assert.Matches("^RAM: [0-9.,]+ GB frei", f.Label4.Text)
         Assert.StartsWith("HDD: ", f.Label3.Text)
     End Sub
