@@ -326,6 +326,16 @@ Public Class VELLETECTests
         Next
         Assert.Equal("", GetSetting(App, "Temporary", "Quit_all"))
         Assert.Equal("1", GetSetting(App, "Temporary", "OC_on_Top"))
+        ' A custom photo program that exists starts instead of LorriBex, and the cursor is reset.
+        Dim photos = Path.Combine(Path.GetTempPath(), "velletec-fakes", "photos")
+        Directory.CreateDirectory(Path.GetDirectoryName(photos))
+        File.WriteAllText(photos, "#!/bin/sh" & vbLf & "sleep 5" & vbLf)
+        Process.Start("chmod", "+x " & photos).WaitForExit()
+        SaveSetting(App, "Settings", "Individual_Fotoverwaltung", photos)
+        Dim cmd = Click(f, "LinkLabel3_LinkClicked")
+        Forget("Settings", "Individual_Fotoverwaltung")
+        Assert.EndsWith(photos, cmd)
+        Assert.Equal(Cursors.Arrow, f.Cursor)
     End Sub
 
     <Fact>
