@@ -475,6 +475,12 @@ Public Class VELLETECTests
         Pump(5000, Function() t3.ListView2.Items.Count > 1)
         InForm3(Sub() f.Sym2_Cl(1), items)
         Assert.Contains(doc2, items)
+        ' Entries older than one hour leave the list, two in a row as well (Mend Form3.vb).
+        For Each entry As ListViewItem In t3.ListView2.Items
+            entry.Text = CStr(Fix((Date.Now() - #1/1/1970#).TotalSeconds) - 3601)
+        Next
+        Run(t3, "Timer1_Tick", t3, EventArgs.Empty)
+        Assert.Equal(0, t3.ListView2.Items.Count)
     End Sub
 
     Private Shared Sub Bookmark(name As String, target As String, Optional sum As String = Nothing)
