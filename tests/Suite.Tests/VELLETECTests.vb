@@ -578,6 +578,11 @@ Public Class VELLETECTests
         Pump(400)
         Run(w, "Form6_MouseDown", w, LeftDown)
         Assert.True(CDbl(w.Label2.Text.Replace(",", ".")) >= 0.3)
+        ' Stopped 30 ms before the second full minute, it shows that minute, not 01:60.0 (Mend Form6.vb).
+        Run(w, "Form6_MouseDown", w, LeftDown)
+        w.GetType().GetField("startTimer", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w, (DateTime.UtcNow - New DateTime(2016, 1, 1)).TotalMilliseconds - 119970)
+        Run(w, "Form6_MouseDown", w, LeftDown)
+        Assert.Equal("02:00.0", w.Label2.Text)
         Run(w, "Label4_MouseDown", w, LeftDown)
         w.ComboBox1.Text = "00"
         w.ComboBox2.Text = "15"
