@@ -3,7 +3,7 @@ Imports System.Threading
 Imports Xunit
 Imports OCx64
 
-' The 25 dialogs of OC-all-CPUs.exe (issue 6, C-3), each through its own code as Form1 opens it.
+' The 25 dialogs of OC-all-CPUs.exe, each through its own code as Form1 opens it.
 ' All of them run on one UI thread, as the program's default instances do.
 Public Class OCx64FormsTests
     Private Shared ui As Form
