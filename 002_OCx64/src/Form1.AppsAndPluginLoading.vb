@@ -267,9 +267,9 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text + "~fileop.tmp")
             If My.Computer.FileSystem.FileExists(Form2.WorkDir.Text + "~fileop0.tmp") Or My.Computer.FileSystem.FileExists(Form2.WorkDir.Text + "~fileop.tmp") Then
                 If Form2.lang.Text = "1" Then
-                    MsgBox("An error occurred. Operation Center must be closed as a precaution.", 16, Me.Text)
+                    MsgBox("An error occurred. Operation Center must be closed as a precaution.", MsgBoxStyle.Critical, Me.Text)
                 Else
-                    MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", 16, Me.Text)
+                    MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", MsgBoxStyle.Critical, Me.Text)
                 End If
                 End
                 Application.Exit()
@@ -366,9 +366,9 @@ Partial Public Class Form1
             If GetSetting("Operation Center x64 Platform", "Settings", "Show_2nd_Screen_Help", 0) = 0 Then
                 SaveSetting("Operation Center x64 Platform", "Settings", "Show_2nd_Screen_Help", 1)
                 If Form2.lang.Text = "1" Then
-                    MsgBox("This problem is sometimes caused by the graphics driver. Try the following in Windows display settings:" + vbCrLf + vbCrLf + "• Set both screens to the same scaling level (e.g. 125%)" + vbCrLf + "• Place both monitors close together" + vbCrLf + vbCrLf + "Then restart Operation Center.", 16, "Second screen not recognised")
+                    MsgBox("This problem is sometimes caused by the graphics driver. Try the following in Windows display settings:" + vbCrLf + vbCrLf + "• Set both screens to the same scaling level (e.g. 125%)" + vbCrLf + "• Place both monitors close together" + vbCrLf + vbCrLf + "Then restart Operation Center.", MsgBoxStyle.Critical, "Second screen not recognised")
                 Else
-                    MsgBox("Dieses Problem wird manchmal durch den Grafiktreiber verursacht. Probieren Sie in den Windows Anzeigeeinstellungen Folgendes:" + vbCrLf + vbCrLf + "• Stellen Sie beide Bildschirme auf dieselbe Skalierungsstufe ein (z. B. 125 %)" + vbCrLf + "• Ordnen Sie beide Bildschirme nah beieinander an" + vbCrLf + vbCrLf + "Starten Sie Operation Center anschließend neu.", 16, "Zweiter Bildschirm nicht erkannt")
+                    MsgBox("Dieses Problem wird manchmal durch den Grafiktreiber verursacht. Probieren Sie in den Windows Anzeigeeinstellungen Folgendes:" + vbCrLf + vbCrLf + "• Stellen Sie beide Bildschirme auf dieselbe Skalierungsstufe ein (z. B. 125 %)" + vbCrLf + "• Ordnen Sie beide Bildschirme nah beieinander an" + vbCrLf + vbCrLf + "Starten Sie Operation Center anschließend neu.", MsgBoxStyle.Critical, "Zweiter Bildschirm nicht erkannt")
                 End If
                 ' The display settings page is opened through a temporary batch file run hidden
                 ' from the work directory.

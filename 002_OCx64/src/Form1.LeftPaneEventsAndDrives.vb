@@ -518,9 +518,9 @@ Partial Public Class Form1
 
             If noNetworkDrv = 1 Then
                 If Form2.lang.Text = "1" Then
-                    MsgBox("Updating the drive list takes a long time because a network drive is not responding. Make sure it is responsive to avoid future lags.", 64, "Note")
+                    MsgBox("Updating the drive list takes a long time because a network drive is not responding. Make sure it is responsive to avoid future lags.", MsgBoxStyle.Information, "Note")
                 Else
-                    MsgBox("Das Aktualisieren der Laufwerksliste dauert sehr lange, weil ein Netzlaufwerk nicht reagiert. Tragen Sie Sorge dafür, dass es reagiert, um zukünftige Verzögerungen zu vermeiden.", 64, "Hinweis")
+                    MsgBox("Das Aktualisieren der Laufwerksliste dauert sehr lange, weil ein Netzlaufwerk nicht reagiert. Tragen Sie Sorge dafür, dass es reagiert, um zukünftige Verzögerungen zu vermeiden.", MsgBoxStyle.Information, "Hinweis")
                 End If
             End If
 
