@@ -73,11 +73,9 @@ Partial Public Class Form1
                     speicherbedarf = speicherbedarf + FileLen(Form2.Location_b.Text & ListView2.SelectedItems.Item(i).Text)
                 End If
             Next
-            Dim sli = ListView2.SelectedItems.Count
-            objektZahl = sli.ToString
+            objektZahl = ListView2.SelectedItems.Count.ToString
         Else
-            Dim sli2 = ListView1.SelectedItems.Count - 1
-            For i = 0 To sli2
+            For i = 0 To ListView1.SelectedItems.Count - 1
                 If ((ListView1.SelectedItems.Item(i).SubItems(2).Text = "Ordner") Or (ListView1.SelectedItems.Item(i).SubItems(2).Text = "Folder")) Then
                     speicherbedarf = speicherbedarf + CLng(ListView1.SelectedItems.Item(i).SubItems(1).Text.Replace(".", ""))
                 Else
