@@ -455,9 +455,8 @@ Partial Public Class Form1
         Form2.Fenster.Text = Fenster_backup
 
         For j As Integer = 0 To Form2.ListBox2.Items.Count() - 1
-            Dim dk23 As String = Verzeichnispfad & Form2.ListBox2.Items(j).ToString
             Dim FiIn2 As System.IO.FileInfo = Nothing
-            FiIn2 = My.Computer.FileSystem.GetFileInfo(dk23)
+            FiIn2 = My.Computer.FileSystem.GetFileInfo(Verzeichnispfad & Form2.ListBox2.Items(j).ToString)
             If FiIn2 Is Nothing OrElse Not FiIn2.Exists Then Continue For
             ' DateienGröße totals the file lengths as a Long for the status line.
             Dim fileSize As Long = FiIn2.Length
