@@ -361,7 +361,7 @@ Partial Public Class Form1
         End If
         Dim LastModHidd As String = ""
 
-        Dim fdsa As String = ""
+        Dim modifiedDate As String = ""
         If Form2.Fenster.Text = "2" Then
             ' DescrAvailable is 2 when the folder has no Descriptions.oc, so no lookups are made.
             ' It is 0 while the file exists but nothing has been found, and 1 once any name has a
@@ -398,8 +398,8 @@ Partial Public Class Form1
         Dim FiIn As System.IO.FileInfo
         For j As Integer = 0 To Form2.ListBox1.Items.Count() - 1
             FiIn = My.Computer.FileSystem.GetFileInfo(Verzeichnispfad & Form2.ListBox1.Items(j).ToString)
-            fdsa = FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortTime)
-            If fullDate = 1 Then fdsa = FiIn.LastWriteTime.ToString("dd/MM/yyyy") & " " & FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortTime)
+            modifiedDate = FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortTime)
+            If fullDate = 1 Then modifiedDate = FiIn.LastWriteTime.ToString("dd/MM/yyyy") & " " & FormatDateTime(FiIn.LastWriteTime, DateFormat.ShortTime)
             ' Fixed-width digits with the largest unit first, so text order equals time order.
             ' This is the key for column 6. The visible date in column 3 uses the short date and
             ' time, or dd/MM/yyyy when fullDate is 1.
@@ -418,9 +418,9 @@ Partial Public Class Form1
                 ' description, 5 size key, 6 time key, and 8 a position key filled in at the end.
                 ' Folder rows leave columns 1 and 5 empty, because Verzeichnisgröße is first set
                 ' in the file loop.
-                ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {Form2.ListBox1.Items(j).ToString, Verzeichnisgröße, ArrowParent, fdsa, FiSi, "", LastModHidd, "", ""}, "Ordner"))
+                ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {Form2.ListBox1.Items(j).ToString, Verzeichnisgröße, ArrowParent, modifiedDate, FiSi, "", LastModHidd, "", ""}, "Ordner"))
             Else
-                ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {Form2.ListBox1.Items(j).ToString, Verzeichnisgröße, ArrowParent, fdsa, FiSi, "", LastModHidd, "", ""}, "Ordner"))
+                ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {Form2.ListBox1.Items(j).ToString, Verzeichnisgröße, ArrowParent, modifiedDate, FiSi, "", LastModHidd, "", ""}, "Ordner"))
             End If
             OrdnerAnzahl += 1
             If Form2.Fenster.Text = "2" Then
@@ -501,22 +501,22 @@ Partial Public Class Form1
             ' comparison orders by size. 1536 becomes "00000000000000001536" and sorts before
             ' 10240, which becomes "00000000000000010240".
             Dim fileSizeSort As String = fileSize.ToString("D20")
-            fdsa = FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortTime)
-            If fullDate = 1 Then fdsa = FiIn2.LastWriteTime.ToString("dd/MM/yyyy") & " " & FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortTime)
+            modifiedDate = FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortTime)
+            If fullDate = 1 Then modifiedDate = FiIn2.LastWriteTime.ToString("dd/MM/yyyy") & " " & FormatDateTime(FiIn2.LastWriteTime, DateFormat.ShortTime)
             LastModHidd = FiIn2.LastWriteTime.ToString("yyyyMMddHHmmss")
             ' Icon keys work as follows. Each .exe and .lnk file gets its own key, its name
             ' prefixed with "app_" or "lnk_", since each can carry a different icon. Every other
             ' extension shares one key, the lower-cased extension. The ContainsKey test means an
             ' icon is extracted at most once per key, and the keys preset above (".ico", ".bmp",
             ' ".dib") are never extracted. The row added below must use the same key.
-            Dim lafe As String = "app_"
+            Dim iconKeyPrefix As String = "app_"
             If schnelleLaufwerke = 0 Then
                 If Form2.Fenster.Text = "2" Then
                     If FiIn2.Extension.ToLower = ".exe" Or FiIn2.Extension.ToLower = ".lnk" Then
-                        If FiIn2.Extension.ToLower = ".lnk" Then lafe = "lnk_"
-                        If Not imageListL.Images.ContainsKey(lafe & FiIn2.Name) Then
+                        If FiIn2.Extension.ToLower = ".lnk" Then iconKeyPrefix = "lnk_"
+                        If Not imageListL.Images.ContainsKey(iconKeyPrefix & FiIn2.Name) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
-                            imageListL.Images.Add(lafe & FiIn2.Name, ImGi)
+                            imageListL.Images.Add(iconKeyPrefix & FiIn2.Name, ImGi)
                             ImGi.Dispose()
                         End If
                     Else
@@ -528,10 +528,10 @@ Partial Public Class Form1
                     End If
                 Else
                     If FiIn2.Extension.ToLower = ".exe" Or FiIn2.Extension.ToLower = ".lnk" Then
-                        If FiIn2.Extension.ToLower = ".lnk" Then lafe = "lnk_"
-                        If Not imageListS.Images.ContainsKey(lafe & FiIn2.Name) Then
+                        If FiIn2.Extension.ToLower = ".lnk" Then iconKeyPrefix = "lnk_"
+                        If Not imageListS.Images.ContainsKey(iconKeyPrefix & FiIn2.Name) Then
                             ImGi = System.Drawing.Icon.ExtractAssociatedIcon(FiIn2.FullName)
-                            imageListS.Images.Add(lafe & FiIn2.Name, ImGi)
+                            imageListS.Images.Add(iconKeyPrefix & FiIn2.Name, ImGi)
                             ImGi.Dispose()
                         End If
                     Else
@@ -546,26 +546,26 @@ Partial Public Class Form1
             Form2.Fenster.Text = Fenster_backup
             If Form2.Fenster.Text = "2" Then
                 If schnelleLaufwerke = 1 Then
-                    ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
+                    ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
                 Else
                     If FiIn2.Extension = "" Then
-                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
+                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
                     ElseIf FiIn2.Extension.ToLower = ".exe" Or FiIn2.Extension.ToLower = ".lnk" Then
-                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, lafe & FiIn2.Name))
+                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, iconKeyPrefix & FiIn2.Name))
                     Else
-                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, FiIn2.Extension.ToLower))
+                        ListView2.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, FiIn2.Extension.ToLower))
                     End If
                 End If
             Else
                 If schnelleLaufwerke = 1 Then
-                    ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
+                    ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
                 Else
                     If FiIn2.Extension = "" Then
-                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
+                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, "Datei"))
                     ElseIf FiIn2.Extension.ToLower = ".exe" Or FiIn2.Extension.ToLower = ".lnk" Then
-                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, lafe & FiIn2.Name))
+                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, iconKeyPrefix & FiIn2.Name))
                     Else
-                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, fdsa, FiSi, fileSizeSort, LastModHidd, "", ""}, FiIn2.Extension.ToLower))
+                        ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {FiIn2.Name, Verzeichnisgröße, Typ, modifiedDate, FiSi, fileSizeSort, LastModHidd, "", ""}, FiIn2.Extension.ToLower))
                     End If
                 End If
             End If

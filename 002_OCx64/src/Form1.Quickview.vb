@@ -836,7 +836,7 @@ SkipTextFile:
 
             Dim column As Integer = 0
             Dim sep As String = ","
-            Dim une As Integer = 1
+            Dim firstLine As Integer = 1
             Dim inhalt As String
             Dim singleCell As String = ""
 
@@ -850,8 +850,8 @@ SkipTextFile:
 
                 ' Only the first line decides the separator. A single semicolon anywhere in it
                 ' makes ";" the separator for the whole file; otherwise it stays ",".
-                If une = 1 Then
-                    une = 0
+                If firstLine = 1 Then
+                    firstLine = 0
                     For i As Integer = 1 To Len(inhalt)
                         If Strings.Right(Strings.Left(inhalt, i), 1) = ";" Then sep = ";"
                     Next

@@ -36,14 +36,14 @@ Partial Public Class Form1
     Public Sub resizingQuickview()
         On Error Resume Next
 
-        Dim girl As Integer = 0
+        Dim isPortraitStacked As Integer = 0
         If DateifensterÜbereinanderToolStripMenuItem.Checked = True And GetSetting("Operation Center x64 Platform", "Settings", "Layout", 2) = 2 Then
             If My.Computer.Screen.Bounds.Height > My.Computer.Screen.Bounds.Width Then
-                girl = 1
+                isPortraitStacked = 1
             End If
         End If
 
-        If girl = 1 Then
+        If isPortraitStacked = 1 Then
             If (rightContainer.Width / 0.72 * 1.5) > (rightContainer.Height - Panel11.Height) Then
                 If rightContainer.Height - Panel11.Height < Form2.previewMinHeight.Height Then
                     Vorschau.Height = Form2.previewMinHeight.Height
