@@ -62,7 +62,7 @@ Public Class Form26
         End If
 
         Dim pfad As String = zielPfad()
-        ' The same checksum as for saved applications (Form1.47): start at 12 and add the
+        ' The same checksum as for saved applications (Form1.TabTooltipsAndFolders.vb): start at 12 and add the
         ' character code of each character of the fixed text, path and name.
         Dim exstr_id As String = "000080300000005760000932j" & pfad & Strings.Left(pfad, 11) & "604339000" & name & "0400021700800"
         Dim l As Integer = 12
