@@ -55,8 +55,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton42_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStripButton42.MouseDown
         On Error Resume Next
-        ' 1048576 is the value of MouseButtons.Left.
-        If e.Button = 1048576 Then
+        If e.Button = MouseButtons.Left Then
             ' Fenster is set to match the pane before the reload, so the refresh works on that
             ' pane.
             If navContainerFenster = 1 Then
@@ -72,7 +71,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton19_MouseDown(sender As Object, e As MouseEventArgs) Handles ToolStripButton19.MouseDown
         On Error Resume Next
-        If e.Button = 1048576 Then
+        If e.Button = MouseButtons.Left Then
             If navContainerFenster = 1 Then
                 ListView1.Focus()
                 Form2.Fenster.Text = "1"
@@ -160,7 +159,7 @@ Partial Public Class Form1
 
     Private Sub Label11_MouseDown(sender As Object, e As MouseEventArgs) Handles Label11.MouseDown
         On Error Resume Next
-        If e.Button = 1048576 Then
+        If e.Button = MouseButtons.Left Then
             hideMenus()
             Dim MsgRes
             If Form2.lang.Text = "1" Then MsgRes = MsgBox("Are you sure that you want to disable the preview size limit? Loading the preview can lead to long waiting times for particularly large files.", MsgBoxStyle.YesNo + MsgBoxStyle.Question,
@@ -183,7 +182,7 @@ Partial Public Class Form1
 
     Private Sub Label9_MouseDown(sender As Object, e As MouseEventArgs) Handles Label9.MouseDown
         On Error Resume Next
-        If e.Button = 1048576 Then
+        If e.Button = MouseButtons.Left Then
             hideMenus()
             ' Only the in-memory value changes and the registry is untouched, so this lasts for
             ' the current session only.
@@ -199,7 +198,7 @@ Partial Public Class Form1
 
     Private Sub taskSel5_MouseDown(sender As Object, e As MouseEventArgs) Handles taskSel5.MouseDown
         On Error Resume Next
-        If e.Button = 1048576 Then taskselExec(taskSel5.Text)
+        If e.Button = MouseButtons.Left Then taskselExec(taskSel5.Text)
     End Sub
 
     Private Sub VereinfachteAuswahlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VereinfachteAuswahlToolStripMenuItem.Click
