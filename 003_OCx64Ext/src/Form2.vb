@@ -162,7 +162,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub Form5_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Form2_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         On Error Resume Next
 
         If e.KeyCode = Keys.Escape Then

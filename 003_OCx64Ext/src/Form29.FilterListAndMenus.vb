@@ -68,7 +68,7 @@ Partial Public Class Form29
         ' form closes.
         Timer2.Enabled = True
     End Sub
-    Private Sub LinkLabel1_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If Button2.Enabled = True Then

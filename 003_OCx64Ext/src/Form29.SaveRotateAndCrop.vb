@@ -86,7 +86,7 @@ Partial Public Class Form29
         Changes = 1
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button16.Click
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         On Error Resume Next
         Speichern()
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class Form29
         ApplyFilter()
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
+    Private Sub LinkLabel4_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
         On Error Resume Next
         If e.Button = MouseButtons.Left Then
             ' A pending preview is discarded first, so the sizing dialog works on the applied

@@ -10,7 +10,7 @@ Partial Public Class Form36
     Inherits System.Windows.Forms.Form
     Dim closingOnce = 0
 
-    Private Sub Form34_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form36_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Errors are skipped so Application.Exit always runs. DeleteSetting throws if the value
         ' was never saved, and DeleteFile throws if the cache file is missing.

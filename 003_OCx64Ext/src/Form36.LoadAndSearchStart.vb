@@ -14,7 +14,7 @@ Partial Public Class Form36
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Form34_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form36_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any failing step is skipped and loading continues, so later settings still apply after
         ' an earlier error.
         On Error Resume Next

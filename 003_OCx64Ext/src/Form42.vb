@@ -395,7 +395,7 @@ TimerSuperStart:
 
     Private Sub Form42_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         On Error Resume Next
-        PictureBox1_MouseUp(Me, e)
+        Leinwand_MouseUp(Me, e)
     End Sub
 
     Private Sub Form42_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
@@ -502,7 +502,7 @@ TimerSuperStart:
         Timer3.Enabled = True
     End Sub
 
-    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Leinwand.MouseMove
+    Private Sub Leinwand_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Leinwand.MouseMove
         On Error Resume Next
         ' Only a move of more than 4 pixels brings the cursor back. Timer6 restarts on every move,
         ' so the cursor hides 2500 ms after the mouse stops.
@@ -514,7 +514,7 @@ TimerSuperStart:
         Timer6.Enabled = True
     End Sub
 
-    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Leinwand.MouseUp
+    Private Sub Leinwand_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Leinwand.MouseUp
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Timer2.Enabled = False
@@ -572,12 +572,12 @@ TimerSuperStart:
 
     Private Sub descrDisplay_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles descrDisplay.MouseUp
         On Error Resume Next
-        PictureBox1_MouseUp(Me, e)
+        Leinwand_MouseUp(Me, e)
     End Sub
 
     Private Sub infoDisplay_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles infoDisplay.MouseUp
         On Error Resume Next
-        PictureBox1_MouseUp(Me, e)
+        Leinwand_MouseUp(Me, e)
     End Sub
 
     Private Sub Timer7_Tick(sender As Object, e As EventArgs) Handles Timer7.Tick

@@ -52,7 +52,7 @@ Public Class Form59
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form59_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         On Error Resume Next
 
@@ -149,7 +149,7 @@ Public Class Form59
         End If
 
         ' Lays the window out once for its starting size.
-        Form1_Resize(Me, e)
+        Form59_Resize(Me, e)
 
         Timer2.Enabled = True
         ' Timer3 moves focus to the combo box once the form is visible.
@@ -996,7 +996,7 @@ Public Class Form59
     ''' above the status bar. At 984 by 661 the box becomes 905 by 582 (92 %) and is centred in that
     ''' area.
     ''' </summary>
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Form59_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
         On Error Resume Next
 
