@@ -64,7 +64,7 @@ Partial Public Class Form10
         ' Left(TimeString, 5) keeps hours and minutes, e.g. "14:07:33" gives "14:07". The setting
         ' is written at most once per minute. The first tick always writes, because lastTS starts
         ' as Nothing.
-        If CStr(lastTS) = Microsoft.VisualBasic.Left(TimeString, 5) Then Exit Sub
+        If lastTS = Microsoft.VisualBasic.Left(TimeString, 5) Then Exit Sub
         lastTS = Microsoft.VisualBasic.Left(TimeString, 5)
         SaveSetting("Operation Center x64 Platform", "Timestamp", "ascii", lastTS)
     End Sub

@@ -424,7 +424,7 @@ lastTSAusnahme:
                 ' stops the run.
                 For Each MyDrive In MyDrives
                     If LCase(Strings.Left(MyDrive.ToString, 2)) = LCase(Strings.Left(Me.TextBox2.Text, 2)) Then
-                        freeSpace = CLng(MyDrive.TotalFreeSpace)
+                        freeSpace = MyDrive.TotalFreeSpace
                         If freeSpace = 0 Then
 
                             If userCancel = 0 Then Form1.extSignalAuswertung(0)
