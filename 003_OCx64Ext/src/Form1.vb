@@ -235,8 +235,8 @@ Public Class Form1
         If GetSetting("Operation Center x64 Platform", "Settings", "Sound", 1) = 0 Then Exit Sub
         If GetSetting("Operation Center x64 Platform", "Settings", "Sound_Ext", 1) = 0 Then Exit Sub
         If startExtSignalTimer + 7000 < (DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds Then
-            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msge", 0)
-            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msgf", 0)
+            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msge", AppWinStyle.Hide)
+            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msgf", AppWinStyle.Hide)
         End If
     End Sub
 

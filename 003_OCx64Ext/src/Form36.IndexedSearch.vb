@@ -484,8 +484,8 @@ Partial Public Class Form36
             Else
                 antwort = MsgBox("Es existiert bereits ein Lesezeichen mit diesem Namen. Soll das vorhandene durch das neue ersetzt werden?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Lesezeichen hinzufügen")
             End If
-            ' 7 is the No answer; clickedNo records that the user declined to replace.
-            If antwort = 7 Then
+            ' clickedNo records that the user declined to replace.
+            If antwort = MsgBoxResult.No Then
                 clickedNo = 1
                 Exit Sub
             End If

@@ -431,9 +431,9 @@ Public Class Form4
             Form1.checkIfOptical(Strings.Left(ComboBox1.Text, 2))
             If Form1.isOptical.Text = "1" Then
                 If Form1.lang.Text = "1" Then
-                    MsgBox("The selected drive is read-only.", 16, Me.Text)
+                    MsgBox("The selected drive is read-only.", vbCritical, Me.Text)
                 Else
-                    MsgBox("Das ausgewählte Laufwerk kann nicht beschrieben werden.", 16, Me.Text)
+                    MsgBox("Das ausgewählte Laufwerk kann nicht beschrieben werden.", vbCritical, Me.Text)
                 End If
             Else
                 Me.Cursor = Cursors.WaitCursor
@@ -550,9 +550,9 @@ Public Class Form4
 
 10:             If abbruch = 1 Then
                     If Form1.lang.Text = "1" Then
-                        MsgBox("Cancelled by user.", 16, Me.Text)
+                        MsgBox("Cancelled by user.", vbCritical, Me.Text)
                     Else
-                        MsgBox("Abbruch durch Nutzer.", 16, Me.Text)
+                        MsgBox("Abbruch durch Nutzer.", vbCritical, Me.Text)
                     End If
                     Panel2.Visible = False
                     Label4.Visible = False
@@ -604,9 +604,9 @@ Public Class Form4
                     End If
                     If (tmpStr2 = "" Or tmpStr2 = "\") Then ' Es sollte eine Fehlermeldung erfolgen.
                         If Form1.lang.Text = "1" Then
-                            MsgBox("An error occurred. Operation Center must be closed as a precaution.", 16, Me.Text)
+                            MsgBox("An error occurred. Operation Center must be closed as a precaution.", vbCritical, Me.Text)
                         Else
-                            MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", 16, Me.Text)
+                            MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", vbCritical, Me.Text)
                         End If
                         Application.Exit()
                         End
@@ -620,9 +620,9 @@ Public Class Form4
                                 ' Installer: Cleanup deaktiviert; Desktop.ini libs dürfen nicht gelöscht werden
                             Else
                                 If Form1.lang.Text = "1" Then
-                                    MsgBox("In the download folder, files of various types are intended for cleaning. Check the list carefully before cleaning.", 64, Me.Text)
+                                    MsgBox("In the download folder, files of various types are intended for cleaning. Check the list carefully before cleaning.", vbInformation, Me.Text)
                                 Else
-                                    MsgBox("Im Download-Ordner sind Dateien verschiedener Arten zur Bereinigung vorgesehen. Prüfen Sie die Liste vor der Bereinigung sorgfältig.", 64, Me.Text)
+                                    MsgBox("Im Download-Ordner sind Dateien verschiedener Arten zur Bereinigung vorgesehen. Prüfen Sie die Liste vor der Bereinigung sorgfältig.", vbInformation, Me.Text)
                                 End If
                                 Exit For
                             End If
@@ -656,9 +656,9 @@ Public Class Form4
             End If
         Next
         If Form1.lang.Text = "1" Then
-            MsgBox("An error occurred. Operation Center must be closed as a precaution.", 16, Me.Text)
+            MsgBox("An error occurred. Operation Center must be closed as a precaution.", vbCritical, Me.Text)
         Else
-            MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", 16, Me.Text)
+            MsgBox("Es trat ein Fehler auf. Operation Center muss sicherheitshalber beendet werden.", vbCritical, Me.Text)
         End If
         Application.Exit()
         Exit Sub
