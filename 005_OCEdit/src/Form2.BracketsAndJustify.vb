@@ -263,8 +263,8 @@ Partial Public Class Form2
     Public Sub setJustified()
         On Error Resume Next
         Dim sstart, slen As Integer
-        sstart = CInt(RichTextBox1.SelectionStart)
-        slen = CInt(RichTextBox1.SelectionLength)
+        sstart = RichTextBox1.SelectionStart
+        slen = RichTextBox1.SelectionLength
         Dim suchbegin, suchende As Integer
         suchbegin = 0
         suchende = 0

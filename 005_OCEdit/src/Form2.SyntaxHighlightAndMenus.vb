@@ -49,14 +49,14 @@ Partial Public Class Form2
         If suchstart < 1 Then suchstart = 1
         ' Milliseconds since a fixed date, used only as a start time. Only the difference to
         ' the later reading matters.
-        stopwatch = CDbl(DateTime.UtcNow.Subtract(New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds())
+        stopwatch = DateTime.UtcNow.Subtract(New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds()
 10:         s1 = 0
         s1 = InStr(suchstart, test, "<")
         ' If the angle-bracket pass has run longer than 2000 ms, it stops here and
         ' zeichensuche keeps the position it reached. The later passes then ignore any match
         ' that starts beyond that position, so none of them colours text past the point where
         ' the first pass gave up.
-        If stopwatch + 2000 < CDbl(DateTime.UtcNow.Subtract(New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds()) Then
+        If stopwatch + 2000 < DateTime.UtcNow.Subtract(New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds() Then
             s1 = 0
             zeichensuche = suchstart
         End If
