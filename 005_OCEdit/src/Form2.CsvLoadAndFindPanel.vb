@@ -134,8 +134,8 @@ Partial Public Class Form2
         ' The warning panel only shows when the file was not read as UTF-8.
         If (check = 1) And (isUTF8 = 0) Then u8Label.Visible = True
 
-        Dim bool As Integer = 0
-        Dim ghj As Integer = 0
+        Dim hasError As Integer = 0
+        Dim gridRow As Integer = 0
         If isUTF8 = 1 Then
             Err.Clear()
             ' Splitting on LF and then removing CR handles both CRLF and LF line endings.
@@ -143,11 +143,11 @@ Partial Public Class Form2
             Dim iArr() As String = allText.Split(vbLf)
             ' On Error Resume Next keeps running after a failed read, so this flag is the only
             ' record of the failure. It is reported at the end.
-            If Err.Number > 0 Then bool = 1
+            If Err.Number > 0 Then hasError = 1
             For coz = 0 To iArr.Length - 1
                 i = 0
                 iArr(coz) = iArr(coz).Replace(vbCr, "")
-                ' Empty lines are skipped and do not advance ghj, so grid rows stay contiguous.
+                ' Empty lines are skipped and do not advance gridRow, so grid rows stay contiguous.
                 If iArr(coz) = "" Then
                 Else
                     If Microsoft.VisualBasic.Right(iArr(coz), 1) <> dt Then
@@ -158,7 +158,7 @@ Partial Public Class Form2
 
                     For zI As Integer = 1 To Len(iArr(coz))
                         If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(iArr(coz), zI), 1) = dt Then
-                            DataGridView1.CurrentCell = DataGridView1(i, ghj)
+                            DataGridView1.CurrentCell = DataGridView1(i, gridRow)
                             ' zS is always empty at the start of a line, because every line ends
                             ' with a delimiter that flushes it.
                             DataGridView1.CurrentCell.Value = zS
@@ -177,7 +177,7 @@ Partial Public Class Form2
                         DataGridView1.Columns.Item(zI).Name = Trim(Str(zI + 1))
                         DataGridView1.Columns(zI).Width = Form3.dpiMeasure.Width
                     Next zI
-                    ghj = ghj + 1
+                    gridRow = gridRow + 1
                 End If
 30:
             Next coz
@@ -193,7 +193,7 @@ Partial Public Class Form2
             i = 0
             Err.Clear()
             s = LineInput(1)
-            If Err.Number > 0 Then bool = 1
+            If Err.Number > 0 Then hasError = 1
             If s = "" Then
             Else
                 If Microsoft.VisualBasic.Right(s, 1) <> dt Then
@@ -204,7 +204,7 @@ Partial Public Class Form2
 
                 For zI As Integer = 1 To Len(s)
                     If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(s, zI), 1) = dt Then
-                        DataGridView1.CurrentCell = DataGridView1(i, ghj)
+                        DataGridView1.CurrentCell = DataGridView1(i, gridRow)
                         DataGridView1.CurrentCell.Value = zS
                         zS = ""
                         i = i + 1
@@ -221,7 +221,7 @@ Partial Public Class Form2
                     DataGridView1.Columns.Item(zI).Name = Trim(Str(zI + 1))
                     DataGridView1.Columns(zI).Width = Form3.dpiMeasure.Width
                 Next zI
-                ghj = ghj + 1
+                gridRow = gridRow + 1
             End If
 25:
         Loop
@@ -258,7 +258,7 @@ Partial Public Class Form2
 
         ' The error is reported after the grid and title are set, so whatever was read stays on
         ' screen.
-        If bool = 1 Then
+        If hasError = 1 Then
             If Form3.lang.Text = "1" Then
                 MsgBox("An error occurred while reading the file.", vbCritical, "Error")
             Else
