@@ -118,7 +118,7 @@ Partial Public Class Form1
                 Else
                     MsgBox("Es konnte keine Verbindung zum FTP-Server hergestellt werden. Prüfen Sie, ob eine Internetverbindung besteht und die Zugangsdaten korrekt sind.", MsgBoxStyle.Critical, Me.Text)
                 End If
-                If Len(Form2.TextBox1.Text) > 0 And Strings.Right(Form2.ComboBox1.Text, CInt(Len(Form2.TextBox1.Text)) + 1) = ":" & Form2.TextBox1.Text Then Form2.ComboBox1.Text = Strings.Left(Form2.ComboBox1.Text, CInt(Len(Form2.ComboBox1.Text)) - CInt(Len(Form2.TextBox1.Text)) - 1)
+                If Len(Form2.TextBox1.Text) > 0 And Strings.Right(Form2.ComboBox1.Text, Len(Form2.TextBox1.Text) + 1) = ":" & Form2.TextBox1.Text Then Form2.ComboBox1.Text = Strings.Left(Form2.ComboBox1.Text, Len(Form2.ComboBox1.Text) - Len(Form2.TextBox1.Text) - 1)
                 Form2.unsetWentThruOK()
                 Form2.Show()
             End If
@@ -164,10 +164,10 @@ serverFailContinue:
             Dim parts() As String = results(i).ToString.Split(" ")
             ' The name starts at field 8. Later fields are rejoined with single spaces until an
             ' empty field, so a run of spaces inside a name becomes one space.
-            Dateiname = CStr(parts(8).ToString)
+            Dateiname = parts(8).ToString
             For ZZ = 9 To parts.Length - 1
-                If Len(CStr(parts(ZZ).ToString)) > 0 Then
-                    Dateiname = Dateiname & " " & CStr(parts(ZZ).ToString)
+                If Len(parts(ZZ).ToString) > 0 Then
+                    Dateiname = Dateiname & " " & parts(ZZ).ToString
                 Else
                     Exit For
                 End If
@@ -200,13 +200,13 @@ serverFailContinue:
                     ansicht = CLng(parts(4)).ToString("n0")
                     ' Padding to 20 digits makes text order match numeric order. For example, 1234
                     ' becomes "00000000000000001234", which sorts after "00000000000000000999".
-                    Form3.Temp.Text = (CStr(itemsize.ToString("D20")))
+                    Form3.Temp.Text = itemsize.ToString("D20")
                     FileSize = FileSize + Int(Form3.Temp.Text)
                 End If
-                Dateiname = CStr(parts(8).ToString)
+                Dateiname = parts(8).ToString
                 For ZZ = 9 To parts.Length - 1
-                    If Len(CStr(parts(ZZ).ToString)) > 0 Then
-                        Dateiname = Dateiname & " " & CStr(parts(ZZ).ToString)
+                    If Len(parts(ZZ).ToString) > 0 Then
+                        Dateiname = Dateiname & " " & parts(ZZ).ToString
                     Else
                         Exit For
                     End If
@@ -243,8 +243,8 @@ serverFailContinue:
         ' unset and the parentheses are empty.
         If FileSize > 0 Then
             FileSizeReadable = Fix(FileSize / 1024).ToString & " KB"
-            If FileSize >= 1048576 Then FileSizeReadable = Format(CDbl(FileSize / 1048576), "#.0").ToString & " MB"
-            If FileSize >= 1073741824 Then FileSizeReadable = Format(CDbl(FileSize / 1073741824), "#.0").ToString & " GB"
+            If FileSize >= 1048576 Then FileSizeReadable = Format(FileSize / 1048576, "#.0").ToString & " MB"
+            If FileSize >= 1073741824 Then FileSizeReadable = Format(FileSize / 1073741824, "#.0").ToString & " GB"
         End If
 
         If folder = 0 Then
@@ -311,7 +311,7 @@ NoNeedForOneMoreAnd:
             For i As Integer = 0 To ListView2.Items.Count - 1
                 ' Subitem 6 gets the reversed row index. With 3 items, row 0 gets ...002, row 1
                 ' ...001 and row 2 ...000, so sorting on column 6 reverses the current order.
-                ListView2.Items.Item(i).SubItems(6).Text = (CStr((CInt(ListView2.Items.Count) - 1 - i).ToString("D20")))
+                ListView2.Items.Item(i).SubItems(6).Text = (ListView2.Items.Count - 1 - i).ToString("D20")
             Next
             ListView2.ListViewItemSorter = New ListViewItemComparer(6)
             LastColumnSO2 = 99
@@ -456,7 +456,7 @@ noRefreshSound2:
         ' EinlesenServer. LastColumnSO then becomes 99, or falls back to 0 when it was 99.
         If e.Column = LastColumn Then
             For i As Integer = 0 To ListView1.Items.Count - 1
-                ListView1.Items.Item(i).SubItems(6).Text = (CStr((CInt(ListView1.Items.Count) - 1 - i).ToString("D20")))
+                ListView1.Items.Item(i).SubItems(6).Text = (ListView1.Items.Count - 1 - i).ToString("D20")
             Next
             ListView1.ListViewItemSorter = New ListViewItemComparer(6)
             If LastColumnSO = 99 Then LastColumnSO = 0 Else LastColumnSO = 99
