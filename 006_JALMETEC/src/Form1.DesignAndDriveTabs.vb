@@ -401,11 +401,11 @@ Partial Public Class Form1
                     If Form3.lang.Text = "1" Then
 
 
-                        ' Style 64 shows the information icon with an OK button.
-                        MsgBox("Updating the drive list takes a long time because a network drive is not responding. Make sure it is responsive to avoid future lags.", 64, "Note")
+                        ' The Information style shows its icon with an OK button.
+                        MsgBox("Updating the drive list takes a long time because a network drive is not responding. Make sure it is responsive to avoid future lags.", MsgBoxStyle.Information, "Note")
 
                     Else
-                        MsgBox("Das Aktualisieren der Laufwerksliste dauert sehr lange, weil ein Netzlaufwerk nicht reagiert. Tragen Sie Sorge dafür, dass es reagiert, um zukünftige Verzögerungen zu vermeiden.", 64, "Hinweis")
+                        MsgBox("Das Aktualisieren der Laufwerksliste dauert sehr lange, weil ein Netzlaufwerk nicht reagiert. Tragen Sie Sorge dafür, dass es reagiert, um zukünftige Verzögerungen zu vermeiden.", MsgBoxStyle.Information, "Hinweis")
                     End If
 
                 End If

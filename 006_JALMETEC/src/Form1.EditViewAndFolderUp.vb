@@ -25,15 +25,15 @@ Partial Public Class Form1
         Cursor = Cursors.WaitCursor
         If GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1) = 1 Then
             If itype = 1 Then
-                Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /peditor" & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, 1)
+                Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /peditor" & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             Else
-                Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, 1)
+                Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             End If
         Else
             If itype = 1 Then
-                Shell("explorer.exe """ & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & """", 1)
+                Shell("explorer.exe """ & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & """", AppWinStyle.NormalFocus)
             Else
-                Shell("notepad.exe """ & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & """", 1)
+                Shell("notepad.exe """ & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & """", AppWinStyle.NormalFocus)
             End If
         End If
         Cursor = Cursors.Arrow
@@ -167,7 +167,7 @@ Partial Public Class Form1
             End If
             Form5.ShowDialog()
         Else
-            Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & local_file & "/v", 1)
+            Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & local_file & "/v", AppWinStyle.NormalFocus)
         End If
     End Sub
 
