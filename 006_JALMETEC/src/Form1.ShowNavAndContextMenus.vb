@@ -536,9 +536,9 @@ Partial Public Class Form1
         ' no file of that name was found.
         targetLen = FileLen(Form3.locationLocal.Text & zipName)
         If targetLen = -1 Then
-            Dim str_besprechungen_neu_datei As String = Form3.locationLocal.Text & zipName
+            Dim str_zip_neu_datei As String = Form3.locationLocal.Text & zipName
             Dim stream As FileStream = New FileStream(My.Application.Info.DirectoryPath & "\zip", FileMode.Open, FileAccess.Read) 'Hier wird das leere ZIP-Archiv geöffnet und gelesen.
-            Dim streamNeu As FileStream = New FileStream(str_besprechungen_neu_datei, FileMode.Create) 'Hier wird das neue, leere ZIP-Archiv geöffnet.
+            Dim streamNeu As FileStream = New FileStream(str_zip_neu_datei, FileMode.Create) 'Hier wird das neue, leere ZIP-Archiv geöffnet.
             Dim bytFile(stream.Length) As Byte 'In diese Variable wird das alte, leere ZIP-Archiv eingelesen.
             ' The array has stream.Length + 1 slots because a VB array bound is the upper index.
             ' With the 22-byte template it holds 23 bytes, and the read into offset 1 fills slots
