@@ -82,7 +82,7 @@ Partial Public Class Form3
         'Statusleiste
         On Error Resume Next
 
-        ToolStripButton35_Click(Me, e)
+        ToolStripButton25_Click(Me, e)
     End Sub
     Private Sub DateinameAnzeigenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateinameAnzeigenToolStripMenuItem.Click
         'Dateinamen
@@ -116,7 +116,7 @@ Partial Public Class Form3
         'Statusleiste
         On Error Resume Next
 
-        ToolStripButton35_Click(Me, e)
+        ToolStripButton25_Click(Me, e)
     End Sub
     Private Sub DateinameAnzeigenToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateinameAnzeigenToolStripMenuItem1.Click
         On Error Resume Next

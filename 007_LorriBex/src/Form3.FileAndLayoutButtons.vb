@@ -251,7 +251,7 @@ beginndateicheck:
 
     End Sub
 
-    Private Sub ToolStripButton35_Click(sender As Object, e As EventArgs) Handles ToolStripButton25.Click
+    Private Sub ToolStripButton25_Click(sender As Object, e As EventArgs) Handles ToolStripButton25.Click
 
         On Error Resume Next
 

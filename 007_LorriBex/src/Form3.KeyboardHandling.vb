@@ -114,12 +114,12 @@ Partial Public Class Form3
                     If Form4.lang.Text = "1" Then
                         If e.KeyCode = Keys.F Then ToolStripButton34_Click(Me, e)
                         If e.KeyCode = Keys.G Then ToolStripButton20_Click(Me, e)
-                        If e.KeyCode = Keys.S Then ToolStripButton35_Click(Me, e)
+                        If e.KeyCode = Keys.S Then ToolStripButton25_Click(Me, e)
                         If e.KeyCode = Keys.U Then ToolStripButton36_Click(Me, e)
                     Else
                         If e.KeyCode = Keys.D Then ToolStripButton34_Click(Me, e)
                         If e.KeyCode = Keys.G Then ToolStripButton20_Click(Me, e)
-                        If e.KeyCode = Keys.S Then ToolStripButton35_Click(Me, e)
+                        If e.KeyCode = Keys.S Then ToolStripButton25_Click(Me, e)
                         If e.KeyCode = Keys.T Then ToolStripButton36_Click(Me, e)
                     End If
                 End If
