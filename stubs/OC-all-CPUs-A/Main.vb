@@ -1,8 +1,8 @@
 ' Stand-in for OC-all-CPUs-A.exe, the suite's "run as administrator" helper, which has no project here.
-' What its callers hand over (002 Form1.22/Form1.47, 003 Form46): AllUsersApplicationData\~exec_as_admin.tmp
-' with line 1 = the file to run and line 2 = whole seconds since 2016-01-01 UTC; Temporary\EAA = the length of
-' that file; Temporary\Admin_Run_Hidden = 1 to run it hidden. The hand-over is used once. There is no
-' elevation here: the file runs with the rights of the current user.
+' What its callers hand over (002 Form1.CommandLine.vb and Form1.TabTooltipsAndFolders.vb, 003 Form46):
+' AllUsersApplicationData\~exec_as_admin.tmp with line 1 = the file to run and line 2 = whole seconds since
+' 2016-01-01 UTC; Temporary\EAA = the length of that file; Temporary\Admin_Run_Hidden = 1 to run it hidden. The
+' hand-over is used once. There is no elevation here: the file runs with the rights of the current user.
 Module Main
 
     Sub Main()
