@@ -150,23 +150,23 @@ Partial Public Class Form1
                         ' A full menu rejects the whole plug-in before any slot is taken. A
                         ' plug-in flagged for both File and Extras is then left out of Extras too,
                         ' even if Extras still has room.
-                        If cd > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", 16) : GoTo 10
+                        If cd > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", MsgBoxStyle.Critical) : GoTo 10
                     Else
-                        If cd > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", 16) : GoTo 10
+                        If cd > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", MsgBoxStyle.Critical) : GoTo 10
                     End If
                 End If
                 If LCase(h4) = "menue_extras=true" Or LCase(h5) = "menue_extras=true" Or LCase(h6) = "menue_extras=true" Then
                     If Form2.lang.Text = "1" Then
-                        If ce > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", 16) : GoTo 10
+                        If ce > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", MsgBoxStyle.Critical) : GoTo 10
                     Else
-                        If ce > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", 16) : GoTo 10
+                        If ce > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", MsgBoxStyle.Critical) : GoTo 10
                     End If
                 End If
                 If LCase(h4) = "menue_context=true" Or LCase(h5) = "menue_context=true" Or LCase(h6) = "menue_context=true" Then
                     If Form2.lang.Text = "1" Then
-                        If ck > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", 16) : GoTo 10
+                        If ck > 5 Then MsgBox("The following plugin could not be loaded:" + vbCrLf + h2 + vbCrLf + vbCrLf + "The number of maximum possible plugins has been reached.", MsgBoxStyle.Critical) : GoTo 10
                     Else
-                        If ck > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", 16) : GoTo 10
+                        If ck > 5 Then MsgBox("Das folgende Plug-In konnte nicht geladen werden:" + vbCrLf + h2 + vbCrLf + vbCrLf + "Die Anzahl der maximal möglichen Plug-Ins ist erreicht.", MsgBoxStyle.Critical) : GoTo 10
                     End If
                 End If
 

@@ -125,7 +125,7 @@ Partial Public Class Form1
                 Me.Cursor = Cursors.WaitCursor
                 ' The quotes keep a path containing spaces together as one explorer argument.
                 ' Style 1 shows the started window normally with focus.
-                Shell("explorer """ + Form2.Location_b.Text + ListView2.SelectedItems(0).Text + """", 1)
+                Shell("explorer """ + Form2.Location_b.Text + ListView2.SelectedItems(0).Text + """", AppWinStyle.NormalFocus)
             Else
                 Exit Sub
             End If
@@ -144,7 +144,7 @@ Partial Public Class Form1
                     End If
                 End If
                 Me.Cursor = Cursors.WaitCursor
-                Shell("explorer """ + Form2.Location.Text + ListView1.SelectedItems(0).Text + """", 1)
+                Shell("explorer """ + Form2.Location.Text + ListView1.SelectedItems(0).Text + """", AppWinStyle.NormalFocus)
             Else
                 Exit Sub
             End If
@@ -162,7 +162,7 @@ Partial Public Class Form1
             End If
             Me.Cursor = Cursors.WaitCursor
             ' OpenAs_RunDLL shows the Windows "Open with" dialog for the given file.
-            Shell("RUNDLL32.EXE shell32.dll,OpenAs_RunDLL " + Form2.Location_b.Text + ListView2.SelectedItems(0).Text, 1)
+            Shell("RUNDLL32.EXE shell32.dll,OpenAs_RunDLL " + Form2.Location_b.Text + ListView2.SelectedItems(0).Text, AppWinStyle.NormalFocus)
         Else
             If ListView1.SelectedItems(0).Text = "" Then
                 Exit Sub
@@ -170,7 +170,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
             Me.Cursor = Cursors.WaitCursor
-            Shell("RUNDLL32.EXE shell32.dll,OpenAs_RunDLL " + Form2.Location.Text + ListView1.SelectedItems(0).Text, 1)
+            Shell("RUNDLL32.EXE shell32.dll,OpenAs_RunDLL " + Form2.Location.Text + ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
         End If
         ' Shell returns once the process has started, so the cursor is reset without waiting for
         ' the program.
@@ -523,15 +523,15 @@ outOfLoop:
         If GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung") = "" Then
         Else
             If My.Computer.FileSystem.FileExists(GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung")) Then
-                Shell(GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung"), 1)
+                Shell(GetSetting("Operation Center x64 Platform", "Settings", "Individual_Fotoverwaltung"), AppWinStyle.NormalFocus)
                 Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
         End If
         If Form2.Fenster.Text = "2" Then
-            Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location_b.Text, 1)
+            Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location_b.Text, AppWinStyle.NormalFocus)
         Else
-            Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location.Text, 1)
+            Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location.Text, AppWinStyle.NormalFocus)
         End If
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -566,7 +566,7 @@ outOfLoop:
         Else
             SaveSetting("Operation Center x64 Platform", "Settings", "Feedback_Reminder", 0)
         End If
-        Shell(My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe /feedback", 1)
+        Shell(My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe /feedback", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

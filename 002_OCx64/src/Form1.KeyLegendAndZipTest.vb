@@ -90,7 +90,7 @@ Partial Public Class Form1
         ' A Longer_Timeout value of 9 is treated as "internet access disabled", and nothing is
         ' opened.
         If GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0) = 9 Then
-            If Form2.lang.Text = "1" Then MsgBox("The software´s internal access to the Internet is disabled at the moment. You can re-enable it under ""Extras - Options - Internet Access"".", 64, "Rate in Microsoft Store") Else MsgBox("Der programminterne Internet-Zugriff ist zurzeit deaktiviert. Unter ""Extras - Optionen - Internet-Zugriff"" können Sie ihn wieder aktivieren.", 64, "Im Microsoft Store bewerten")
+            If Form2.lang.Text = "1" Then MsgBox("The software´s internal access to the Internet is disabled at the moment. You can re-enable it under ""Extras - Options - Internet Access"".", MsgBoxStyle.Information, "Rate in Microsoft Store") Else MsgBox("Der programminterne Internet-Zugriff ist zurzeit deaktiviert. Unter ""Extras - Optionen - Internet-Zugriff"" können Sie ihn wieder aktivieren.", MsgBoxStyle.Information, "Im Microsoft Store bewerten")
         Else
             Cursor = Cursors.WaitCursor
             ' Written before the store opens, so the reminder setting is cleared even if the

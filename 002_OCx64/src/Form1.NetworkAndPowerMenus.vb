@@ -199,9 +199,9 @@ Partial Public Class Form1
 
         If Clipboard.ContainsText = False And Clipboard.ContainsImage = False Then
             If Form2.lang.Text = "1" Then 'English
-                MsgBox("The clipboard does not contain text or image data.", 16, "New File from Clipboard")
+                MsgBox("The clipboard does not contain text or image data.", MsgBoxStyle.Critical, "New File from Clipboard")
             Else
-                MsgBox("Die Zwischenablage enthält keine Text- oder Bilddaten.", 16, "Neue Datei aus Zwischenablage")
+                MsgBox("Die Zwischenablage enthält keine Text- oder Bilddaten.", MsgBoxStyle.Critical, "Neue Datei aus Zwischenablage")
                 Exit Sub
             End If
             Exit Sub
@@ -265,9 +265,9 @@ Partial Public Class Form1
             If i = 100000 Then
                 Cursor = Cursors.Arrow
                 If Form2.lang.Text = "1" Then 'English
-                    MsgBox("The file could not be created.", 16, "New File from Clipboard")
+                    MsgBox("The file could not be created.", MsgBoxStyle.Critical, "New File from Clipboard")
                 Else
-                    MsgBox("Die Datei konnte nicht erstellt werden.", 16, "Neue Datei aus Zwischenablage")
+                    MsgBox("Die Datei konnte nicht erstellt werden.", MsgBoxStyle.Critical, "Neue Datei aus Zwischenablage")
                 End If
 
                 Exit Sub
@@ -309,9 +309,9 @@ Partial Public Class Form1
         If Not System.IO.File.Exists(strLocation & strNeueDatei) Or Fehler = 1 Then
             Cursor = Cursors.Arrow
             If Form2.lang.Text = "1" Then 'English
-                MsgBox("An error occurred while creating the file.", 16, "New File from Clipboard")
+                MsgBox("An error occurred while creating the file.", MsgBoxStyle.Critical, "New File from Clipboard")
             Else
-                MsgBox("Beim Erstellen der Datei trat ein Fehler auf.", 16, "Neue Datei aus Zwischenablage")
+                MsgBox("Beim Erstellen der Datei trat ein Fehler auf.", MsgBoxStyle.Critical, "Neue Datei aus Zwischenablage")
             End If
             Exit Sub
         End If

@@ -54,9 +54,9 @@ Partial Public Class Form1
         ' item, so nothing is printed in that case.
         If PrintError = 1 Then
             If Form2.lang.Text = "1" Then
-                MsgBox("Only one file can be printed at once. Use ""Show Photos"" if you want to print several photos.", 64, "Print")
+                MsgBox("Only one file can be printed at once. Use ""Show Photos"" if you want to print several photos.", MsgBoxStyle.Information, "Print")
             Else
-                MsgBox("Es kann nur eine Datei gleichzeitig gedruckt werden. Nutzen Sie die Fotoverwaltung, wenn Sie mehrere Fotos drucken möchten.", 64, "Drucken")
+                MsgBox("Es kann nur eine Datei gleichzeitig gedruckt werden. Nutzen Sie die Fotoverwaltung, wenn Sie mehrere Fotos drucken möchten.", MsgBoxStyle.Information, "Drucken")
             End If
             Exit Sub
         End If
@@ -68,9 +68,9 @@ Partial Public Class Form1
 
         If PrintError = 2 Then
             If Form2.lang.Text = "1" Then
-                MsgBox("Folders cannot be printed.", 64, "Print")
+                MsgBox("Folders cannot be printed.", MsgBoxStyle.Information, "Print")
             Else
-                MsgBox("Ordner können nicht gedruckt werden.", 64, "Drucken")
+                MsgBox("Ordner können nicht gedruckt werden.", MsgBoxStyle.Information, "Drucken")
             End If
             Exit Sub
         End If
@@ -240,9 +240,9 @@ PrintFormattings:
 
     Private Sub ShowPrintError(detail As String)
         If Form2.lang.Text = "1" Then
-            MsgBox("The file could not be prepared for printing. " & detail, 16, "Print")
+            MsgBox("The file could not be prepared for printing. " & detail, MsgBoxStyle.Critical, "Print")
         Else
-            MsgBox("Die Datei konnte nicht für den Druck vorbereitet werden. " & detail, 16, "Drucken")
+            MsgBox("Die Datei konnte nicht für den Druck vorbereitet werden. " & detail, MsgBoxStyle.Critical, "Drucken")
         End If
     End Sub
 

@@ -11,9 +11,9 @@ Partial Public Class Form1
         If fs > 0 Then
             If Form2.lang.Text = "1" Then
                 ' 4 + 32 shows Yes/No buttons with a question icon, and 7 is the No result.
-                If MsgBox("A bookmark using this name already exists. Do you want to replace the existing bookmark?", 4 + 32, "Add Bookmark") = 7 Then Exit Sub
+                If MsgBox("A bookmark using this name already exists. Do you want to replace the existing bookmark?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Add Bookmark") = MsgBoxResult.No Then Exit Sub
             Else
-                If MsgBox("Es existiert bereits ein Lesezeichen mit diesem Namen. Soll das vorhandene durch das neue ersetzt werden?", 4 + 32, "Lesezeichen hinzufügen") = 7 Then Exit Sub
+                If MsgBox("Es existiert bereits ein Lesezeichen mit diesem Namen. Soll das vorhandene durch das neue ersetzt werden?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Lesezeichen hinzufügen") = MsgBoxResult.No Then Exit Sub
             End If
             ' Replacing an existing bookmark does not add a file, so the 35-bookmark limit is
             ' skipped.
@@ -142,9 +142,9 @@ Partial Public Class Form1
 
         Dim res As Object
         If Form2.lang.Text = "1" Then
-            res = MsgBox("Do you want to visit " & Chr(34) & e.LinkText & Chr(34) & " now?", 4 + 32, "Open Link")
+            res = MsgBox("Do you want to visit " & Chr(34) & e.LinkText & Chr(34) & " now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Open Link")
         Else
-            res = MsgBox("Möchten Sie " & Chr(34) & e.LinkText & Chr(34) & " jetzt besuchen?", 4 + 32, "Link öffnen")
+            res = MsgBox("Möchten Sie " & Chr(34) & e.LinkText & Chr(34) & " jetzt besuchen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Link öffnen")
         End If
         If res = MsgBoxResult.Yes Then
             Me.Cursor = Cursors.WaitCursor
@@ -298,7 +298,7 @@ Partial Public Class Form1
             SaveSetting(appname:="Operation Center x64 Platform", section:="Temporary", key:="EAA", setting:=FileLen(td & "~exec_as_admin.tmp"))
             ' Any earlier Admin_Run_Hidden value is removed before the helper starts.
             DeleteSetting(appname:="Operation Center x64 Platform", section:="Temporary", key:="Admin_Run_Hidden")
-            Shell("explorer.exe " & Chr(34) & My.Application.Info.DirectoryPath & "\OC-all-CPUs-A.exe" & Chr(34), 1)
+            Shell("explorer.exe " & Chr(34) & My.Application.Info.DirectoryPath & "\OC-all-CPUs-A.exe" & Chr(34), AppWinStyle.NormalFocus)
         Else
             FileOpen(1, td & "~exec_as_admin.tmp", OpenMode.Output)
             PrintLine(1, Form2.Location.Text & ListView1.SelectedItems(0).Text)
@@ -306,7 +306,7 @@ Partial Public Class Form1
             FileClose(1)
             SaveSetting(appname:="Operation Center x64 Platform", section:="Temporary", key:="EAA", setting:=FileLen(td & "~exec_as_admin.tmp"))
             DeleteSetting(appname:="Operation Center x64 Platform", section:="Temporary", key:="Admin_Run_Hidden")
-            Shell("explorer.exe " & Chr(34) & My.Application.Info.DirectoryPath & "\OC-all-CPUs-A.exe" & Chr(34), 1)
+            Shell("explorer.exe " & Chr(34) & My.Application.Info.DirectoryPath & "\OC-all-CPUs-A.exe" & Chr(34), AppWinStyle.NormalFocus)
         End If
 
         Me.Cursor = Cursors.Arrow
@@ -333,18 +333,18 @@ Partial Public Class Form1
             ' The dialog opens only when the active pane has at least one selected item.
             If ListView2.SelectedItems.Count = 0 Then
                 If Form2.lang.Text = "1" Then
-                    MsgBox("First select a file or several files.", 64, "Show SHA256")
+                    MsgBox("First select a file or several files.", MsgBoxStyle.Information, "Show SHA256")
                 Else
-                    MsgBox("Wählen Sie zuerst eine Datei oder mehrere Dateien aus.", 64, "SHA256 zeigen")
+                    MsgBox("Wählen Sie zuerst eine Datei oder mehrere Dateien aus.", MsgBoxStyle.Information, "SHA256 zeigen")
                 End If
                 Exit Sub
             End If
         Else
             If ListView1.SelectedItems.Count = 0 Then
                 If Form2.lang.Text = "1" Then
-                    MsgBox("First select a file or several files.", 64, "Show SHA256")
+                    MsgBox("First select a file or several files.", MsgBoxStyle.Information, "Show SHA256")
                 Else
-                    MsgBox("Wählen Sie zuerst eine Datei oder mehrere Dateien aus.", 64, "SHA256 zeigen")
+                    MsgBox("Wählen Sie zuerst eine Datei oder mehrere Dateien aus.", MsgBoxStyle.Information, "SHA256 zeigen")
                 End If
                 Exit Sub
             End If

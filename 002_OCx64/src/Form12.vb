@@ -43,9 +43,9 @@ Public Class Form12
         If e.Button = MouseButtons.Left Then
             Me.Cursor = Cursors.WaitCursor
             If Form2.lang.Text = "1" Then
-                Shell("explorer ""https://www.vendor.example/privacy.php""", 1)
+                Shell("explorer ""https://www.vendor.example/privacy.php""", AppWinStyle.NormalFocus)
             Else
-                Shell("explorer ""https://www.vendor.example/datenschutz.php""", 1)
+                Shell("explorer ""https://www.vendor.example/datenschutz.php""", AppWinStyle.NormalFocus)
             End If
             Me.Cursor = Cursors.Arrow
         End If

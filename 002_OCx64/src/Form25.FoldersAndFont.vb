@@ -23,9 +23,9 @@ Partial Public Class Form25
                 ' "1" selects English, here and in the web page link.
                 If Form2.lang.Text = "1" Then
                     ' Style 16 shows the critical-stop icon.
-                    MsgBox("Direct access to a network is not possible. Assign a drive letter to network drives via ""Drive – Connect to Network Drive..."".", 16, Me.Text)
+                    MsgBox("Direct access to a network is not possible. Assign a drive letter to network drives via ""Drive – Connect to Network Drive..."".", MsgBoxStyle.Critical, Me.Text)
                 Else
-                    MsgBox("Der direkte Zugriff auf ein Netzwerk ist nicht möglich. Weisen Sie Netzlaufwerken über die Funktion ""Laufwerk – Netzlaufwerk verbinden..."" einen Laufwerksbuchstaben zu.", 16, Me.Text)
+                    MsgBox("Der direkte Zugriff auf ein Netzwerk ist nicht möglich. Weisen Sie Netzlaufwerken über die Funktion ""Laufwerk – Netzlaufwerk verbinden..."" einen Laufwerksbuchstaben zu.", MsgBoxStyle.Critical, Me.Text)
                 End If
                 iPfad = ""
             End If
@@ -47,9 +47,9 @@ Partial Public Class Form25
             If Microsoft.VisualBasic.Right(iPfad, 1) <> "\" Then iPfad = iPfad & "\"
             If Microsoft.VisualBasic.Left(iPfad, 2) = "\\" Then
                 If Form2.lang.Text = "1" Then
-                    MsgBox("Direct access to a network is not possible. Assign a drive letter to network drives via ""Drive – Connect to Network Drive..."".", 16, Me.Text)
+                    MsgBox("Direct access to a network is not possible. Assign a drive letter to network drives via ""Drive – Connect to Network Drive..."".", MsgBoxStyle.Critical, Me.Text)
                 Else
-                    MsgBox("Der direkte Zugriff auf ein Netzwerk ist nicht möglich. Weisen Sie Netzlaufwerken über die Funktion ""Laufwerk – Netzlaufwerk verbinden..."" einen Laufwerksbuchstaben zu.", 16, Me.Text)
+                    MsgBox("Der direkte Zugriff auf ein Netzwerk ist nicht möglich. Weisen Sie Netzlaufwerken über die Funktion ""Laufwerk – Netzlaufwerk verbinden..."" einen Laufwerksbuchstaben zu.", MsgBoxStyle.Critical, Me.Text)
                 End If
                 iPfad = ""
             End If

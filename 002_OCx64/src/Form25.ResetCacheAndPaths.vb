@@ -181,7 +181,7 @@ Partial Public Class Form25
         ' settings when the helper runs.
         SaveSetting("Operation Center x64 Platform", "Temporary", "VELLETEC_Quick", CStr(1))
         ' Style 1 starts the helper in a normal window with focus.
-        Shell(My.Application.Info.DirectoryPath & "\VELLETEC.exe", 1)
+        Shell(My.Application.Info.DirectoryPath & "\VELLETEC.exe", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -274,7 +274,7 @@ Partial Public Class Form25
                         MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Grundeinstellungen wiederherstellen")
                     End If
                 End If
-                Shell(My.Application.Info.DirectoryPath & "\OCFix.exe /resetall", 1)
+                Shell(My.Application.Info.DirectoryPath & "\OCFix.exe /resetall", AppWinStyle.NormalFocus)
             End If
         Else
             Dim result As Object
@@ -320,7 +320,7 @@ Partial Public Class Form25
                         MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Grundeinstellungen wiederherstellen")
                     End If
                 End If
-                Shell(My.Application.Info.DirectoryPath & "\OCFix.exe /reset", 1)
+                Shell(My.Application.Info.DirectoryPath & "\OCFix.exe /reset", AppWinStyle.NormalFocus)
             End If
         End If
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class Form25
     Private Sub LinkLabel3_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         On Error Resume Next
         ' The path is quoted so folders with spaces reach Explorer as one argument.
-        If e.Button = MouseButtons.Left Then Shell("explorer.exe " & Chr(34) & Form2.WorkDir.Text & Chr(34), 1)
+        If e.Button = MouseButtons.Left Then Shell("explorer.exe " & Chr(34) & Form2.WorkDir.Text & Chr(34), AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub CheckBox8_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox8.CheckedChanged

@@ -230,7 +230,7 @@ Public Class Form41
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         ' Style 1 opens the help program in a normal window with focus.
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help01", 1)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help01", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
     Private Sub TextBox1_GotFocus(sender As System.Object, e As System.EventArgs) Handles TextBox1.GotFocus

@@ -83,13 +83,13 @@ Public Class Form61
 			If abbruch = 1 Then GoTo 10
 		Next
 		If treffer = 0 Then
-			If Form2.lang.Text = "1" Then MsgBox("No identical objects were found.", 64, "Compare Folders") Else MsgBox("Es wurden keine identischen Objekte gefunden.", 64, "Ordner vergleichen")
+			If Form2.lang.Text = "1" Then MsgBox("No identical objects were found.", MsgBoxStyle.Information, "Compare Folders") Else MsgBox("Es wurden keine identischen Objekte gefunden.", MsgBoxStyle.Information, "Ordner vergleichen")
 		Else
-			If Form2.lang.Text = "1" Then MsgBox("Obviously identical objects were marked.", 64, "Compare Folders") Else MsgBox("Offensichtlich identische Objekte wurden markiert.", 64, "Ordner vergleichen")
+			If Form2.lang.Text = "1" Then MsgBox("Obviously identical objects were marked.", MsgBoxStyle.Information, "Compare Folders") Else MsgBox("Offensichtlich identische Objekte wurden markiert.", MsgBoxStyle.Information, "Ordner vergleichen")
 		End If
 10:
 		If abbruch = 1 Then
-			If Form2.lang.Text = "1" Then MsgBox("Cancelled by user.", 16, Me.Text) Else MsgBox("Abbruch durch Nutzer.", 16, Me.Text)
+			If Form2.lang.Text = "1" Then MsgBox("Cancelled by user.", MsgBoxStyle.Critical, Me.Text) Else MsgBox("Abbruch durch Nutzer.", MsgBoxStyle.Critical, Me.Text)
 			Form1.setFolderSizesCancel()
 		End If
 

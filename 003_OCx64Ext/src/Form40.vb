@@ -216,9 +216,9 @@ Public Class Form40
                 Dim msf1
                 If Form1.lang.Text = "1" Then
                     ' 36 is vbYesNo plus vbQuestion.
-                    msf1 = MsgBox("The specified URL """ & TextBox1.Text & """ is redirected to """ & neueAdr & """." & vbNewLine & vbNewLine & "Do you want to continue?", 36, Me.Text)
+                    msf1 = MsgBox("The specified URL """ & TextBox1.Text & """ is redirected to """ & neueAdr & """." & vbNewLine & vbNewLine & "Do you want to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Me.Text)
                 Else
-                    msf1 = MsgBox("Die eingegebene URL """ & TextBox1.Text & """ wird weitergeleitet auf """ & neueAdr & """." & vbNewLine & vbNewLine & "Möchten Sie fortfahren?", 36, Me.Text)
+                    msf1 = MsgBox("Die eingegebene URL """ & TextBox1.Text & """ wird weitergeleitet auf """ & neueAdr & """." & vbNewLine & vbNewLine & "Möchten Sie fortfahren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Me.Text)
                 End If
                 If msf1 = vbNo Then
                     Exit Sub
@@ -1231,12 +1231,12 @@ Public Class Form40
         If x1 = 1 Then
             Dim msf1
             If Form1.lang.Text = "1" Then
-                msf1 = MsgBox("The selected folder already contains files. Existing files with the same name will be overwritten. Do you want to continue?", 36, Me.Text)
+                msf1 = MsgBox("The selected folder already contains files. Existing files with the same name will be overwritten. Do you want to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Me.Text)
                 If msf1 = vbNo Then
                     Exit Sub
                 End If
             Else
-                msf1 = MsgBox("Der ausgewählte Ziel-Ordner enthält bereits Dateien. Etwaige vorhandene Dateien mit gleichem Namen werden überschrieben. Möchten Sie fortfahren?", 36, Me.Text)
+                msf1 = MsgBox("Der ausgewählte Ziel-Ordner enthält bereits Dateien. Etwaige vorhandene Dateien mit gleichem Namen werden überschrieben. Möchten Sie fortfahren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Me.Text)
                 If msf1 = vbNo Then
                     Exit Sub
                 End If

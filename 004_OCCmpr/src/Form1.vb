@@ -24,8 +24,8 @@ Public Class Form1
         ' The sound only plays if more than 7000 ms have passed since startExtSignals, so short
         ' jobs finish silently.
         If startExtSignalTimer + 7000 < (DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds Then
-            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msge", 0)
-            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msgf", 0)
+            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msge", AppWinStyle.Hide)
+            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /msgf", AppWinStyle.Hide)
         End If
     End Sub
 

@@ -34,21 +34,21 @@ Partial Public Class Form2
         ' Hinweis anzeigen.
         If Form3.lang.Text = "1" Then
             If myCount = 0 Then
-                MsgBox("No appearances were found.", 64, "Count all appearances")
+                MsgBox("No appearances were found.", MsgBoxStyle.Information, "Count all appearances")
             ElseIf myCount = 1 Then
-                MsgBox("1 appearance was found.", 64, "Count all appearances")
+                MsgBox("1 appearance was found.", MsgBoxStyle.Information, "Count all appearances")
             ElseIf myCount > 1 Then
-                MsgBox(myCount.ToString & " appearances were found.", 64, "Count all appearances")
+                MsgBox(myCount.ToString & " appearances were found.", MsgBoxStyle.Information, "Count all appearances")
             End If
         Else
             If myCount = 0 Then
-                MsgBox("Es wurden keine Vorkommen gefunden.", 64, "Vorkommen zählen")
+                MsgBox("Es wurden keine Vorkommen gefunden.", MsgBoxStyle.Information, "Vorkommen zählen")
             ElseIf myCount = 1 Then
-                MsgBox("Es wurde 1 Vorkommen gefunden.", 64, "Vorkommen zählen")
+                MsgBox("Es wurde 1 Vorkommen gefunden.", MsgBoxStyle.Information, "Vorkommen zählen")
             ElseIf myCount > 1 Then
                 ' Str puts a leading space before a positive number, which separates it from
                 ' "wurden".
-                MsgBox("Es wurden" & Str(myCount) & " Vorkommen gefunden.", 64, "Vorkommen zählen")
+                MsgBox("Es wurden" & Str(myCount) & " Vorkommen gefunden.", MsgBoxStyle.Information, "Vorkommen zählen")
             End If
         End If
     End Sub
@@ -327,9 +327,9 @@ Partial Public Class Form2
                 ' instead of asking again.
                 If thruOnce = 1 Then
                     If Form3.lang.Text = "1" Then
-                        MsgBox("The end of the document has been reached.", 64, "Replace")
+                        MsgBox("The end of the document has been reached.", MsgBoxStyle.Information, "Replace")
                     Else
-                        MsgBox("Das Dokumentenende ist erreicht.", 64, "Ersetzen")
+                        MsgBox("Das Dokumentenende ist erreicht.", MsgBoxStyle.Information, "Ersetzen")
                     End If
                     Exit Sub
                 Else
@@ -338,14 +338,14 @@ Partial Public Class Form2
 
                 ' Aussageprüfung
                 If Form3.lang.Text = "1" Then
-                    uReply = (MsgBox("The end of the document has been reached. Do you want to continue from the beginning of the document?", 36, "Replace"))
+                    uReply = (MsgBox("The end of the document has been reached. Do you want to continue from the beginning of the document?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Replace"))
                 Else
-                    uReply = (MsgBox("Das Dokumentenende ist erreicht. Möchten Sie am Anfang des Dokuments fortfahren?", 36, "Ersetzen"))
+                    uReply = (MsgBox("Das Dokumentenende ist erreicht. Möchten Sie am Anfang des Dokuments fortfahren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Ersetzen"))
                 End If
 
                 ' 6 is the Yes answer of the Yes/No box (36 = Yes/No + question icon). Any other
                 ' answer ends the search.
-                If uReply = 6 Then
+                If uReply = MsgBoxResult.Yes Then
                     RichTextBox1.SelectionStart = 0
                     RichTextBox1.SelectionLength = 0
 
@@ -392,18 +392,18 @@ Partial Public Class Form2
 
         ' Ersetze, wenn gewünscht.
         If Form3.lang.Text = "1" Then
-            replace = MsgBox("Do you want to replace this appearance?", 35, "Replace")
+            replace = MsgBox("Do you want to replace this appearance?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Replace")
         Else
-            replace = MsgBox("Möchten Sie dieses Vorkommen ersetzen?", 35, "Ersetzen")
+            replace = MsgBox("Möchten Sie dieses Vorkommen ersetzen?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Ersetzen")
         End If
 
-        If replace = 6 Then
+        If replace = MsgBoxResult.Yes Then
             ' Prüfe, ob Abschnitt gegen Änderungen geschützt ist.
             If RichTextBox1.SelectionProtected = True Then
                 If Form3.lang.Text = "1" Then
-                    MsgBox("This section is protected from changes.", 16, "Replace")
+                    MsgBox("This section is protected from changes.", MsgBoxStyle.Critical, "Replace")
                 Else
-                    MsgBox("Dieser Abschnitt ist gegen Änderungen geschützt.", 16, "Ersetzen")
+                    MsgBox("Dieser Abschnitt ist gegen Änderungen geschützt.", MsgBoxStyle.Critical, "Ersetzen")
                 End If
             Else
                 ' TextChanged fires on the replacement below and resets thruOnce to 0, so its
@@ -425,7 +425,7 @@ Partial Public Class Form2
         End If
 
         ' Bei Abbruch beenden, sonst mit dem nächsten Vorkommen fortfahren.
-        If replace = 2 Then
+        If replace = MsgBoxResult.Cancel Then
             Exit Sub
         Else
             GoTo 5
@@ -476,9 +476,9 @@ Partial Public Class Form2
 20:
         If protFlag = 1 Then
             If Form3.lang.Text = "1" Then
-                MsgBox("Not all replacements could be made, because parts of the document are protected from changes.", 16, "Edit")
+                MsgBox("Not all replacements could be made, because parts of the document are protected from changes.", MsgBoxStyle.Critical, "Edit")
             Else
-                MsgBox("Es konnten nicht alle Ersetzungen vorgenommen werden, weil Teile des Dokuments vor Änderungen geschützt sind.", 16, "Bearbeiten")
+                MsgBox("Es konnten nicht alle Ersetzungen vorgenommen werden, weil Teile des Dokuments vor Änderungen geschützt sind.", MsgBoxStyle.Critical, "Bearbeiten")
             End If
         End If
     End Sub

@@ -82,7 +82,7 @@ Public Class Form5
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", 1)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help44", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

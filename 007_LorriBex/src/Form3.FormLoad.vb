@@ -30,7 +30,7 @@ Partial Public Class Form3
         ' appended backslash lets a program folder that is exactly the onedrive folder match as
         ' well.
         If InStr(" " & My.Application.Info.DirectoryPath & "\", name_left_flag & "onedrive\", CompareMethod.Text) > 0 Then
-            MsgBox("Operation Center kann nicht von OneDrive ausgeführt werden / Operation Center cannot be run from OneDrive", 16, "Operation Center")
+            MsgBox("Operation Center kann nicht von OneDrive ausgeführt werden / Operation Center cannot be run from OneDrive", MsgBoxStyle.Critical, "Operation Center")
             End
         End If
 

@@ -157,7 +157,7 @@ Public Class Form4
         On Error Resume Next
         Timer3.Enabled = False
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
-        Shell("""" + My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe"" /sysclean", 1)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OC-all-CPUs-Ext.exe"" /sysclean", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
         Me.Close()
     End Sub
@@ -170,9 +170,9 @@ Public Class Form4
             If Form1.lang.Text = "1" Then
                 ' 36 is Yes/No plus the question icon. 16 and 64 elsewhere give the critical and
                 ' information icons.
-                Result = MsgBox("Do you want to deactivate notifications about cleaning up your system drive?", 36, "Recommend Cleanup")
+                Result = MsgBox("Do you want to deactivate notifications about cleaning up your system drive?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Recommend Cleanup")
             Else
-                Result = MsgBox("Möchten Sie Benachrichtigungen zur Bereinigung Ihres Systemlaufwerks deaktivieren?", 36, "Bereinigung vorschlagen")
+                Result = MsgBox("Möchten Sie Benachrichtigungen zur Bereinigung Ihres Systemlaufwerks deaktivieren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Bereinigung vorschlagen")
             End If
 
             If Result = vbYes Then
@@ -180,9 +180,9 @@ Public Class Form4
                 SaveSetting("Operation Center x64 Platform", "Settings", "Bereinigung", 0)
                 Form1.Timer13.Enabled = False
                 If Form1.lang.Text = "1" Then
-                    MsgBox("Notifications have been disabled. Choose ""Settings"" and here ""Recommend cleanup"" to reactivate this setting at anytime.", 64, "Recommend Cleanup")
+                    MsgBox("Notifications have been disabled. Choose ""Settings"" and here ""Recommend cleanup"" to reactivate this setting at anytime.", MsgBoxStyle.Information, "Recommend Cleanup")
                 Else
-                    MsgBox("Die Benachrichtigungen wurden deaktiviert. Unter ""Einstellungen"" und dort ""Bereinigung vorschlagen"" können Sie sie jederzeit wieder aktivieren.", 64, "Bereinigung vorschlagen")
+                    MsgBox("Die Benachrichtigungen wurden deaktiviert. Unter ""Einstellungen"" und dort ""Bereinigung vorschlagen"" können Sie sie jederzeit wieder aktivieren.", MsgBoxStyle.Information, "Bereinigung vorschlagen")
                 End If
                 Me.Close()
             Else

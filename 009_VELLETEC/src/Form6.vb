@@ -419,7 +419,7 @@ Public Class Form6
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Quit_all")
-        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help83", 1, False, -1)
+        Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help83", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 
