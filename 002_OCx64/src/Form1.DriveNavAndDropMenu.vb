@@ -249,7 +249,7 @@ Restart:
         If currentFenster = "2" Then ListView2.Focus() Else ListView1.Focus()
     End Sub
 
-    Private Sub Label5_MouseDown(sender As Object, e As MouseEventArgs) Handles nav1A.MouseDown
+    Private Sub nav1A_MouseDown(sender As Object, e As MouseEventArgs) Handles nav1A.MouseDown
         'On Error Resume Next
         If e.Button = MouseButtons.Left Then
             hideMenus()
@@ -261,7 +261,7 @@ Restart:
         End If
     End Sub
 
-    Private Sub Label6_MouseDown(sender As Object, e As MouseEventArgs) Handles nav1B.MouseDown
+    Private Sub nav1B_MouseDown(sender As Object, e As MouseEventArgs) Handles nav1B.MouseDown
         'On Error Resume Next
         If e.Button = MouseButtons.Left Then
             hideMenus()
@@ -272,7 +272,7 @@ Restart:
         End If
     End Sub
 
-    Private Sub Label7_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2A.MouseDown
+    Private Sub nav2A_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2A.MouseDown
         'On Error Resume Next
         If e.Button = MouseButtons.Left Then
             hideMenus()
@@ -283,7 +283,7 @@ Restart:
         End If
     End Sub
 
-    Private Sub Label2_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2B.MouseDown
+    Private Sub nav2B_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2B.MouseDown
         'On Error Resume Next
         If e.Button = MouseButtons.Left Then
             hideMenus()

@@ -356,7 +356,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Label18_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2C.MouseDown
+    Private Sub nav2C_MouseDown(sender As Object, e As MouseEventArgs) Handles nav2C.MouseDown
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left = True Then ' links Mausklick
             hideMenus()

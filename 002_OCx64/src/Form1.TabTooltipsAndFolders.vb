@@ -101,7 +101,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox9_MouseDown(sender As Object, e As MouseEventArgs) Handles Schließen.MouseDown
+    Private Sub Schließen_MouseDown(sender As Object, e As MouseEventArgs) Handles Schließen.MouseDown
         On Error Resume Next
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
