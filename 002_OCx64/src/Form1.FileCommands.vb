@@ -124,7 +124,6 @@ Partial Public Class Form1
                 End If
                 Me.Cursor = Cursors.WaitCursor
                 ' The quotes keep a path containing spaces together as one explorer argument.
-                ' Style 1 shows the started window normally with focus.
                 Shell("explorer """ + Form2.Location_b.Text + ListView2.SelectedItems(0).Text + """", AppWinStyle.NormalFocus)
             Else
                 Exit Sub

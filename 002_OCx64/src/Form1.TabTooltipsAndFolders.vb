@@ -10,7 +10,6 @@ Partial Public Class Form1
         fs = FileLen(Form2.WorkDir.Text & ListView4.SelectedItems(0).Text & ".Bookmark")
         If fs > 0 Then
             If Form2.lang.Text = "1" Then
-                ' 4 + 32 shows Yes/No buttons with a question icon, and 7 is the No result.
                 If MsgBox("A bookmark using this name already exists. Do you want to replace the existing bookmark?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Add Bookmark") = MsgBoxResult.No Then Exit Sub
             Else
                 If MsgBox("Es existiert bereits ein Lesezeichen mit diesem Namen. Soll das vorhandene durch das neue ersetzt werden?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Lesezeichen hinzufügen") = MsgBoxResult.No Then Exit Sub

@@ -22,7 +22,6 @@ Partial Public Class Form25
             If Microsoft.VisualBasic.Left(iPfad, 2) = "\\" Then
                 ' "1" selects English, here and in the web page link.
                 If Form2.lang.Text = "1" Then
-                    ' Style 16 shows the critical-stop icon.
                     MsgBox("Direct access to a network is not possible. Assign a drive letter to network drives via ""Drive – Connect to Network Drive..."".", MsgBoxStyle.Critical, Me.Text)
                 Else
                     MsgBox("Der direkte Zugriff auf ein Netzwerk ist nicht möglich. Weisen Sie Netzlaufwerken über die Funktion ""Laufwerk – Netzlaufwerk verbinden..."" einen Laufwerksbuchstaben zu.", MsgBoxStyle.Critical, Me.Text)

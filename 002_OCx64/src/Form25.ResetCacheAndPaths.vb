@@ -180,7 +180,6 @@ Partial Public Class Form25
         ' Written before VELLETEC is started, so the value is already stored under the VB registry
         ' settings when the helper runs.
         SaveSetting("Operation Center x64 Platform", "Temporary", "VELLETEC_Quick", CStr(1))
-        ' Style 1 starts the helper in a normal window with focus.
         Shell(My.Application.Info.DirectoryPath & "\VELLETEC.exe", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub

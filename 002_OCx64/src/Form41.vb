@@ -229,7 +229,6 @@ Public Class Form41
     Private Sub HilfeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        ' Style 1 opens the help program in a normal window with focus.
         Shell(My.Application.Info.DirectoryPath & "\OC-all-CPUs-Ext.exe /help01", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub

@@ -343,8 +343,7 @@ Partial Public Class Form2
                     uReply = (MsgBox("Das Dokumentenende ist erreicht. Möchten Sie am Anfang des Dokuments fortfahren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Ersetzen"))
                 End If
 
-                ' 6 is the Yes answer of the Yes/No box (36 = Yes/No + question icon). Any other
-                ' answer ends the search.
+                ' Any answer other than Yes ends the search.
                 If uReply = MsgBoxResult.Yes Then
                     RichTextBox1.SelectionStart = 0
                     RichTextBox1.SelectionLength = 0

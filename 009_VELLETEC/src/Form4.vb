@@ -168,8 +168,6 @@ Public Class Form4
             Timer2.Enabled = False
             Dim Result As Object
             If Form1.lang.Text = "1" Then
-                ' 36 is Yes/No plus the question icon. 16 and 64 elsewhere give the critical and
-                ' information icons.
                 Result = MsgBox("Do you want to deactivate notifications about cleaning up your system drive?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Recommend Cleanup")
             Else
                 Result = MsgBox("Möchten Sie Benachrichtigungen zur Bereinigung Ihres Systemlaufwerks deaktivieren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Bereinigung vorschlagen")
