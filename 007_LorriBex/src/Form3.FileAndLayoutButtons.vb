@@ -82,7 +82,14 @@ beginndateicheck:
                 ' can be overwritten. On the first copy the target does not exist yet, and the
                 ' error is passed over by On Error Resume Next.
                 File.SetAttributes(sourcedir, 0)
+                Err.Clear()
                 My.Computer.FileSystem.CopyFile(Form4.Sammelkorb_work.Items(i).ToString(), sourcedir, True)
+                ' A file that cannot be copied stops the packing with the error message.
+                If Err.Number <> 0 Then
+                    itemRead = 2
+                    Me.Cursor = Cursors.Arrow
+                    GoTo 20
+                End If
 
             Next
 

@@ -765,5 +765,13 @@ Public Class LorriBexTests
         Assert.NotNull(Started("OCCmpr.exe", "/zip"))
         Assert.Equal(d & "fotos.zip", GetSetting(App, "Settings", "ZIP_Pfad"))
         Assert.Equal({"a.png", "b.png"}, Directory.GetFiles(User & "ZIP").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n))
+        ' A photo gone from disk stops the packing with one (error) message, and nothing is handed over.
+        File.Delete(d & "b.png")
+        Dim seen As New List(Of String)
+        Using t1 = FileDialogAnswer("In ZIP-Archiv packen", d & "ohne.zip"), t2 = AnswerMsgBoxes(DialogResult.OK, seen)
+            Run(F3, "ToolStripButton15_Click", F3, EventArgs.Empty)
+        End Using
+        Assert.Single(seen)
+        Assert.Equal(d & "fotos.zip", GetSetting(App, "Settings", "ZIP_Pfad"))
     End Sub
 End Class
