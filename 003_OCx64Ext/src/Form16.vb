@@ -324,8 +324,8 @@ lastTSAusnahme:
 
         arrayEntries = 0
 
-        ' The text goes through a temp file so LineInput can read it line by line. Only the first
-        ' 20 lines are read, blank ones included, and blanks add no row.
+        ' The text goes through a temp file so LineInput can read it line by line. Blank lines are
+        ' skipped, so up to 20 URLs are read and URL n stands in row n - 1.
         FileOpen(1, WorkDir & "\~download.tmp", OpenMode.Output)
         PrintLine(1, Me.TextBox1.Text)
         FileClose(1)
@@ -334,8 +334,10 @@ lastTSAusnahme:
         FileOpen(1, WorkDir & "\~download.tmp", OpenMode.Input)
 
         For count = 1 To 20
-            If EOF(1) Then Exit For
-            dnDummy(count) = LineInput(1)
+            Do
+                If EOF(1) Then Exit For
+                dnDummy(count) = LineInput(1)
+            Loop While dnDummy(count) = ""
 
             If dnDummy(count) = "" Then
             Else

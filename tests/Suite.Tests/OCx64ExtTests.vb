@@ -695,6 +695,26 @@ Public Class OCx64ExtTests
     End Sub
 
     <Fact>
+    Public Sub Download_manager_skips_blank_lines_and_shows_each_status_on_its_own_row()
+        Dim pages = Enumerable.Range(1, 11).ToDictionary(Function(i) "/f" & i & ".txt", Function(i) "file " & i)
+        Dim listener = Serve(pages, New List(Of String))
+        Dim d = TempDir()
+        Try
+            Ext.Form16.Show()
+            ' Eleven URLs, a blank line after each but the last: twenty-one lines.
+            Ext.Form16.TextBox1.Text = String.Join(vbCrLf & vbCrLf, pages.Keys.Select(Function(p) listener.Prefixes.First() & p.Substring(1)))
+            Ext.Form16.TextBox2.Text = d & "/"
+            Using AnswerMsgBoxes(DialogResult.OK)
+                Invoke(Ext.Form16, "LinkLabel3_LinkClicked", Ext.Form16, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            End Using
+            Assert.Equal(11, Directory.GetFiles(d).Length)
+            Assert.Equal(Enumerable.Repeat("abgeschlossen", 11), Ext.Form16.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Duplicate_files_search_lists_the_files_whose_name_is_found_twice()
         UserDir(Environment.GetEnvironmentVariable("HOME"))
         Dim d = TempDir()
