@@ -495,11 +495,13 @@ lastTSAusnahme:
                     If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0)) = 1 Then longerTimeout = 20000
                     If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0)) = 2 Then longerTimeout = 40000
 
-                    ' Shows the progress dialog and overwrites an existing file of the same name.
+                    ' Shows the progress dialog and overwrites an existing file of the same name. Its
+                    ' cancel button raises OperationCanceledException.
                     Err.Clear()
-                    My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", True, longerTimeout, True, CInt(userCancel = 1))
+                    My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", True, longerTimeout, True, FileIO.UICancelOption.ThrowException)
+                    If TypeOf Err.GetException() Is OperationCanceledException Then userCancel = 1
                     ' Where the progress window cannot be built (Mono), the file is fetched without it.
-                    If Err.Number <> 0 And userCancel = 0 Then My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", False, longerTimeout, True)
+                    If Err.Number <> 0 And userCancel = 0 Then Err.Clear() : My.Computer.Network.DownloadFile(dnDummy(zeit1) & URLZusatz, Me.TextBox2.Text & usefulString, "", "", False, longerTimeout, True)
 
                     If userCancel = 1 Then
 
@@ -512,8 +514,9 @@ lastTSAusnahme:
                         GoTo 20
                     End If
 
-                    ' Success is judged only by whether the target file exists afterwards.
-                    If My.Computer.FileSystem.FileExists(Me.TextBox2.Text & usefulString) Then
+                    ' Success needs a download without error and the target file afterwards; an
+                    ' older file of the same name alone is no success.
+                    If Err.Number = 0 And My.Computer.FileSystem.FileExists(Me.TextBox2.Text & usefulString) Then
 
                         If Form1.lang.Text = "1" Then
                             ListView1.Items(zeit1 - 1).SubItems(1).Text = "completed"
