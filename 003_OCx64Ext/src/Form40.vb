@@ -771,10 +771,11 @@ Public Class Form40
             Exit Sub
         End If
 
-        ' The old file is removed first so a failed download cannot leave a previous page behind
-        ' under the same name.
+        ' The old file and the previous page's text are removed first so a failed download cannot
+        ' leave a previous page behind to be read under this address.
         File.SetAttributes(WorkDir & "~website.tmp", vbNormal)
         My.Computer.FileSystem.DeleteFile(WorkDir & "~website.tmp")
+        Form41.RichTextBox1.Text = ""
         ' Page timeout in ms: 7000 by default, 12000 for Longer_Timeout 1, 20000 for 2.
         Dim timeowi = 7000
         If GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0) = 1 Then

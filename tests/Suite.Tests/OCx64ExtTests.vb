@@ -809,6 +809,20 @@ Public Class OCx64ExtTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Website_download_reads_no_links_from_a_page_that_cannot_be_fetched()
+        Dim asked As New List(Of String)
+        ' sub/gone.html is missing: the start page's text must not be read again as if it stood there.
+        Dim listener = Serve(New Dictionary(Of String, String) From {{"/", "<a href='sub/gone.html'>g</a>"}}, asked)
+        Try
+            DownloadWebsite(listener)
+            Assert.Contains("/sub/gone.html", asked)
+            Assert.DoesNotContain("/sub/sub/gone.html", asked)
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
+
     ' Fills in the file name of the program's save dialog and presses its Save button once it shows.
     Private Shared Function AnswerSaveDialog(dialog As FileDialog, name As String) As Timer
         Dim t As New Timer With {.Interval = 300}
