@@ -354,8 +354,10 @@ nextChar:
             RichTextBox1.SelectionLength = olds - RichTextBox1.SelectionStart
         Else
             Dim counter As Integer
+            ' With the caret just after the opening bracket, that bracket lies one character back.
+            If InStr("({[", Mid(RichTextBox1.Text, olds + 1, 1)) = 0 Then olds = olds - 1
             counter = RichTextBox1.SelectionStart - olds
-            ' Selects from the old caret through the partner, which is why counter + 1 is used.
+            ' Selects from the opening bracket through the partner, which is why counter + 1 is used.
             RichTextBox1.SelectionStart = olds
             RichTextBox1.SelectionLength = counter + 1
         End If

@@ -410,6 +410,14 @@ Public Class OCEditTests
         Assert.Equal(0, f2.RichTextBox1.SelectionLength)
     End Sub
 
+    <Fact>
+    Public Sub BracketSelect_WithTheCaretJustAfterTheOpeningBracket_TakesTheBracketIn()
+        Dim f2 = Load("b1.txt", "f(abc) x")
+        f2.RichTextBox1.Select(2, 0)
+        Run(f2, "DieseKlammernselToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("(abc)", f2.RichTextBox1.SelectedText)
+    End Sub
+
     ' Runs Form12 from a button of the professional bar and confirms the text, as OK does.
     Private Shared Sub AddToLines(f2 As OCEdit.Form2, button As String, text As String)
         Using WhenShown(Of OCEdit.Form12)(Sub(d)
