@@ -10,19 +10,22 @@ Partial Public Class Form2
         ' once, at exitnow.
         Form3.editField.Rtf = RichTextBox1.Rtf
 startcheck:
-        ' Line feeds at the very start and end are removed one at a time until none is left.
+        ' Line feeds at the very start and end are removed one at a time until none is left, or
+        ' until one refuses the delete (protected text) and the length stays as it was.
         If Strings.Left(Form3.editField.Text, 1) = vbLf Then
+            oldy = Len(Form3.editField.Text)
             Form3.editField.SelectionStart = 0
             Form3.editField.SelectionLength = 1
             Form3.editField.SelectedText = ""
-            GoTo startcheck
+            If Len(Form3.editField.Text) < oldy Then GoTo startcheck
         End If
 endcheck:
         If Strings.Right(Form3.editField.Text, 1) = vbLf Then
+            oldy = Len(Form3.editField.Text)
             Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
             Form3.editField.SelectionLength = 1
             Form3.editField.SelectedText = ""
-            GoTo endcheck
+            If Len(Form3.editField.Text) < oldy Then GoTo endcheck
         End If
         Dim counter As Integer, howmany
         counter = 1
@@ -39,7 +42,7 @@ loopstart:
                 counter = howmany + 1
             Else
                 Form3.editField.SelectedText = vbLf & vbLf
-                ' oldy holds the text length after the previous replacement. If the length has not
+                ' oldy holds the text length after the previous edit. If the length has not
                 ' changed, the protected text refused the edit, so the loop stops here instead of
                 ' repeating.
                 If oldy = Len(Form3.editField.Text) Then

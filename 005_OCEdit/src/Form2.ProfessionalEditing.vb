@@ -180,7 +180,9 @@ Lbl10:  Dim foundPos As Object = InStr(nextStart, Form3.editField.Text, vbLf, Co
 LblL3:  If Strings.Left(Form3.editField.Text, 1) = vbLf Then
             Form3.editField.SelectionStart = 0
             Form3.editField.SelectionLength = 1
-            If Not Form3.editField.SelectionProtected Then
+            ' A selection that does not take the line feed (Mono after an earlier delete) ends
+            ' the loop, as the delete would change nothing.
+            If Not Form3.editField.SelectionProtected And Form3.editField.SelectedText = vbLf Then
                 Form3.editField.SelectedText = ""
                 GoTo LblL3
             End If
@@ -190,7 +192,7 @@ LblL5:  If Strings.Right(Form3.editField.Text, 1) = vbLf Then
             ' Len - 1 is the 0-based index of the last character.
             Form3.editField.SelectionStart = Len(Form3.editField.Text) - 1
             Form3.editField.SelectionLength = 1
-            If Not Form3.editField.SelectionProtected Then
+            If Not Form3.editField.SelectionProtected And Form3.editField.SelectedText = vbLf Then
                 Form3.editField.SelectedText = ""
                 GoTo LblL5
             End If

@@ -666,6 +666,18 @@ Public Class OCEditTests
     End Sub
 
     <Fact>
+    Public Sub BlankLineButtons_WithTwoBlankLinesAtTheStart_End()
+        ' Mono's box refuses the second delete at the start, as protected text does: each loop
+        ' must then stop instead of trying again for ever.
+        Dim f2 = Load("bl.txt", vbLf & vbLf & "a" & vbLf & vbLf & vbLf & vbLf & "b")
+        Run(f2, "ToolStripButton10_Click", Nothing, EventArgs.Empty)
+        Assert.Contains("a" & vbLf & vbLf & "b", Txt(f2))
+        f2.RichTextBox1.Text = vbLf & vbLf & "a" & vbLf & vbLf & "b"
+        Run(f2, "ToolStripButton17_Click", Nothing, EventArgs.Empty)
+        Assert.Contains("a" & vbLf & "b", Txt(f2))
+    End Sub
+
+    <Fact>
     Public Sub ExtHelpersAndHelp_StartExtWithTheirSwitch()
         Dim f2 = Load("x.txt", "x")
         Assert.EndsWith("OC-all-CPUs-Ext.exe /ascii", ExtCommand(f2, "ASCIICodeTabelleToolStripMenuItem_Click"))
