@@ -103,8 +103,8 @@ Partial Public Class Form2
         ' part at label 20.
         If loadDesignDone = 1 Then GoTo 20
 
-        ' Light designs get black text and inverted icons. Dark designs only turn
-        ' ToolStripButton15 white.
+        ' Light designs get black text and inverted icons. Dark designs turn ToolStripButton15
+        ' white and take the form's own icons back, which the palette may have swapped.
         If Ocp_Design = "Pastellfarben" Or Ocp_Design = "Sandstein" Or Ocp_Design = "Hellgrau" Or Ocp_Design = "Weiß" Then
             SeitenbreiteBegrenzenToolStripMenuItem.ForeColor = Color.Black
             StatusanzeigeToolStripButton.ForeColor = Color.Black
@@ -116,6 +116,10 @@ Partial Public Class Form2
             ToolStripButton20.Image = Form3.icon2_inv.Image
         Else
             ToolStripButton15.ForeColor = Color.White
+            Dim resources As New System.ComponentModel.ComponentResourceManager(GetType(Form2))
+            ToolStripButton15.Image = resources.GetObject("ToolStripButton15.Image")
+            ToolStripButton2.Image = resources.GetObject("ToolStripButton2.Image")
+            ToolStripButton20.Image = resources.GetObject("ToolStripButton20.Image")
         End If
 
         If AugenschonendeFarbpaletteToolStripMenuItem.Checked = False Then

@@ -484,6 +484,20 @@ Public Class OCEditTests
     End Sub
 
     <Fact>
+    Public Sub EyeFriendlyPalette_OffAgainInADarkDesign_GivesBackTheToolbarIcons()
+        SaveSetting(App, "Settings", "Design", "Dunkelgrau")
+        Dim f2 = Load("p.txt", "x")
+        Run(f2, "loadDesign")
+        ' A red palette icon, so that it can be told from the form's own (blank) one.
+        F.Form3.icon0_inv.Image = New Bitmap(8, 8)
+        Using g = Graphics.FromImage(F.Form3.icon0_inv.Image) : g.Clear(Color.Red) : End Using
+        Run(f2, "AugenschonendeFarbpaletteToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Run(f2, "AugenschonendeFarbpaletteToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim icon = CType(f2.ToolStripButton2.Image, Bitmap)
+        Assert.NotEqual(Color.Red.ToArgb(), icon.GetPixel(icon.Width \ 2, icon.Height \ 2).ToArgb())
+    End Sub
+
+    <Fact>
     Public Sub SyntaxHighlighting_ColoursTags()
         Dim f2 = Load("h.html", "<p>Text</p>")
         f2.syntaxHervorhebung()
